@@ -1,0 +1,52 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ResTYP95 As System.Windows.Forms.CheckBox
+    Friend WithEvents ResM4A1 As System.Windows.Forms.CheckBox
+    Friend WithEvents ResSCAR As System.Windows.Forms.CheckBox
+    Friend WithEvents ResM16A4 As System.Windows.Forms.CheckBox
+    Friend WithEvents ResMK14 As System.Windows.Forms.CheckBox
+    Friend WithEvents ResCM901 As System.Windows.Forms.CheckBox
+    Friend WithEvents ResACR As System.Windows.Forms.CheckBox
+    Friend WithEvents ResG36C As System.Windows.Forms.CheckBox
+    Friend WithEvents ResAK As System.Windows.Forms.CheckBox
+    Friend WithEvents ResFAD As System.Windows.Forms.CheckBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents ResSteadyAim As System.Windows.Forms.CheckBox
+    Friend WithEvents ResDeadSilence As System.Windows.Forms.CheckBox
+    Friend WithEvents ResMarksman As System.Windows.Forms.CheckBox
+    Friend WithEvents ResHardline As System.Windows.Forms.CheckBox
+    Friend WithEvents ResOverkill As System.Windows.Forms.CheckBox
+    Friend WithEvents ResStalker As System.Windows.Forms.CheckBox
+    Friend WithEvents ResQuickdraw As System.Windows.Forms.CheckBox
+    Friend WithEvents ResBlastShield As System.Windows.Forms.CheckBox
+    Friend WithEvents ResExtremeConditioning As System.Windows.Forms.CheckBox
+    Friend WithEvents ResScavenger As System.Windows.Forms.CheckBox
+    Friend WithEvents ResBlindEye As System.Windows.Forms.CheckBox
+    Friend WithEvents ResSitrep As System.Windows.Forms.CheckBox
+    Friend WithEvents ResAssassin As System.Windows.Forms.CheckBox
+    Friend WithEvents ResSleightofHand As System.Windows.Forms.CheckBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents ResRecon As System.Windows.Forms.CheckBox
+    Friend WithEvents ResRevenge As System.Windows.Forms.CheckBox
+    Friend WithEvents ResHollowPoints As System.Windows.Forms.CheckBox
+    Friend WithEvents ResFinalStand As System.Windows.Forms.CheckBox
+    Friend WithEvents ResMartyrium As System.Windows.Forms.CheckBox
+    Friend WithEvents ResDeadmanHand As System.Windows.Forms.CheckBox
+    Friend WithEvents ResJuiced As System.Windows.Forms.CheckBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents ResTacticalInsertion As System.Windows.Forms.CheckBox
+    Friend WithEvents ResSmokeGrenade As System.Windows.Forms.CheckBox
+    Friend WithEvents ResSemtex As System.Windows.Forms.CheckBox
+    Friend WithEvents ResScrambler As System.Windows.Forms.CheckBox
+    Friend WithEvents ResTrophySystem As System.Windows.Forms.CheckBox
+    Friend WithEvents ResPortableRadar As System.Windows.Forms.CheckBox
+    Friend WithEvents ResThrowingKnife As System.Windows.Forms.CheckBox
+    Friend WithEvents ResEMP As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox10 As System.Windows.Forms.CheckBox
+    Friend WithEvents ResBouncingBetty As System.Windows.Forms.CheckBox
+    Friend WithEvents ResStunGrenade As System.Windows.Forms.CheckBox
+    Friend WithEvents ResClaymore As System.Windows.Forms.CheckBox
+    Friend WithEvents ResC4 As System.Windows.Forms.CheckBox
+End Class
