@@ -4,7 +4,7 @@ Imports System.ComponentModel
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub Form1_LocationChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_LocationChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.LocationChanged
         ' Keeps the side panel docked to the form's right edge whenever the form moves.
         Team1Class1.Location = New System.Drawing.Point(Me.Right, Me.Top)
     End Sub
@@ -36,7 +36,7 @@ Partial Public Class Form1
         Team1Class1.Size = New Size(CInt(e.UserState), Me.Height)
     End Sub
 
-    Public Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Fades in over about 12 steps of 25 ms. Form.Opacity clamps anything above 1, so
         ' overshooting 1.0 is harmless.
         For d As Double = 0 To 1.1 Step 0.1
@@ -58,7 +58,7 @@ Partial Public Class Form1
         Me.ListVoice.SelectedItem = "Voice Off"
     End Sub
 
-    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Fades from 0.60 down to 0.10 in 11 steps of 25 ms. "/" is floating division, so 55 / 100
         ' gives 0.55.
         For d As Integer = 60 To 10 Step -5

@@ -10,6 +10,8 @@ Public Class Form2
     ''' </summary>
     Private WithEvents KeyLogger As New Timer With {.Interval = 1, .Enabled = True}
 
+    Private Declare Function GetAsyncKeyState Lib "user32" (ByVal vKey As Integer) As Short
+
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim st As IO.Stream = System.Reflection.Assembly.GetExecutingAssembly().GetManifestResourceStream("White_Theme_Sample.dEViATED.nfo")
 
@@ -50,7 +52,7 @@ Public Class Form2
         ' This parses as (e.Button = Left) = True, so only a left-button drag moves the window.
         If e.Button = Windows.Forms.MouseButtons.Left = True Then
             Dim Position As New Point
-            Position = System.Windows.Forms.MousePosition
+            Position = System.Windows.Forms.Control.MousePosition
             Position.X = Position.X - x
             Position.Y = Position.Y - Y
             Me.Location = Position

@@ -1,0 +1,3 @@
+Public Class Team1Class1
+
+End Class
