@@ -1,0 +1,124 @@
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Loads the chosen game type's recipe template into srcFFA, so every later edit and the Save
+    ''' act on it. Edits made before the pick are dropped with the old text.
+    ''' </summary>
+    Private Sub ListGameType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListGameType.SelectedIndexChanged
+        If ListGameType.SelectedItem = "Free For All" Then
+            ' srcFFA's own template, as the designer loaded it.
+            srcFFA.Text = New System.ComponentModel.ComponentResourceManager(GetType(Form1)).GetString("srcFFA.Text")
+        End If
+        If ListGameType.SelectedItem = "Team DeathMatch" Then
+            srcFFA.Text = srcTDM.Text
+        End If
+        If ListGameType.SelectedItem = "Search and Destroy" Then
+            srcFFA.Text = srcSundZ.Text
+        End If
+        If ListGameType.SelectedItem = "Sabotage" Then
+            srcFFA.Text = srcSAB.Text
+        End If
+        If ListGameType.SelectedItem = "Domination" Then
+            srcFFA.Text = srcDOM.Text
+        End If
+        If ListGameType.SelectedItem = "Headquarter" Then
+            srcFFA.Text = srcKOTH.Text
+        End If
+        If ListGameType.SelectedItem = "Capture the Flag" Then
+            srcFFA.Text = srcCTF.Text
+        End If
+        If ListGameType.SelectedItem = "Demolition" Then
+            srcFFA.Text = srcDD.Text
+        End If
+        If ListGameType.SelectedItem = "Kill Confirmed" Then
+            srcFFA.Text = srcCONF.Text
+        End If
+        If ListGameType.SelectedItem = "Team Defender" Then
+            srcFFA.Text = srcTDEF.Text
+        End If
+        If ListGameType.SelectedItem = "Team JuggerNaut" Then
+            srcFFA.Text = srcTJUG.Text
+        End If
+        If ListGameType.SelectedItem = "JuggerNaut" Then
+            srcFFA.Text = srcJUG.Text
+        End If
+        If ListGameType.SelectedItem = "GunGame" Then
+            srcFFA.Text = srcGUN.Text
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Rewrites the time limit in minutes; Unlimeted writes 0.
+    ''' </summary>
+    Private Sub ListTime_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListTime.SelectedIndexChanged
+        If ListTime.SelectedItem = "Unlimeted" Then
+            Dim arrsearchtimeLimit() As String = New String() {"gameOpt commonOption.timeLimit"}
+            For intCounter As Integer = 0 To arrsearchtimeLimit.Length - 1
+                If srcFFA.Find(arrsearchtimeLimit(intCounter), RichTextBoxFinds.MatchCase) <> -1 Then
+                    srcFFA.Select(srcFFA.Find(arrsearchtimeLimit(intCounter)), arrsearchtimeLimit(intCounter).Length)
+                    srcFFA.SelectedText = "gameOpt commonOption.timeLimit 0.0000 // ["
+                End If
+            Next
+        End If
+        If ListTime.SelectedItem = "5 Min." Then
+            Dim arrsearchtimeLimit() As String = New String() {"gameOpt commonOption.timeLimit"}
+            For intCounter As Integer = 0 To arrsearchtimeLimit.Length - 1
+                If srcFFA.Find(arrsearchtimeLimit(intCounter), RichTextBoxFinds.MatchCase) <> -1 Then
+                    srcFFA.Select(srcFFA.Find(arrsearchtimeLimit(intCounter)), arrsearchtimeLimit(intCounter).Length)
+                    srcFFA.SelectedText = "gameOpt commonOption.timeLimit 5.0000 // ["
+                End If
+            Next
+        End If
+        If ListTime.SelectedItem = "10 Min." Then
+            Dim arrsearchtimeLimit() As String = New String() {"gameOpt commonOption.timeLimit"}
+            For intCounter As Integer = 0 To arrsearchtimeLimit.Length - 1
+                If srcFFA.Find(arrsearchtimeLimit(intCounter), RichTextBoxFinds.MatchCase) <> -1 Then
+                    srcFFA.Select(srcFFA.Find(arrsearchtimeLimit(intCounter)), arrsearchtimeLimit(intCounter).Length)
+                    srcFFA.SelectedText = "gameOpt commonOption.timeLimit 10.0000 // ["
+                End If
+            Next
+        End If
+        If ListTime.SelectedItem = "20 Min." Then
+            Dim arrsearchtimeLimit() As String = New String() {"gameOpt commonOption.timeLimit"}
+            For intCounter As Integer = 0 To arrsearchtimeLimit.Length - 1
+                If srcFFA.Find(arrsearchtimeLimit(intCounter), RichTextBoxFinds.MatchCase) <> -1 Then
+                    srcFFA.Select(srcFFA.Find(arrsearchtimeLimit(intCounter)), arrsearchtimeLimit(intCounter).Length)
+                    srcFFA.SelectedText = "gameOpt commonOption.timeLimit 20.0000 // ["
+                End If
+            Next
+        End If
+        If ListTime.SelectedItem = "30 Min." Then
+            Dim arrsearchtimeLimit() As String = New String() {"gameOpt commonOption.timeLimit"}
+            For intCounter As Integer = 0 To arrsearchtimeLimit.Length - 1
+                If srcFFA.Find(arrsearchtimeLimit(intCounter), RichTextBoxFinds.MatchCase) <> -1 Then
+                    srcFFA.Select(srcFFA.Find(arrsearchtimeLimit(intCounter)), arrsearchtimeLimit(intCounter).Length)
+                    srcFFA.SelectedText = "gameOpt commonOption.timeLimit 30.0000 // ["
+                End If
+            Next
+        End If
+    End Sub
+
+    Private Sub ListCustomClass_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListCustomClass.SelectedIndexChanged
+        If ListCustomClass.SelectedItem = "On" Then
+            Dim fndMe As String() = {"gameOpt commonOption.allowCustomClasses"}
+            Dim x As Integer
+            For x = 0 To fndMe.Length - 1
+                If srcFFA.Find(fndMe(x), RichTextBoxFinds.MatchCase) <> -1 Then
+                    srcFFA.Select(srcFFA.Find(fndMe(x)), fndMe(x).Length)
+                    srcFFA.SelectedText = "gameOpt commonOption.allowCustomClasses 1 //["
+                End If
+            Next
+        End If
+        If ListCustomClass.SelectedItem = "Off" Then
+            Dim fndMe As String() = {"gameOpt commonOption.allowCustomClasses"}
+            Dim x As Integer
+            For x = 0 To fndMe.Length - 1
+                If srcFFA.Find(fndMe(x), RichTextBoxFinds.MatchCase) <> -1 Then
+                    srcFFA.Select(srcFFA.Find(fndMe(x)), fndMe(x).Length)
+                    srcFFA.SelectedText = "gameOpt commonOption.allowCustomClasses 0 //["
+                End If
+            Next
+        End If
+    End Sub
+End Class
