@@ -1,0 +1,78 @@
+Public Class RecipeTests
+    <Fact>
+    Public Sub GameTypePickLoadsItsTemplateAndFreeForAllReturns()
+        Dim f As Form1 = Ui.Start()
+        Try
+            Dim ffa As String = f.srcFFA.Text
+            Assert.StartsWith("gametype dm", ffa)
+            f.ListGameType.SelectedItem = "Search and Destroy"
+            Assert.Equal(f.srcSundZ.Text, f.srcFFA.Text)
+            Assert.StartsWith("gametype sd", f.srcFFA.Text)
+            f.ListGameType.SelectedItem = "GunGame"
+            Assert.StartsWith("gametype gun", f.srcFFA.Text)
+            f.ListGameType.SelectedItem = "Free For All"
+            Assert.Equal(ffa, f.srcFFA.Text)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TimeLimitAndCustomClassesRewriteTheirLines()
+        Dim f As Form1 = Ui.Start()
+        Try
+            f.ListTime.SelectedItem = "20 Min."
+            Assert.StartsWith("gameOpt commonOption.timeLimit 20.0000 // [", Ui.Line(f, "gameOpt commonOption.timeLimit"))
+            f.ListTime.SelectedItem = "Unlimeted"
+            Assert.StartsWith("gameOpt commonOption.timeLimit 0.0000 // [", Ui.Line(f, "gameOpt commonOption.timeLimit"))
+            f.ListCustomClass.SelectedItem = "Off"
+            Assert.StartsWith("gameOpt commonOption.allowCustomClasses 0 //[", Ui.Line(f, "gameOpt commonOption.allowCustomClasses"))
+            f.ListCustomClass.SelectedItem = "On"
+            Assert.StartsWith("gameOpt commonOption.allowCustomClasses 1 //[", Ui.Line(f, "gameOpt commonOption.allowCustomClasses"))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub GameOptionPickedTwiceRewritesTheSameLine()
+        Dim f As Form1 = Ui.Start()
+        Try
+            f.ListRespawn.SelectedItem = "10 Sec."
+            Assert.Equal("gameOpt commonOption.respawnDelay 10.0000", Ui.Line(f, "gameOpt commonOption.respawnDelay"))
+            f.ListRespawn.SelectedItem = "5 Sec."
+            Assert.Equal("gameOpt commonOption.respawnDelay 5.0000", Ui.Line(f, "gameOpt commonOption.respawnDelay"))
+            Assert.Single(f.srcFFA.Lines.Where(Function(l) l.StartsWith("gameOpt commonOption.respawnDelay")))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RestrictionCheckBoxWritesOneOrZero()
+        Dim f As Form1 = Ui.Start()
+        Try
+            f.ResM4A1.Checked = True
+            Assert.StartsWith("gameOpt commonOption.weaponRestricted.iw5_m4 1 //[", Ui.Line(f, "gameOpt commonOption.weaponRestricted.iw5_m4"))
+            f.ResM4A1.Checked = False
+            Assert.StartsWith("gameOpt commonOption.weaponRestricted.iw5_m4 0 //[", Ui.Line(f, "gameOpt commonOption.weaponRestricted.iw5_m4"))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ClassEditWritesTheChosenClassOnly()
+        Dim f As Form1 = Ui.Start()
+        Try
+            Ui.Click(f.MButton7)
+            Assert.Equal("CustomClass3", f.lblCCA.Text)
+            f.ListPrim.SelectedItem = "Assault Rifles"
+            f.Assault.SelectedItem = "SCAR-L"
+            Assert.StartsWith("gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].weapon iw5_scar // [", Ui.Line(f, "gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].weapon"))
+            Assert.Equal("gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].weapon iw5_m4", Ui.Line(f, "gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].weapon"))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+End Class
