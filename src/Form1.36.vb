@@ -168,10 +168,10 @@ Partial Public Class Form1
 
     Private Sub btnShowTC1_Click(sender As Object, e As EventArgs) Handles btnShowTC1.Click
 
-        ' The worker gets the value from before the flip below, so the first click passes False.
-        ' RunWorkerAsync throws InvalidOperationException while a previous run is still busy, and
-        ' then neither the flag nor the caption changes.
-        bgw.RunWorkerAsync(ausfahren)
+        ' The worker gets the value that the flip below gives, so the first click passes True and
+        ' widens the side window. RunWorkerAsync throws InvalidOperationException while a previous
+        ' run is still busy, and then neither the flag nor the caption changes.
+        bgw.RunWorkerAsync(Not ausfahren)
         If ausfahren = True Then ausfahren = False Else ausfahren = True
 
         ' The caption toggles on its own text, not on ausfahren. Any caption other than ">>"

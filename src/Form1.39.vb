@@ -2,9 +2,9 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Runs on a change to lightMa2, but the weapon is read from lightMa.SelectedItem and the class
+    ''' Runs on a change to lightMa2; the weapon is read from lightMa2.SelectedItem and the class
     ''' from lblCCA1.Text. The handler first rewrites the weapon line of the class named in lblCCA1,
-    ''' then refreshes the picture and the three choice lists. If lightMa.SelectedItem matches none
+    ''' then refreshes the picture and the three choice lists. If lightMa2.SelectedItem matches none
     ''' of the five names, nothing changes.
     ''' </summary>
     Private Sub lightMa2_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles lightMa2.SelectedIndexChanged
@@ -16,7 +16,7 @@ Partial Public Class Form1
         If lblCCA1.Text = "CustomClass5" Then
             ' Each weapon name writes a fixed id after the key. The five weapon blocks within a
             ' class differ only in that id.
-            If lightMa.SelectedItem = "L86LSW" Then
+            If lightMa2.SelectedItem = "L86LSW" Then
                 ' The list holds a single key, so the loop body runs once. The key string must
                 ' stay identical to the start of the replacement text for the Find in later runs
                 ' to keep matching.
@@ -37,7 +37,7 @@ Partial Public Class Form1
                     End If
                 Next c
             End If
-            If lightMa.SelectedItem = "MG36" Then
+            If lightMa2.SelectedItem = "MG36" Then
                 Dim clist As String() = {"gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].weapon"}
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -46,7 +46,7 @@ Partial Public Class Form1
                     End If
                 Next c
             End If
-            If lightMa.SelectedItem = "PKPPECHNEG" Then
+            If lightMa2.SelectedItem = "PKPPECHNEG" Then
                 Dim clist As String() = {"gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].weapon"}
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -55,7 +55,7 @@ Partial Public Class Form1
                     End If
                 Next c
             End If
-            If lightMa.SelectedItem = "MK46" Then
+            If lightMa2.SelectedItem = "MK46" Then
                 Dim clist As String() = {"gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].weapon"}
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -64,7 +64,7 @@ Partial Public Class Form1
                     End If
                 Next c
             End If
-            If lightMa.SelectedItem = "M60E4" Then
+            If lightMa2.SelectedItem = "M60E4" Then
                 Dim clist As String() = {"gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].weapon"}
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -76,7 +76,7 @@ Partial Public Class Form1
         End If
         ' Same edit as the CustomClass5 block, aimed at allies.[3].
         If lblCCA1.Text = "CustomClass4" Then
-            If lightMa.SelectedItem = "L86LSW" Then
+            If lightMa2.SelectedItem = "L86LSW" Then
                 Dim clist As String() = {"gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].weapon"}
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -85,7 +85,7 @@ Partial Public Class Form1
                     End If
                 Next c
             End If
-            If lightMa.SelectedItem = "MG36" Then
+            If lightMa2.SelectedItem = "MG36" Then
                 Dim clist As String() = {"gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].weapon"}
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -94,7 +94,7 @@ Partial Public Class Form1
                     End If
                 Next c
             End If
-            If lightMa.SelectedItem = "PKPPECHNEG" Then
+            If lightMa2.SelectedItem = "PKPPECHNEG" Then
                 Dim clist As String() = {"gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].weapon"}
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -103,7 +103,7 @@ Partial Public Class Form1
                     End If
                 Next c
             End If
-            If lightMa.SelectedItem = "MK46" Then
+            If lightMa2.SelectedItem = "MK46" Then
                 Dim clist As String() = {"gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].weapon"}
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -112,7 +112,7 @@ Partial Public Class Form1
                     End If
                 Next c
             End If
-            If lightMa.SelectedItem = "M60E4" Then
+            If lightMa2.SelectedItem = "M60E4" Then
                 Dim clist As String() = {"gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].weapon"}
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -124,7 +124,7 @@ Partial Public Class Form1
         End If
         ' Same edit as the CustomClass5 block, aimed at allies.[2].
         If lblCCA1.Text = "CustomClass3" Then
-            If lightMa.SelectedItem = "L86LSW" Then
+            If lightMa2.SelectedItem = "L86LSW" Then
                 Dim clist As String() = {"gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].weapon"}
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -133,7 +133,7 @@ Partial Public Class Form1
                     End If
                 Next c
             End If
-            If lightMa.SelectedItem = "MG36" Then
+            If lightMa2.SelectedItem = "MG36" Then
                 Dim clist As String() = {"gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].weapon"}
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -142,7 +142,7 @@ Partial Public Class Form1
                     End If
                 Next c
             End If
-            If lightMa.SelectedItem = "PKPPECHNEG" Then
+            If lightMa2.SelectedItem = "PKPPECHNEG" Then
                 Dim clist As String() = {"gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].weapon"}
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -151,7 +151,7 @@ Partial Public Class Form1
                     End If
                 Next c
             End If
-            If lightMa.SelectedItem = "MK46" Then
+            If lightMa2.SelectedItem = "MK46" Then
                 Dim clist As String() = {"gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].weapon"}
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -160,7 +160,7 @@ Partial Public Class Form1
                     End If
                 Next c
             End If
-            If lightMa.SelectedItem = "M60E4" Then
+            If lightMa2.SelectedItem = "M60E4" Then
                 Dim clist As String() = {"gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].weapon"}
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -172,7 +172,7 @@ Partial Public Class Form1
         End If
         ' Same edit as the CustomClass5 block, aimed at allies.[1].
         If lblCCA1.Text = "CustomClass2" Then
-            If lightMa.SelectedItem = "L86LSW" Then
+            If lightMa2.SelectedItem = "L86LSW" Then
                 Dim clist As String() = {"gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].weapon"}
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -181,7 +181,7 @@ Partial Public Class Form1
                     End If
                 Next c
             End If
-            If lightMa.SelectedItem = "MG36" Then
+            If lightMa2.SelectedItem = "MG36" Then
                 Dim clist As String() = {"gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].weapon"}
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -190,7 +190,7 @@ Partial Public Class Form1
                     End If
                 Next c
             End If
-            If lightMa.SelectedItem = "PKPPECHNEG" Then
+            If lightMa2.SelectedItem = "PKPPECHNEG" Then
                 Dim clist As String() = {"gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].weapon"}
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -199,7 +199,7 @@ Partial Public Class Form1
                     End If
                 Next c
             End If
-            If lightMa.SelectedItem = "MK46" Then
+            If lightMa2.SelectedItem = "MK46" Then
                 Dim clist As String() = {"gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].weapon"}
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -208,7 +208,7 @@ Partial Public Class Form1
                     End If
                 Next c
             End If
-            If lightMa.SelectedItem = "M60E4" Then
+            If lightMa2.SelectedItem = "M60E4" Then
                 Dim clist As String() = {"gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].weapon"}
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -220,7 +220,7 @@ Partial Public Class Form1
         End If
         ' Same edit as the CustomClass5 block, aimed at allies.[0].
         If lblCCA1.Text = "CustomClass1" Then
-            If lightMa.SelectedItem = "L86LSW" Then
+            If lightMa2.SelectedItem = "L86LSW" Then
                 Dim clist As String() = {"gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].weapon"}
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -229,7 +229,7 @@ Partial Public Class Form1
                     End If
                 Next c
             End If
-            If lightMa.SelectedItem = "MG36" Then
+            If lightMa2.SelectedItem = "MG36" Then
                 Dim clist As String() = {"gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].weapon"}
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -238,7 +238,7 @@ Partial Public Class Form1
                     End If
                 Next c
             End If
-            If lightMa.SelectedItem = "PKPPECHNEG" Then
+            If lightMa2.SelectedItem = "PKPPECHNEG" Then
                 Dim clist As String() = {"gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].weapon"}
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -247,7 +247,7 @@ Partial Public Class Form1
                     End If
                 Next c
             End If
-            If lightMa.SelectedItem = "MK46" Then
+            If lightMa2.SelectedItem = "MK46" Then
                 Dim clist As String() = {"gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].weapon"}
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -256,7 +256,7 @@ Partial Public Class Form1
                     End If
                 Next c
             End If
-            If lightMa.SelectedItem = "M60E4" Then
+            If lightMa2.SelectedItem = "M60E4" Then
                 Dim clist As String() = {"gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].weapon"}
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -269,7 +269,7 @@ Partial Public Class Form1
 
         ' This half runs whatever lblCCA1 shows, and it always updates the controls of Team1Class1
         ' and the PriFertig1, PriPerk11 and PriPerk21 lists.
-        If lightMa.SelectedItem = "L86LSW" Then
+        If lightMa2.SelectedItem = "L86LSW" Then
             Team1Class1.ImgPri.Image = My.Resources.lg6lsw
 
             ' Clearing Items also drops the current selection, so any proficiency picked for the
@@ -316,7 +316,7 @@ Partial Public Class Form1
         End If
 
         ' Same three lists as the L86LSW block; only the picture resource differs.
-        If lightMa.SelectedItem = "MG36" Then
+        If lightMa2.SelectedItem = "MG36" Then
             Team1Class1.ImgPri.Image = My.Resources.mg36
 
             PriFertig1.Items.Clear()
@@ -357,7 +357,7 @@ Partial Public Class Form1
             PriPerk21.Items.Add("Thermal")
         End If
         ' Same three lists as the L86LSW block; only the picture resource differs.
-        If lightMa.SelectedItem = "PKPPECHNEG" Then
+        If lightMa2.SelectedItem = "PKPPECHNEG" Then
             Team1Class1.ImgPri.Image = My.Resources.pkp
 
             PriFertig1.Items.Clear()
@@ -398,7 +398,7 @@ Partial Public Class Form1
             PriPerk21.Items.Add("Thermal")
         End If
         ' Same three lists as the L86LSW block; only the picture resource differs.
-        If lightMa.SelectedItem = "MK46" Then
+        If lightMa2.SelectedItem = "MK46" Then
             Team1Class1.ImgPri.Image = My.Resources.mk46
 
             PriFertig1.Items.Clear()
@@ -439,7 +439,7 @@ Partial Public Class Form1
             PriPerk21.Items.Add("Thermal")
         End If
         ' Same three lists as the L86LSW block; only the picture resource differs.
-        If lightMa.SelectedItem = "M60E4" Then
+        If lightMa2.SelectedItem = "M60E4" Then
             Team1Class1.ImgPri.Image = My.Resources.m60
 
             PriFertig1.Items.Clear()

@@ -39,7 +39,7 @@ Partial Public Class Form1
         '
         Me.Shoutgun2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Shoutgun2.FormattingEnabled = True
-        Me.Shoutgun2.Items.AddRange(New Object() {"L86LSW", "MG36", "PKPPECHNEG", "MK46", "M60E4"})
+        Me.Shoutgun2.Items.AddRange(New Object() {"USAS12", "KSG12", "SPAS-12", "AA-12", "STRIKER", "MODELL1887"})
         Me.Shoutgun2.Location = New System.Drawing.Point(138, 84)
         Me.Shoutgun2.Name = "Shoutgun2"
         Me.Shoutgun2.Size = New System.Drawing.Size(104, 21)

@@ -34,7 +34,7 @@ Partial Public Class Form1
                         ' full string. Example: a key found at index 200 fills 200 to 270. The
                         ' added " reflex // [" is 12 characters longer, so all text after it moves
                         ' 12 places further on.
-                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].attachment.[0] reflex // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].attachment.[1] reflex // ["
                     End If
                 Next
             End If
@@ -92,7 +92,7 @@ Partial Public Class Form1
 
             End If
             If PriPerk21.SelectedItem = "Shoutgun2" Then
-                Dim sSearchStrings() = {"gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].attachment.[0]"}
+                Dim sSearchStrings() = {"gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].attachment.[1]"}
                 For Each sString As String In sSearchStrings
                     If (srcFFA.Find(sString, RichTextBoxFinds.MatchCase) <> -1) Then
                         srcFFA.Select(srcFFA.Find(sString), sString.Length)
@@ -147,7 +147,7 @@ Partial Public Class Form1
                 For Each sString As String In sSearchStrings
                     If (srcFFA.Find(sString, RichTextBoxFinds.MatchCase) <> -1) Then
                         srcFFA.Select(srcFFA.Find(sString), sString.Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].attachment.[0] reflex // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].attachment.[1] reflex // ["
                     End If
                 Next
             End If
@@ -198,7 +198,7 @@ Partial Public Class Form1
 
             End If
             If PriPerk21.SelectedItem = "Shoutgun2" Then
-                Dim sSearchStrings() = {"gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].attachment.[0]"}
+                Dim sSearchStrings() = {"gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].attachment.[1]"}
                 For Each sString As String In sSearchStrings
                     If (srcFFA.Find(sString, RichTextBoxFinds.MatchCase) <> -1) Then
                         srcFFA.Select(srcFFA.Find(sString), sString.Length)
@@ -251,7 +251,7 @@ Partial Public Class Form1
                 For Each sString As String In sSearchStrings
                     If (srcFFA.Find(sString, RichTextBoxFinds.MatchCase) <> -1) Then
                         srcFFA.Select(srcFFA.Find(sString), sString.Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].attachment.[0] reflex // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].attachment.[1] reflex // ["
                     End If
                 Next
 
@@ -307,7 +307,7 @@ Partial Public Class Form1
 
             End If
             If PriPerk21.SelectedItem = "Shoutgun2" Then
-                Dim sSearchStrings() = {"gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].attachment.[0]"}
+                Dim sSearchStrings() = {"gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].attachment.[1]"}
                 For Each sString As String In sSearchStrings
                     If (srcFFA.Find(sString, RichTextBoxFinds.MatchCase) <> -1) Then
                         srcFFA.Select(srcFFA.Find(sString), sString.Length)
@@ -360,7 +360,7 @@ Partial Public Class Form1
                 For Each sString As String In sSearchStrings
                     If (srcFFA.Find(sString, RichTextBoxFinds.MatchCase) <> -1) Then
                         srcFFA.Select(srcFFA.Find(sString), sString.Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].attachment.[0] reflex // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].attachment.[1] reflex // ["
                     End If
                 Next
 
@@ -416,7 +416,7 @@ Partial Public Class Form1
 
             End If
             If PriPerk21.SelectedItem = "Shoutgun2" Then
-                Dim sSearchStrings() = {"gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].attachment.[0]"}
+                Dim sSearchStrings() = {"gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].attachment.[1]"}
                 For Each sString As String In sSearchStrings
                     If (srcFFA.Find(sString, RichTextBoxFinds.MatchCase) <> -1) Then
                         srcFFA.Select(srcFFA.Find(sString), sString.Length)
@@ -472,7 +472,7 @@ Partial Public Class Form1
                 For Each sString As String In sSearchStrings
                     If (srcFFA.Find(sString, RichTextBoxFinds.MatchCase) <> -1) Then
                         srcFFA.Select(srcFFA.Find(sString), sString.Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].attachment.[0] reflex // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].attachment.[1] reflex // ["
                     End If
                 Next
             End If
@@ -526,7 +526,7 @@ Partial Public Class Form1
 
             End If
             If PriPerk21.SelectedItem = "Shoutgun2" Then
-                Dim sSearchStrings() = {"gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].attachment.[0]"}
+                Dim sSearchStrings() = {"gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].attachment.[1]"}
                 For Each sString As String In sSearchStrings
                     If (srcFFA.Find(sString, RichTextBoxFinds.MatchCase) <> -1) Then
                         srcFFA.Select(srcFFA.Find(sString), sString.Length)

@@ -5,7 +5,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Rewrites the perk slot [1] line for the class named in lblCCA1, then shows the matching icon
-    ''' on the class preview. The perk is read from ListPerk1.SelectedItem and compared by exact
+    ''' on the class preview. The perk is read from ListPerk11.SelectedItem and compared by exact
     ''' text, so the list items must be spelled exactly as in these branches, including "Slight of
     ''' Hand". An item that matches none of the five names leaves both the editor text and the icon
     ''' unchanged.
@@ -20,7 +20,7 @@ Partial Public Class Form1
             ' specialty_blindeye, Extreme Conditioning to specialty_longersprint, and Scavenger to
             ' specialty_scavenger. A new perk needs a branch in all five class blocks and in the
             ' icon section at the end.
-            If ListPerk1.SelectedItem = "Recon" Then
+            If ListPerk11.SelectedItem = "Recon" Then
                 Dim i As Integer
                 ' The array holds one key, so the loop body runs once. The key must appear in the
                 ' editor exactly as written here.
@@ -42,7 +42,7 @@ Partial Public Class Form1
                 Next
 
             End If
-            If ListPerk1.SelectedItem = "Slight of Hand" Then
+            If ListPerk11.SelectedItem = "Slight of Hand" Then
                 Dim i As Integer
                 Dim sOpt() As String = {"gameOpt defaultClasses.allies.[4].class.perks.[1]"}
                 For i = 0 To sOpt.Length - 1
@@ -53,7 +53,7 @@ Partial Public Class Form1
                 Next
 
             End If
-            If ListPerk1.SelectedItem = "Blind Eye" Then
+            If ListPerk11.SelectedItem = "Blind Eye" Then
                 Dim i As Integer
                 Dim sOpt() As String = {"gameOpt defaultClasses.allies.[4].class.perks.[1]"}
                 For i = 0 To sOpt.Length - 1
@@ -65,7 +65,7 @@ Partial Public Class Form1
 
             End If
 
-            If ListPerk1.SelectedItem = "Extreme Conditioning" Then
+            If ListPerk11.SelectedItem = "Extreme Conditioning" Then
                 Dim i As Integer
                 Dim sOpt() As String = {"gameOpt defaultClasses.allies.[4].class.perks.[1]"}
                 For i = 0 To sOpt.Length - 1
@@ -75,7 +75,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk1.SelectedItem = "Scavenger" Then
+            If ListPerk11.SelectedItem = "Scavenger" Then
                 Dim i As Integer
                 Dim sOpt() As String = {"gameOpt defaultClasses.allies.[4].class.perks.[1]"}
                 For i = 0 To sOpt.Length - 1
@@ -88,7 +88,7 @@ Partial Public Class Form1
         End If
         ' Same steps as the CustomClass5 block, with index [3].
         If lblCCA1.Text = "CustomClass4" Then
-            If ListPerk1.SelectedItem = "Recon" Then
+            If ListPerk11.SelectedItem = "Recon" Then
                 Dim i As Integer
                 Dim sOpt() As String = {"gameOpt defaultClasses.allies.[3].class.perks.[1]"}
                 For i = 0 To sOpt.Length - 1
@@ -98,7 +98,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk1.SelectedItem = "Slight of Hand" Then
+            If ListPerk11.SelectedItem = "Slight of Hand" Then
                 Dim i As Integer
                 Dim sOpt() As String = {"gameOpt defaultClasses.allies.[3].class.perks.[1]"}
                 For i = 0 To sOpt.Length - 1
@@ -108,7 +108,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk1.SelectedItem = "Blind Eye" Then
+            If ListPerk11.SelectedItem = "Blind Eye" Then
                 Dim i As Integer
                 Dim sOpt() As String = {"gameOpt defaultClasses.allies.[3].class.perks.[1]"}
                 For i = 0 To sOpt.Length - 1
@@ -118,7 +118,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk1.SelectedItem = "Extreme Conditioning" Then
+            If ListPerk11.SelectedItem = "Extreme Conditioning" Then
                 Dim i As Integer
                 Dim sOpt() As String = {"gameOpt defaultClasses.allies.[3].class.perks.[1]"}
                 For i = 0 To sOpt.Length - 1
@@ -128,7 +128,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk1.SelectedItem = "Scavenger" Then
+            If ListPerk11.SelectedItem = "Scavenger" Then
                 Dim i As Integer
                 Dim sOpt() As String = {"gameOpt defaultClasses.allies.[3].class.perks.[1]"}
                 For i = 0 To sOpt.Length - 1
@@ -142,7 +142,7 @@ Partial Public Class Form1
         End If
         ' Same steps with index [2].
         If lblCCA1.Text = "CustomClass3" Then
-            If ListPerk1.SelectedItem = "Recon" Then
+            If ListPerk11.SelectedItem = "Recon" Then
                 Dim i As Integer
                 Dim sOpt() As String = {"gameOpt defaultClasses.allies.[2].class.perks.[1]"}
                 For i = 0 To sOpt.Length - 1
@@ -152,7 +152,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk1.SelectedItem = "Slight of Hand" Then
+            If ListPerk11.SelectedItem = "Slight of Hand" Then
                 Dim i As Integer
                 Dim sOpt() As String = {"gameOpt defaultClasses.allies.[2].class.perks.[1]"}
                 For i = 0 To sOpt.Length - 1
@@ -162,7 +162,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk1.SelectedItem = "Blind Eye" Then
+            If ListPerk11.SelectedItem = "Blind Eye" Then
                 Dim i As Integer
                 Dim sOpt() As String = {"gameOpt defaultClasses.allies.[2].class.perks.[1]"}
                 For i = 0 To sOpt.Length - 1
@@ -172,7 +172,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk1.SelectedItem = "Extreme Conditioning" Then
+            If ListPerk11.SelectedItem = "Extreme Conditioning" Then
                 Dim i As Integer
                 Dim sOpt() As String = {"gameOpt defaultClasses.allies.[2].class.perks.[1]"}
                 For i = 0 To sOpt.Length - 1
@@ -182,7 +182,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk1.SelectedItem = "Scavenger" Then
+            If ListPerk11.SelectedItem = "Scavenger" Then
                 Dim i As Integer
                 Dim sOpt() As String = {"gameOpt defaultClasses.allies.[2].class.perks.[1]"}
                 For i = 0 To sOpt.Length - 1
@@ -195,7 +195,7 @@ Partial Public Class Form1
         End If
         ' Same steps with index [1].
         If lblCCA1.Text = "CustomClass2" Then
-            If ListPerk1.SelectedItem = "Recon" Then
+            If ListPerk11.SelectedItem = "Recon" Then
                 Dim i As Integer
                 Dim sOpt() As String = {"gameOpt defaultClasses.allies.[1].class.perks.[1]"}
                 For i = 0 To sOpt.Length - 1
@@ -205,7 +205,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk1.SelectedItem = "Slight of Hand" Then
+            If ListPerk11.SelectedItem = "Slight of Hand" Then
                 Dim i As Integer
                 Dim sOpt() As String = {"gameOpt defaultClasses.allies.[1].class.perks.[1]"}
                 For i = 0 To sOpt.Length - 1
@@ -215,7 +215,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk1.SelectedItem = "Blind Eye" Then
+            If ListPerk11.SelectedItem = "Blind Eye" Then
                 Dim i As Integer
                 Dim sOpt() As String = {"gameOpt defaultClasses.allies.[1].class.perks.[1]"}
                 For i = 0 To sOpt.Length - 1
@@ -225,7 +225,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk1.SelectedItem = "Extreme Conditioning" Then
+            If ListPerk11.SelectedItem = "Extreme Conditioning" Then
                 Dim i As Integer
                 Dim sOpt() As String = {"gameOpt defaultClasses.allies.[1].class.perks.[1]"}
                 For i = 0 To sOpt.Length - 1
@@ -235,7 +235,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk1.SelectedItem = "Scavenger" Then
+            If ListPerk11.SelectedItem = "Scavenger" Then
                 Dim i As Integer
                 Dim sOpt() As String = {"gameOpt defaultClasses.allies.[1].class.perks.[1]"}
                 For i = 0 To sOpt.Length - 1
@@ -248,7 +248,7 @@ Partial Public Class Form1
         End If
         ' Same steps with index [0].
         If lblCCA1.Text = "CustomClass1" Then
-            If ListPerk1.SelectedItem = "Recon" Then
+            If ListPerk11.SelectedItem = "Recon" Then
                 Dim i As Integer
                 Dim sOpt() As String = {"gameOpt defaultClasses.allies.[0].class.perks.[1]"}
                 For i = 0 To sOpt.Length - 1
@@ -258,7 +258,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk1.SelectedItem = "Slight of Hand" Then
+            If ListPerk11.SelectedItem = "Slight of Hand" Then
                 Dim i As Integer
                 Dim sOpt() As String = {"gameOpt defaultClasses.allies.[0].class.perks.[1]"}
                 For i = 0 To sOpt.Length - 1
@@ -268,7 +268,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk1.SelectedItem = "Blind Eye" Then
+            If ListPerk11.SelectedItem = "Blind Eye" Then
                 Dim i As Integer
                 Dim sOpt() As String = {"gameOpt defaultClasses.allies.[0].class.perks.[1]"}
                 For i = 0 To sOpt.Length - 1
@@ -278,7 +278,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk1.SelectedItem = "Extreme Conditioning" Then
+            If ListPerk11.SelectedItem = "Extreme Conditioning" Then
                 Dim i As Integer
                 Dim sOpt() As String = {"gameOpt defaultClasses.allies.[0].class.perks.[1]"}
                 For i = 0 To sOpt.Length - 1
@@ -288,7 +288,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk1.SelectedItem = "Scavenger" Then
+            If ListPerk11.SelectedItem = "Scavenger" Then
                 Dim i As Integer
                 Dim sOpt() As String = {"gameOpt defaultClasses.allies.[0].class.perks.[1]"}
                 For i = 0 To sOpt.Length - 1
@@ -302,19 +302,19 @@ Partial Public Class Form1
         ' The icon is set after the text rewrite, whatever lblCCA1 says and whether or not the key
         ' was found. The preview image always goes to Team1Class1.ImgPerk1. Resource names must
         ' match the project's resources as spelled, such as "scavanger" and "extrem".
-        If ListPerk1.SelectedItem = "Recon" Then
+        If ListPerk11.SelectedItem = "Recon" Then
             Team1Class1.ImgPerk1.Image = My.Resources.recon
         End If
-        If ListPerk1.SelectedItem = "Slight of Hand" Then
+        If ListPerk11.SelectedItem = "Slight of Hand" Then
             Team1Class1.ImgPerk1.Image = My.Resources.finger
         End If
-        If ListPerk1.SelectedItem = "Blind Eye" Then
+        If ListPerk11.SelectedItem = "Blind Eye" Then
             Team1Class1.ImgPerk1.Image = My.Resources.blind
         End If
-        If ListPerk1.SelectedItem = "Extreme Conditioning" Then
+        If ListPerk11.SelectedItem = "Extreme Conditioning" Then
             Team1Class1.ImgPerk1.Image = My.Resources.extrem
         End If
-        If ListPerk1.SelectedItem = "Scavenger" Then
+        If ListPerk11.SelectedItem = "Scavenger" Then
             Team1Class1.ImgPerk1.Image = My.Resources.scavanger
         End If
     End Sub

@@ -12,7 +12,7 @@ Partial Public Class Form1
             ' SelectedItem is an Object, so this is a late-bound string comparison. With nothing
             ' selected it is Nothing, which VB compares as an empty string, so no branch matches.
             ' The perk checks are separate Ifs, but the names are distinct, so at most one runs.
-            If ListPerk2.SelectedItem = "Quickdraw" Then
+            If ListPerk21.SelectedItem = "Quickdraw" Then
                 ' The search key is the setting name alone, without its value, so it matches
                 ' whatever perk is currently stored. The array holds one key, so the loop below
                 ' runs once.
@@ -34,7 +34,7 @@ Partial Public Class Form1
                 Next
             End If
 
-            If ListPerk2.SelectedItem = "Hardline" Then
+            If ListPerk21.SelectedItem = "Hardline" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[4].class.perks.[2]"}
 
                 For perkOBSAFEN = 0 To oldnewperk.Length - 1
@@ -47,7 +47,7 @@ Partial Public Class Form1
 
             ' The token written for this perk begins with an underscore, unlike the others. It is
             ' kept exactly as written in every class block.
-            If ListPerk2.SelectedItem = "Blast Shield" Then
+            If ListPerk21.SelectedItem = "Blast Shield" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[4].class.perks.[2]"}
                 For perkOBSAFEN = 0 To oldnewperk.Length - 1
                     If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -58,7 +58,7 @@ Partial Public Class Form1
             End If
 
             ' The display name "Assassin" is written as the token specialty_coldblooded.
-            If ListPerk2.SelectedItem = "Assassin" Then
+            If ListPerk21.SelectedItem = "Assassin" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[4].class.perks.[2]"}
                 For perkOBSAFEN = 0 To oldnewperk.Length - 1
                     If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -69,7 +69,7 @@ Partial Public Class Form1
             End If
 
             ' The display name "Overkill" is written as the token specialty_twoprimaries.
-            If ListPerk2.SelectedItem = "Overkill" Then
+            If ListPerk21.SelectedItem = "Overkill" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[4].class.perks.[2]"}
 
                 For perkOBSAFEN = 0 To oldnewperk.Length - 1
@@ -85,7 +85,7 @@ Partial Public Class Form1
         ' allies.[3]. When a perk is added or a token is renamed, all five class blocks must be
         ' changed together.
         If lblCCA1.Text = "CustomClass4" Then
-            If ListPerk2.SelectedItem = "Quickdraw" Then
+            If ListPerk21.SelectedItem = "Quickdraw" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[3].class.perks.[2]"}
                 For perkOBSAFEN = 0 To oldnewperk.Length - 1
                     If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -95,7 +95,7 @@ Partial Public Class Form1
                 Next
             End If
 
-            If ListPerk2.SelectedItem = "Hardline" Then
+            If ListPerk21.SelectedItem = "Hardline" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[3].class.perks.[2]"}
 
                 For perkOBSAFEN = 0 To oldnewperk.Length - 1
@@ -106,7 +106,7 @@ Partial Public Class Form1
                 Next
             End If
 
-            If ListPerk2.SelectedItem = "Blast Shield" Then
+            If ListPerk21.SelectedItem = "Blast Shield" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[3].class.perks.[2]"}
                 For perkOBSAFEN = 0 To oldnewperk.Length - 1
                     If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -116,7 +116,7 @@ Partial Public Class Form1
                 Next
             End If
 
-            If ListPerk2.SelectedItem = "Assassin" Then
+            If ListPerk21.SelectedItem = "Assassin" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[3].class.perks.[2]"}
                 For perkOBSAFEN = 0 To oldnewperk.Length - 1
                     If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -126,7 +126,7 @@ Partial Public Class Form1
                 Next
             End If
 
-            If ListPerk2.SelectedItem = "Overkill" Then
+            If ListPerk21.SelectedItem = "Overkill" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[3].class.perks.[2]"}
 
                 For perkOBSAFEN = 0 To oldnewperk.Length - 1
@@ -140,7 +140,7 @@ Partial Public Class Form1
 
         ' Same table with allies.[2].
         If lblCCA1.Text = "CustomClass3" Then
-            If ListPerk2.SelectedItem = "Quickdraw" Then
+            If ListPerk21.SelectedItem = "Quickdraw" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[2].class.perks.[2]"}
                 For perkOBSAFEN = 0 To oldnewperk.Length - 1
                     If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -150,7 +150,7 @@ Partial Public Class Form1
                 Next
             End If
 
-            If ListPerk2.SelectedItem = "Hardline" Then
+            If ListPerk21.SelectedItem = "Hardline" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[2].class.perks.[2]"}
 
                 For perkOBSAFEN = 0 To oldnewperk.Length - 1
@@ -161,7 +161,7 @@ Partial Public Class Form1
                 Next
             End If
 
-            If ListPerk2.SelectedItem = "Blast Shield" Then
+            If ListPerk21.SelectedItem = "Blast Shield" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[2].class.perks.[2]"}
                 For perkOBSAFEN = 0 To oldnewperk.Length - 1
                     If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -171,7 +171,7 @@ Partial Public Class Form1
                 Next
             End If
 
-            If ListPerk2.SelectedItem = "Assassin" Then
+            If ListPerk21.SelectedItem = "Assassin" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[2].class.perks.[2]"}
                 For perkOBSAFEN = 0 To oldnewperk.Length - 1
                     If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -181,7 +181,7 @@ Partial Public Class Form1
                 Next
             End If
 
-            If ListPerk2.SelectedItem = "Overkill" Then
+            If ListPerk21.SelectedItem = "Overkill" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[2].class.perks.[2]"}
 
                 For perkOBSAFEN = 0 To oldnewperk.Length - 1
@@ -195,7 +195,7 @@ Partial Public Class Form1
 
         ' Same table with allies.[1].
         If lblCCA1.Text = "CustomClass2" Then
-            If ListPerk2.SelectedItem = "Quickdraw" Then
+            If ListPerk21.SelectedItem = "Quickdraw" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[1].class.perks.[2]"}
                 For perkOBSAFEN = 0 To oldnewperk.Length - 1
                     If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -205,7 +205,7 @@ Partial Public Class Form1
                 Next
             End If
 
-            If ListPerk2.SelectedItem = "Hardline" Then
+            If ListPerk21.SelectedItem = "Hardline" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[1].class.perks.[2]"}
 
                 For perkOBSAFEN = 0 To oldnewperk.Length - 1
@@ -216,7 +216,7 @@ Partial Public Class Form1
                 Next
             End If
 
-            If ListPerk2.SelectedItem = "Blast Shield" Then
+            If ListPerk21.SelectedItem = "Blast Shield" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[1].class.perks.[2]"}
                 For perkOBSAFEN = 0 To oldnewperk.Length - 1
                     If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -226,7 +226,7 @@ Partial Public Class Form1
                 Next
             End If
 
-            If ListPerk2.SelectedItem = "Assassin" Then
+            If ListPerk21.SelectedItem = "Assassin" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[1].class.perks.[2]"}
                 For perkOBSAFEN = 0 To oldnewperk.Length - 1
                     If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -236,7 +236,7 @@ Partial Public Class Form1
                 Next
             End If
 
-            If ListPerk2.SelectedItem = "Overkill" Then
+            If ListPerk21.SelectedItem = "Overkill" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[1].class.perks.[2]"}
 
                 For perkOBSAFEN = 0 To oldnewperk.Length - 1
@@ -250,7 +250,7 @@ Partial Public Class Form1
 
         ' Same table with allies.[0], the lowest class index written.
         If lblCCA1.Text = "CustomClass1" Then
-            If ListPerk2.SelectedItem = "Quickdraw" Then
+            If ListPerk21.SelectedItem = "Quickdraw" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[0].class.perks.[2]"}
                 For perkOBSAFEN = 0 To oldnewperk.Length - 1
                     If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -260,7 +260,7 @@ Partial Public Class Form1
                 Next
             End If
 
-            If ListPerk2.SelectedItem = "Hardline" Then
+            If ListPerk21.SelectedItem = "Hardline" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[0].class.perks.[2]"}
 
                 For perkOBSAFEN = 0 To oldnewperk.Length - 1
@@ -271,7 +271,7 @@ Partial Public Class Form1
                 Next
             End If
 
-            If ListPerk2.SelectedItem = "Blast Shield" Then
+            If ListPerk21.SelectedItem = "Blast Shield" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[0].class.perks.[2]"}
                 For perkOBSAFEN = 0 To oldnewperk.Length - 1
                     If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -281,7 +281,7 @@ Partial Public Class Form1
                 Next
             End If
 
-            If ListPerk2.SelectedItem = "Assassin" Then
+            If ListPerk21.SelectedItem = "Assassin" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[0].class.perks.[2]"}
                 For perkOBSAFEN = 0 To oldnewperk.Length - 1
                     If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -291,7 +291,7 @@ Partial Public Class Form1
                 Next
             End If
 
-            If ListPerk2.SelectedItem = "Overkill" Then
+            If ListPerk21.SelectedItem = "Overkill" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[0].class.perks.[2]"}
 
                 For perkOBSAFEN = 0 To oldnewperk.Length - 1
@@ -306,21 +306,21 @@ Partial Public Class Form1
         ' The icon update runs after the text rewrite and does not depend on it. It runs even when
         ' the key was not found or the label matched no class, and it always sets the preview on
         ' Team1Class1.
-        If ListPerk2.SelectedItem = "Quickdraw" Then
+        If ListPerk21.SelectedItem = "Quickdraw" Then
             Team1Class1.ImgPerk2.Image = My.Resources.Resources.quickdra
         End If
         ' Each perk shown in the list needs a matching resource here. A perk without one leaves
         ' the previous icon in place.
-        If ListPerk2.SelectedItem = "Blast Shield" Then
+        If ListPerk21.SelectedItem = "Blast Shield" Then
             Team1Class1.ImgPerk2.Image = My.Resources.Resources.blastsh
         End If
-        If ListPerk2.SelectedItem = "Hardline" Then
+        If ListPerk21.SelectedItem = "Hardline" Then
             Team1Class1.ImgPerk2.Image = My.Resources.Resources.hardliner
         End If
-        If ListPerk2.SelectedItem = "Assassin" Then
+        If ListPerk21.SelectedItem = "Assassin" Then
             Team1Class1.ImgPerk2.Image = My.Resources.Resources.assassin
         End If
-        If ListPerk2.SelectedItem = "Overkill" Then
+        If ListPerk21.SelectedItem = "Overkill" Then
             Team1Class1.ImgPerk2.Image = My.Resources.Resources.overkill
         End If
     End Sub

@@ -3,7 +3,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Rewrites perk slot 3 of one custom class in srcFFA, then shows the matching picture on
-    ''' Team1Class1. The class comes from lblCCA1.Text and the perk from ListPerk3.SelectedItem. If
+    ''' Team1Class1. The class comes from lblCCA1.Text and the perk from ListPerk31.SelectedItem. If
     ''' the label holds none of the five class names, only the picture changes. If no item is
     ''' selected, nothing changes at all, because none of the perk names match.
     ''' </summary>
@@ -15,7 +15,7 @@ Partial Public Class Form1
             ' to specialty_stalker, Sitrep to specialty_detectexplosive, Steady Aim to
             ' specialty_bulletaccuracy, Dead Silence to specialty_quieter. These names must match
             ' the ComboBox items exactly, since the comparison is a plain string equality.
-            If ListPerk3.SelectedItem = "Marksman" Then
+            If ListPerk31.SelectedItem = "Marksman" Then
                 ' The array holds a single key, so the loop below runs once. Extra keys added here
                 ' would each get the same replacement text.
                 Dim keys0 As String() = {"gameOpt defaultClasses.allies.[4].class.perks.[3]"}
@@ -36,7 +36,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk3.SelectedItem = "Stalker" Then
+            If ListPerk31.SelectedItem = "Stalker" Then
                 Dim keys1 As String() = {"gameOpt defaultClasses.allies.[4].class.perks.[3]"}
                 Dim i1 As Integer
                 For i1 = 0 To keys1.Length - 1
@@ -46,7 +46,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk3.SelectedItem = "Sitrep" Then
+            If ListPerk31.SelectedItem = "Sitrep" Then
                 Dim keys2 As String() = {"gameOpt defaultClasses.allies.[4].class.perks.[3]"}
                 Dim i2 As Integer
                 For i2 = 0 To keys2.Length - 1
@@ -56,7 +56,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk3.SelectedItem = "Steady Aim" Then
+            If ListPerk31.SelectedItem = "Steady Aim" Then
                 Dim keys3 As String() = {"gameOpt defaultClasses.allies.[4].class.perks.[3]"}
                 Dim i3 As Integer
                 For i3 = 0 To keys3.Length - 1
@@ -66,7 +66,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk3.SelectedItem = "Dead Silence" Then
+            If ListPerk31.SelectedItem = "Dead Silence" Then
                 Dim keys4 As String() = {"gameOpt defaultClasses.allies.[4].class.perks.[3]"}
                 Dim i4 As Integer
                 For i4 = 0 To keys4.Length - 1
@@ -82,7 +82,7 @@ Partial Public Class Form1
         ' independent If statements, but only one can match because the label holds a single
         ' value.
         If lblCCA1.Text = "CustomClass4" Then
-            If ListPerk3.SelectedItem = "Marksman" Then
+            If ListPerk31.SelectedItem = "Marksman" Then
                 Dim keys10 As String() = {"gameOpt defaultClasses.allies.[3].class.perks.[3]"}
                 Dim i10 As Integer
                 For i10 = 0 To keys10.Length - 1
@@ -92,7 +92,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk3.SelectedItem = "Stalker" Then
+            If ListPerk31.SelectedItem = "Stalker" Then
                 Dim keys11 As String() = {"gameOpt defaultClasses.allies.[3].class.perks.[3]"}
                 Dim i11 As Integer
                 For i11 = 0 To keys11.Length - 1
@@ -102,7 +102,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk3.SelectedItem = "Sitrep" Then
+            If ListPerk31.SelectedItem = "Sitrep" Then
                 Dim keys12 As String() = {"gameOpt defaultClasses.allies.[3].class.perks.[3]"}
                 Dim i12 As Integer
                 For i12 = 0 To keys12.Length - 1
@@ -112,7 +112,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk3.SelectedItem = "Steady Aim" Then
+            If ListPerk31.SelectedItem = "Steady Aim" Then
                 Dim keys13 As String() = {"gameOpt defaultClasses.allies.[3].class.perks.[3]"}
                 Dim i13 As Integer
                 For i13 = 0 To keys13.Length - 1
@@ -122,7 +122,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk3.SelectedItem = "Dead Silence" Then
+            If ListPerk31.SelectedItem = "Dead Silence" Then
                 Dim keys14 As String() = {"gameOpt defaultClasses.allies.[3].class.perks.[3]"}
                 Dim i14 As Integer
                 For i14 = 0 To keys14.Length - 1
@@ -136,7 +136,7 @@ Partial Public Class Form1
 
         ' Same mapping, with class index [2].
         If lblCCA1.Text = "CustomClass3" Then
-            If ListPerk3.SelectedItem = "Marksman" Then
+            If ListPerk31.SelectedItem = "Marksman" Then
                 Dim keys20 As String() = {"gameOpt defaultClasses.allies.[2].class.perks.[3]"}
                 Dim i20 As Integer
                 For i20 = 0 To keys20.Length - 1
@@ -146,7 +146,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk3.SelectedItem = "Stalker" Then
+            If ListPerk31.SelectedItem = "Stalker" Then
                 Dim keys21 As String() = {"gameOpt defaultClasses.allies.[2].class.perks.[3]"}
                 Dim i21 As Integer
                 For i21 = 0 To keys21.Length - 1
@@ -156,7 +156,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk3.SelectedItem = "Sitrep" Then
+            If ListPerk31.SelectedItem = "Sitrep" Then
                 Dim keys22 As String() = {"gameOpt defaultClasses.allies.[2].class.perks.[3]"}
                 Dim i22 As Integer
                 For i22 = 0 To keys22.Length - 1
@@ -166,7 +166,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk3.SelectedItem = "Steady Aim" Then
+            If ListPerk31.SelectedItem = "Steady Aim" Then
                 Dim keys23 As String() = {"gameOpt defaultClasses.allies.[2].class.perks.[3]"}
                 Dim i23 As Integer
                 For i23 = 0 To keys23.Length - 1
@@ -176,7 +176,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk3.SelectedItem = "Dead Silence" Then
+            If ListPerk31.SelectedItem = "Dead Silence" Then
                 Dim keys24 As String() = {"gameOpt defaultClasses.allies.[2].class.perks.[3]"}
                 Dim i24 As Integer
                 For i24 = 0 To keys24.Length - 1
@@ -190,7 +190,7 @@ Partial Public Class Form1
 
         ' Same mapping, with class index [1].
         If lblCCA1.Text = "CustomClass2" Then
-            If ListPerk3.SelectedItem = "Marksman" Then
+            If ListPerk31.SelectedItem = "Marksman" Then
                 Dim keys30 As String() = {"gameOpt defaultClasses.allies.[1].class.perks.[3]"}
                 Dim i30 As Integer
                 For i30 = 0 To keys30.Length - 1
@@ -200,7 +200,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk3.SelectedItem = "Stalker" Then
+            If ListPerk31.SelectedItem = "Stalker" Then
                 Dim keys31 As String() = {"gameOpt defaultClasses.allies.[1].class.perks.[3]"}
                 Dim i31 As Integer
                 For i31 = 0 To keys31.Length - 1
@@ -210,7 +210,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk3.SelectedItem = "Sitrep" Then
+            If ListPerk31.SelectedItem = "Sitrep" Then
                 Dim keys32 As String() = {"gameOpt defaultClasses.allies.[1].class.perks.[3]"}
                 Dim i32 As Integer
                 For i32 = 0 To keys32.Length - 1
@@ -220,7 +220,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk3.SelectedItem = "Steady Aim" Then
+            If ListPerk31.SelectedItem = "Steady Aim" Then
                 Dim keys33 As String() = {"gameOpt defaultClasses.allies.[1].class.perks.[3]"}
                 Dim i33 As Integer
                 For i33 = 0 To keys33.Length - 1
@@ -230,7 +230,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk3.SelectedItem = "Dead Silence" Then
+            If ListPerk31.SelectedItem = "Dead Silence" Then
                 Dim keys34 As String() = {"gameOpt defaultClasses.allies.[1].class.perks.[3]"}
                 Dim i34 As Integer
                 For i34 = 0 To keys34.Length - 1
@@ -245,7 +245,7 @@ Partial Public Class Form1
         ' Same mapping, with class index [0]. The perk value strings in every block must stay
         ' identical to the ones in the CustomClass5 block.
         If lblCCA1.Text = "CustomClass1" Then
-            If ListPerk3.SelectedItem = "Marksman" Then
+            If ListPerk31.SelectedItem = "Marksman" Then
                 Dim keys40 As String() = {"gameOpt defaultClasses.allies.[0].class.perks.[3]"}
                 Dim i40 As Integer
                 For i40 = 0 To keys40.Length - 1
@@ -255,7 +255,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk3.SelectedItem = "Stalker" Then
+            If ListPerk31.SelectedItem = "Stalker" Then
                 Dim keys41 As String() = {"gameOpt defaultClasses.allies.[0].class.perks.[3]"}
                 Dim i41 As Integer
                 For i41 = 0 To keys41.Length - 1
@@ -265,7 +265,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk3.SelectedItem = "Sitrep" Then
+            If ListPerk31.SelectedItem = "Sitrep" Then
                 Dim keys42 As String() = {"gameOpt defaultClasses.allies.[0].class.perks.[3]"}
                 Dim i42 As Integer
                 For i42 = 0 To keys42.Length - 1
@@ -275,7 +275,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk3.SelectedItem = "Steady Aim" Then
+            If ListPerk31.SelectedItem = "Steady Aim" Then
                 Dim keys43 As String() = {"gameOpt defaultClasses.allies.[0].class.perks.[3]"}
                 Dim i43 As Integer
                 For i43 = 0 To keys43.Length - 1
@@ -285,7 +285,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If ListPerk3.SelectedItem = "Dead Silence" Then
+            If ListPerk31.SelectedItem = "Dead Silence" Then
                 Dim keys44 As String() = {"gameOpt defaultClasses.allies.[0].class.perks.[3]"}
                 Dim i44 As Integer
                 For i44 = 0 To keys44.Length - 1
@@ -300,19 +300,19 @@ Partial Public Class Form1
         ' The picture is set on Team1Class1 for every class label, whether or not the key was
         ' found in srcFFA. The same five names drive both the text rewrite above and the picture
         ' here.
-        If ListPerk3.SelectedItem = "Marksman" Then
+        If ListPerk31.SelectedItem = "Marksman" Then
             My.Forms.Team1Class1.ImgPerk3.Image = My.Resources.marksman
         End If
-        If ListPerk3.SelectedItem = "Stalker" Then
+        If ListPerk31.SelectedItem = "Stalker" Then
             My.Forms.Team1Class1.ImgPerk3.Image = My.Resources.stalker
         End If
-        If ListPerk3.SelectedItem = "Sitrep" Then
+        If ListPerk31.SelectedItem = "Sitrep" Then
             My.Forms.Team1Class1.ImgPerk3.Image = My.Resources.sitrep
         End If
-        If ListPerk3.SelectedItem = "Steady Aim" Then
+        If ListPerk31.SelectedItem = "Steady Aim" Then
             My.Forms.Team1Class1.ImgPerk3.Image = My.Resources.steadyaim
         End If
-        If ListPerk3.SelectedItem = "Dead Silence" Then
+        If ListPerk31.SelectedItem = "Dead Silence" Then
             ' The resource name for Dead Silence differs from the display name. Keep it as it
             ' stands unless the resource is renamed too.
             My.Forms.Team1Class1.ImgPerk3.Image = My.Resources.totenstille

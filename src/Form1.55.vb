@@ -6,15 +6,15 @@ Partial Public Class Form1
     ''' happens. ForeColor stores the on/off state: White means in use (1) and Red means not in use
     ''' (0). The checks below read that colour, not Checked.
     ''' </summary>
-    Private Sub CheckBox2_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox2.CheckedChanged
+    Private Sub CheckBox2_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox3.CheckedChanged
         If lblCCA1.Text = "CustomClass5" Then
-            If CheckBox2.Checked = True Then
-                CheckBox2.ForeColor = Color.White
+            If CheckBox3.Checked = True Then
+                CheckBox3.ForeColor = Color.White
             Else
-                CheckBox2.ForeColor = Color.Red
+                CheckBox3.ForeColor = Color.Red
 
             End If
-            If CheckBox2.ForeColor = Color.Red Then
+            If CheckBox3.ForeColor = Color.Red Then
                 ' CustomClassN maps to index N-1, so CustomClass5 is allies.[4].
                 Dim class5Off() As String = New String() {"gameOpt defaultClasses.allies.[4].class.inUse"}
                 For z As Integer = 0 To class5Off.Length - 1
@@ -30,7 +30,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If CheckBox2.ForeColor = Color.White Then
+            If CheckBox3.ForeColor = Color.White Then
                 Dim class5On() As String = New String() {"gameOpt defaultClasses.allies.[4].class.inUse"}
                 For n As Integer = 0 To class5On.Length - 1
                     If srcFFA.Find(class5On(n), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -41,13 +41,13 @@ Partial Public Class Form1
             End If
         End If
         If lblCCA1.Text = "CustomClass4" Then
-            If CheckBox2.Checked = True Then
-                CheckBox2.ForeColor = Color.White
+            If CheckBox3.Checked = True Then
+                CheckBox3.ForeColor = Color.White
             Else
-                CheckBox2.ForeColor = Color.Red
+                CheckBox3.ForeColor = Color.Red
 
             End If
-            If CheckBox2.ForeColor = Color.Red Then
+            If CheckBox3.ForeColor = Color.Red Then
                 Dim class4Off() As String = New String() {"gameOpt defaultClasses.allies.[3].class.inUse"}
                 For m As Integer = 0 To class4Off.Length - 1
                     If srcFFA.Find(class4Off(m), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -56,7 +56,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If CheckBox2.ForeColor = Color.White Then
+            If CheckBox3.ForeColor = Color.White Then
                 Dim class4On() As String = New String() {"gameOpt defaultClasses.allies.[3].class.inUse"}
                 For j As Integer = 0 To class4On.Length - 1
                     If srcFFA.Find(class4On(j), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -67,13 +67,13 @@ Partial Public Class Form1
             End If
         End If
         If lblCCA1.Text = "CustomClass3" Then
-            If CheckBox2.Checked = True Then
-                CheckBox2.ForeColor = Color.White
+            If CheckBox3.Checked = True Then
+                CheckBox3.ForeColor = Color.White
             Else
-                CheckBox2.ForeColor = Color.Red
+                CheckBox3.ForeColor = Color.Red
 
             End If
-            If CheckBox2.ForeColor = Color.Red Then
+            If CheckBox3.ForeColor = Color.Red Then
                 Dim class3Off() As String = New String() {"gameOpt defaultClasses.allies.[2].class.inUse"}
                 For k As Integer = 0 To class3Off.Length - 1
                     If srcFFA.Find(class3Off(k), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -82,7 +82,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If CheckBox2.ForeColor = Color.White Then
+            If CheckBox3.ForeColor = Color.White Then
                 Dim class3On() As String = New String() {"gameOpt defaultClasses.allies.[2].class.inUse"}
                 For t As Integer = 0 To class3On.Length - 1
                     If srcFFA.Find(class3On(t), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -93,13 +93,13 @@ Partial Public Class Form1
             End If
         End If
         If lblCCA1.Text = "CustomClass2" Then
-            If CheckBox2.Checked = True Then
-                CheckBox2.ForeColor = Color.White
+            If CheckBox3.Checked = True Then
+                CheckBox3.ForeColor = Color.White
             Else
-                CheckBox2.ForeColor = Color.Red
+                CheckBox3.ForeColor = Color.Red
 
             End If
-            If CheckBox2.ForeColor = Color.Red Then
+            If CheckBox3.ForeColor = Color.Red Then
                 Dim class2Off() As String = New String() {"gameOpt defaultClasses.allies.[1].class.inUse"}
                 For z As Integer = 0 To class2Off.Length - 1
                     If srcFFA.Find(class2Off(z), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -108,7 +108,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If CheckBox2.ForeColor = Color.White Then
+            If CheckBox3.ForeColor = Color.White Then
                 Dim class2On() As String = New String() {"gameOpt defaultClasses.allies.[1].class.inUse"}
                 For y As Integer = 0 To class2On.Length - 1
                     If srcFFA.Find(class2On(y), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -119,13 +119,13 @@ Partial Public Class Form1
             End If
         End If
         If lblCCA1.Text = "CustomClass1" Then
-            If CheckBox2.Checked = True Then
-                CheckBox2.ForeColor = Color.White
+            If CheckBox3.Checked = True Then
+                CheckBox3.ForeColor = Color.White
             Else
-                CheckBox2.ForeColor = Color.Red
+                CheckBox3.ForeColor = Color.Red
 
             End If
-            If CheckBox2.ForeColor = Color.Red Then
+            If CheckBox3.ForeColor = Color.Red Then
                 Dim class1Off() As String = New String() {"gameOpt defaultClasses.allies.[0].class.inUse"}
                 For w As Integer = 0 To class1Off.Length - 1
                     If srcFFA.Find(class1Off(w), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -134,7 +134,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If CheckBox2.ForeColor = Color.White Then
+            If CheckBox3.ForeColor = Color.White Then
                 Dim class1On() As String = New String() {"gameOpt defaultClasses.allies.[0].class.inUse"}
                 For v As Integer = 0 To class1On.Length - 1
                     If srcFFA.Find(class1On(v), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -148,7 +148,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Sets the class that CheckBox2 will toggle next. CheckBox2 and the text are not updated here,
+    ''' Sets the class that CheckBox3 will toggle next. CheckBox3 and the text are not updated here,
     ''' so the next check change applies the current box state to this class.
     ''' </summary>
     Private Sub MButton20_Click(sender As Object, e As EventArgs) Handles MButton20.Click
@@ -172,7 +172,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' This sets lblCCA, not lblCCA1, so it has no effect on the CheckBox2 handler.
+    ''' This sets lblCCA, not lblCCA1, so it has no effect on the CheckBox3 handler.
     ''' </summary>
     Private Sub MButton4_Click(sender As Object, e As EventArgs) Handles MButton4.Click
         lblCCA.Text = "CustomClass1"

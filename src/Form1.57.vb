@@ -121,4 +121,53 @@ Partial Public Class Form1
             Next
         End If
     End Sub
+
+    ''' <summary>
+    ''' Team 2's weapon category: shows the weapon list of the chosen category, as ListPrim does on
+    ''' team 1's page. Riot Shield has no weapon list, so every list is hidden.
+    ''' </summary>
+    Private Sub ComboBox28_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox28.SelectedIndexChanged
+        If ComboBox28.SelectedItem = "Assault Rifles" Then
+            Shoutgun2.Visible = False
+            SuBMA2.Visible = False
+            lightMa2.Visible = False
+            Sniper2.Visible = False
+            Assault2.Visible = True
+        End If
+        If ComboBox28.SelectedItem = "Sub Machine Guns" Then
+            Shoutgun2.Visible = False
+            SuBMA2.Visible = True
+            lightMa2.Visible = False
+            Sniper2.Visible = False
+            Assault2.Visible = False
+        End If
+        If ComboBox28.SelectedItem = "Light Machine Guns" Then
+            Shoutgun2.Visible = False
+            SuBMA2.Visible = False
+            lightMa2.Visible = True
+            Sniper2.Visible = False
+            Assault2.Visible = False
+        End If
+        If ComboBox28.SelectedItem = "Sniper Rifles" Then
+            Shoutgun2.Visible = False
+            SuBMA2.Visible = False
+            lightMa2.Visible = False
+            Sniper2.Visible = True
+            Assault2.Visible = False
+        End If
+        If ComboBox28.SelectedItem = "Shoutguns" Then
+            Shoutgun2.Visible = True
+            SuBMA2.Visible = False
+            lightMa2.Visible = False
+            Sniper2.Visible = False
+            Assault2.Visible = False
+        End If
+        If ComboBox28.SelectedItem = "Riot Shield" Then
+            Shoutgun2.Visible = False
+            SuBMA2.Visible = False
+            lightMa2.Visible = False
+            Sniper2.Visible = False
+            Assault2.Visible = False
+        End If
+    End Sub
 End Class

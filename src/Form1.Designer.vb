@@ -900,7 +900,7 @@ Partial Class Form1
         '
         Me.lightMa2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.lightMa2.FormattingEnabled = True
-        Me.lightMa2.Items.AddRange(New Object() {"USAS12", "KSG12", "SPAS-12", "AA-12", "STRIKER", "MODELL1887"})
+        Me.lightMa2.Items.AddRange(New Object() {"L86LSW", "MG36", "PKPPECHNEG", "MK46", "M60E4"})
         Me.lightMa2.Location = New System.Drawing.Point(139, 84)
         Me.lightMa2.Name = "lightMa2"
         Me.lightMa2.Size = New System.Drawing.Size(104, 21)
