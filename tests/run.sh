@@ -2,7 +2,8 @@
 # Builds the program and its tests, then runs the tests under Mono on a virtual X display.
 cd "$(dirname "$0")/.." || exit 1
 dotnet build tests/WhiteThemeSample.Tests.vbproj -nologo -v q -clp:ErrorsOnly || exit 1
-runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+root=$(dotnet msbuild tests/WhiteThemeSample.Tests.vbproj -getProperty:NuGetPackageRoot | tail -1)
+runner="${root%/}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 out=$(mktemp)
 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" tests/bin/Debug/net48/WhiteThemeSample.Tests.dll -noshadow -parallel none 2>&1 | tee "$out"
 rc=${PIPESTATUS[0]}
