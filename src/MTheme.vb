@@ -1,4 +1,3 @@
-Imports System.ComponentModel
 
 ''' <summary>
 ''' The form's background: a dark surface with a title bar that shows Text, aligned by TitleAlign.
