@@ -1,4 +1,3 @@
-
 ''' <summary>
 ''' The form's background: a dark surface with a title bar that shows Text, aligned by TitleAlign.
 ''' The form has no border, so dragging the title bar moves the form.
