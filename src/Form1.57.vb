@@ -3,9 +3,25 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Loads the chosen game type's recipe template into srcFFA, so every later edit and the Save
-    ''' act on it. Edits made before the pick are dropped with the old text.
+    ''' act on it. Edits made before the pick are dropped with the old text. Only the picked mode's
+    ''' own option rows show; Headquarter and JuggerNaut rename the first two labels.
     ''' </summary>
     Private Sub ListGameType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListGameType.SelectedIndexChanged
+        ListBombTimer.Visible = False
+        ListDefuse.Visible = False
+        ListRoundS.Visible = False
+        ListMultiBomb.Visible = False
+        ListPlant.Visible = False
+        ListHauptLive.Visible = False
+        ListNewJug.Visible = False
+        ListJuggerRadar.Visible = False
+        lblBombTimer.Visible = False
+        lblDefuse.Visible = False
+        lblRound.Visible = False
+        lblMultiBomb.Visible = False
+        lblPlant.Visible = False
+        lblBombTimer.Text = "Bomb Timer :"
+        lblDefuse.Text = "Defuse Time :"
         If ListGameType.SelectedItem = "Free For All" Then
             ' srcFFA's own template, as the designer loaded it.
             srcFFA.Text = New System.ComponentModel.ComponentResourceManager(GetType(Form1)).GetString("srcFFA.Text")
@@ -15,21 +31,44 @@ Partial Public Class Form1
         End If
         If ListGameType.SelectedItem = "Search and Destroy" Then
             srcFFA.Text = srcSundZ.Text
+            ListBombTimer.Visible = True
+            lblBombTimer.Visible = True
+            ListDefuse.Visible = True
+            lblDefuse.Visible = True
+            ListRoundS.Visible = True
+            lblRound.Visible = True
+            ListMultiBomb.Visible = True
+            lblMultiBomb.Visible = True
+            ListPlant.Visible = True
+            lblPlant.Visible = True
         End If
         If ListGameType.SelectedItem = "Sabotage" Then
             srcFFA.Text = srcSAB.Text
+            ListDefuse.Visible = True
+            lblDefuse.Visible = True
+            ListPlant.Visible = True
+            lblPlant.Visible = True
         End If
         If ListGameType.SelectedItem = "Domination" Then
             srcFFA.Text = srcDOM.Text
         End If
         If ListGameType.SelectedItem = "Headquarter" Then
             srcFFA.Text = srcKOTH.Text
+            ListHauptLive.Visible = True
+            lblBombTimer.Visible = True
+            lblBombTimer.Text = "HQ Lifetime :"
         End If
         If ListGameType.SelectedItem = "Capture the Flag" Then
             srcFFA.Text = srcCTF.Text
         End If
         If ListGameType.SelectedItem = "Demolition" Then
             srcFFA.Text = srcDD.Text
+            ListDefuse.Visible = True
+            lblDefuse.Visible = True
+            ListRoundS.Visible = True
+            lblRound.Visible = True
+            ListPlant.Visible = True
+            lblPlant.Visible = True
         End If
         If ListGameType.SelectedItem = "Kill Confirmed" Then
             srcFFA.Text = srcCONF.Text
@@ -42,6 +81,14 @@ Partial Public Class Form1
         End If
         If ListGameType.SelectedItem = "JuggerNaut" Then
             srcFFA.Text = srcJUG.Text
+        End If
+        If ListGameType.SelectedItem = "Team JuggerNaut" Or ListGameType.SelectedItem = "JuggerNaut" Then
+            ListNewJug.Visible = True
+            lblBombTimer.Visible = True
+            lblBombTimer.Text = "Respawn New Jugg :"
+            ListJuggerRadar.Visible = True
+            lblDefuse.Visible = True
+            lblDefuse.Text = "Jugg Radar Icon :"
         End If
         If ListGameType.SelectedItem = "GunGame" Then
             srcFFA.Text = srcGUN.Text
@@ -170,4 +217,5 @@ Partial Public Class Form1
             Assault2.Visible = False
         End If
     End Sub
+
 End Class

@@ -429,7 +429,7 @@ Partial Public Class Form1
     End Sub
     ''' <summary>
     ''' Each item writes a fixed number to hqData.HQLifetime: "Unlimetet" writes 0.0000, "30 Sec."
-    ''' 0.3000, "45 Sec." 0.4500, "1 Min" 1.0000, "1,5 Min." 1.5000 and "2 Min." 2.0000. The item
+    ''' 0.3000, "45 Sec." 0.4500, "1 Min." 1.0000, "1,5 Min." 1.5000 and "2 Min." 2.0000. The item
     ''' texts are compared exactly, so any list entry spelled differently writes nothing.
     ''' </summary>
     Private Sub ListHauptLive_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ListHauptLive.SelectedIndexChanged
@@ -470,9 +470,7 @@ Partial Public Class Form1
             Next
 
         End If
-        ' This item is "1 Min" without a trailing period, unlike "1,5 Min." and "2 Min."; the list
-        ' entry must match that form exactly.
-        If ListHauptLive.SelectedItem = "1 Min" Then
+        If ListHauptLive.SelectedItem = "1 Min." Then
             Dim arrsearchHqlive() As String
             arrsearchHqlive = New String() {"gameOpt hqData.HQLifetime"}
             For intCounter As Integer = 0 To arrsearchHqlive.Length - 1

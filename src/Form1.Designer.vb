@@ -361,7 +361,7 @@ Partial Class Form1
         '
         Me.ListJuggerRadar.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ListJuggerRadar.FormattingEnabled = True
-        Me.ListJuggerRadar.Items.AddRange(New Object() {"Instand", "15 Sec.", "30 Sec.", "1 Min."})
+        Me.ListJuggerRadar.Items.AddRange(New Object() {"Yes", "No"})
         Me.ListJuggerRadar.Location = New System.Drawing.Point(170, 112)
         Me.ListJuggerRadar.Name = "ListJuggerRadar"
         Me.ListJuggerRadar.Size = New System.Drawing.Size(145, 21)

@@ -75,4 +75,45 @@ Public Class RecipeTests
             f.Dispose()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub BombModeShowsItsFiveRowsAndOtherModesHideThem()
+        Dim f As Form1 = Ui.Start()
+        Try
+            Dim rows() As Control = {f.ListBombTimer, f.lblBombTimer, f.ListDefuse, f.lblDefuse, f.ListRoundS, f.lblRound, f.ListMultiBomb, f.lblMultiBomb, f.ListPlant, f.lblPlant}
+            f.ListGameType.SelectedItem = "Search and Destroy"
+            Assert.All(rows, Sub(c) Assert.True(c.Visible, c.Name))
+            f.ListPlant.SelectedItem = "1 Sec."
+            Assert.StartsWith("gameOpt sdData.plantTime 1.0000 // [", Ui.Line(f, "gameOpt sdData.plantTime"))
+            f.ListGameType.SelectedItem = "Domination"
+            Assert.All(rows, Sub(c) Assert.False(c.Visible, c.Name))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub HeadquarterAndJuggerNautRenameTheFirstRows()
+        Dim f As Form1 = Ui.Start()
+        Try
+            f.ListGameType.SelectedItem = "Headquarter"
+            Assert.True(f.ListHauptLive.Visible)
+            Assert.False(f.ListBombTimer.Visible)
+            Assert.Equal("HQ Lifetime :", f.lblBombTimer.Text)
+            f.ListHauptLive.SelectedItem = "1 Min."
+            Assert.StartsWith("gameOpt hqData.HQLifetime 1.0000// [", Ui.Line(f, "gameOpt hqData.HQLifetime"))
+            f.ListGameType.SelectedItem = "JuggerNaut"
+            Assert.False(f.ListHauptLive.Visible)
+            Assert.True(f.ListNewJug.Visible)
+            Assert.True(f.ListJuggerRadar.Visible)
+            Assert.False(f.ListDefuse.Visible)
+            f.ListJuggerRadar.SelectedItem = "No"
+            Assert.StartsWith("gameOpt juggData.showJuggRadarIcon 0 // [", Ui.Line(f, "gameOpt juggData.showJuggRadarIcon"))
+            f.ListGameType.SelectedItem = "Sabotage"
+            Assert.Equal("Defuse Time :", f.lblDefuse.Text)
+            Assert.False(f.lblBombTimer.Visible)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
 End Class
