@@ -166,7 +166,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub btnShowTC1_Click(sender As Object, e As EventArgs) Handles btnShowTC1.Click
+    Private Sub btnShowTC1_Click(sender As Object, e As EventArgs) Handles btnShowTC1.Click, MButton22.Click
 
         ' The worker gets the value that the flip below gives, so the first click passes True and
         ' widens the side window. RunWorkerAsync throws InvalidOperationException while a previous
@@ -175,8 +175,9 @@ Partial Public Class Form1
         If ausfahren = True Then ausfahren = False Else ausfahren = True
 
         ' The caption toggles on its own text, not on ausfahren. Any caption other than ">>"
-        ' becomes ">>".
+        ' becomes ">>". Team 2's copy (MButton22) keeps the same caption.
         If btnShowTC1.Text = ">>" Then btnShowTC1.Text = "<<" Else btnShowTC1.Text = ">>"
+        MButton22.Text = btnShowTC1.Text
 
     End Sub
 

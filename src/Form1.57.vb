@@ -218,4 +218,28 @@ Partial Public Class Form1
         End If
     End Sub
 
+    ''' <summary>
+    ''' Team 2's secondary category: shows the list of the chosen category, as ListSecin does on
+    ''' team 1's page. SecPerk1 shows for both pistol categories and hides for launchers.
+    ''' </summary>
+    Private Sub ListSecin1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListSecin1.SelectedIndexChanged
+        If ListSecin1.SelectedItem = "Machine Pistols" Then
+            SecPerk1.Visible = True
+            MachinePistols1.Visible = True
+            HandGun1.Visible = False
+            Launchers1.Visible = False
+        End If
+        If ListSecin1.SelectedItem = "Hand Guns" Then
+            SecPerk1.Visible = True
+            MachinePistols1.Visible = False
+            HandGun1.Visible = True
+            Launchers1.Visible = False
+        End If
+        If ListSecin1.SelectedItem = "Launchers" Then
+            SecPerk1.Visible = False
+            MachinePistols1.Visible = False
+            HandGun1.Visible = False
+            Launchers1.Visible = True
+        End If
+    End Sub
 End Class

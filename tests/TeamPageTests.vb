@@ -91,4 +91,43 @@ Public Class TeamPageTests
             f.Dispose()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub TeamTwoSecondaryCategoryShowsItsOwnList()
+        Dim f As Form1 = Ui.Start()
+        Try
+            f.GameSettings.SelectedTab = f.TabPage5
+            Ui.Click(f.MButton19)
+            f.ListSecin1.SelectedItem = "Hand Guns"
+            Assert.True(f.HandGun1.Visible)
+            Assert.True(f.SecPerk1.Visible)
+            Assert.False(f.MachinePistols1.Visible)
+            Assert.False(f.Launchers1.Visible)
+            f.HandGun1.SelectedItem = "P99"
+            Assert.StartsWith(Allies1 & "weaponSetups.[1].weapon iw5_p99 // [", Ui.Line(f, Allies1 & "weaponSetups.[1].weapon"))
+            f.ListSecin1.SelectedItem = "Launchers"
+            Assert.True(f.Launchers1.Visible)
+            Assert.False(f.SecPerk1.Visible)
+            Assert.False(f.HandGun1.Visible)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TeamTwoShowButtonSlidesTheSideWindow()
+        Dim f As Form1 = Ui.Start()
+        Try
+            Dim side As Team1Class1 = Global.White_Theme_Sample.My.MyProject.Forms.Team1Class1
+            Ui.Click(f.MButton22)
+            Assert.Equal("<<", f.MButton22.Text)
+            Assert.Equal("<<", f.btnShowTC1.Text)
+            Do While f.bgw.IsBusy
+                Ui.Pump()
+            Loop
+            Assert.Equal(449, side.Width)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
 End Class
