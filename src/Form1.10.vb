@@ -10,9 +10,9 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Rewrites the respawn delay line in srcFFA to match the chosen list entry. Each block below
-    ''' looks for one of the five known delay values (0, 5, 10, 15 and 30) and replaces it with the
-    ''' value for the selected entry. A value outside those five, an empty text box or an unlisted
-    ''' selection leaves the text unchanged.
+    ''' looks for one of the six known delay values (0, 5, 7.5, 10, 15 and 30) and replaces it with
+    ''' the value for the selected entry. A value outside those six, an empty text box or an
+    ''' unlisted selection leaves the text unchanged.
     ''' </summary>
     Private Sub ListRespawn_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ListRespawn.SelectedIndexChanged
 
@@ -20,9 +20,9 @@ Partial Public Class Form1
         ' order, so the result depends on what earlier blocks already rewrote.
         If ListRespawn.SelectedItem = "Off" Then
             ' The pattern keeps the space before the number, so "respawnDelay 0.0000" cannot match
-            ' inside "respawnDelay 10.0000" or "respawnDelay 30.0000". Each array holds one
-            ' pattern, so the loop runs exactly once.
-            Dim check() As String = {"gameOpt commonOption.respawnDelay 0.0000"}
+            ' inside "respawnDelay 10.0000" or "respawnDelay 30.0000". The first block of each entry
+            ' also looks for 7.5000, so its loop runs twice; every other loop runs once.
+            Dim check() As String = {"gameOpt commonOption.respawnDelay 0.0000", "gameOpt commonOption.respawnDelay 7.5000"}
             For i As Integer = 0 To check.Length - 1
                 ' With MatchCase, a line that differs only in letter case is not found. Find
                 ' returns -1 when there is no match, and then the text is left untouched.
@@ -84,7 +84,7 @@ Partial Public Class Form1
         ' finds nothing. If the text held both a 0.0000 line and a 15.0000 line, both would become
         ' 5.0000.
         If ListRespawn.SelectedItem = "5 Sec." Then
-            Dim check() As String = {"gameOpt commonOption.respawnDelay 0.0000"}
+            Dim check() As String = {"gameOpt commonOption.respawnDelay 0.0000", "gameOpt commonOption.respawnDelay 7.5000"}
             For i As Integer = 0 To check.Length - 1
                 If srcFFA.Find(check(i), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(check(i)), check(i).Length)
@@ -140,7 +140,7 @@ Partial Public Class Form1
             For i As Integer = 0 To check.Length - 1
                 If srcFFA.Find(check(i), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(check(i)), check(i).Length)
-                    srcFFA.SelectedText = "gameOpt commonOption.respawnDelay 0.0000"
+                    srcFFA.SelectedText = "gameOpt commonOption.respawnDelay 7.5000"
                 End If
             Next
         End If
@@ -150,7 +150,7 @@ Partial Public Class Form1
             For i As Integer = 0 To check.Length - 1
                 If srcFFA.Find(check(i), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(check(i)), check(i).Length)
-                    srcFFA.SelectedText = "gameOpt commonOption.respawnDelay 0.0000"
+                    srcFFA.SelectedText = "gameOpt commonOption.respawnDelay 7.5000"
                 End If
             Next
         End If
@@ -160,7 +160,7 @@ Partial Public Class Form1
             For i As Integer = 0 To check.Length - 1
                 If srcFFA.Find(check(i), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(check(i)), check(i).Length)
-                    srcFFA.SelectedText = "gameOpt commonOption.respawnDelay 0.0000"
+                    srcFFA.SelectedText = "gameOpt commonOption.respawnDelay 7.5000"
                 End If
             Next
         End If
@@ -170,7 +170,7 @@ Partial Public Class Form1
             For i As Integer = 0 To check.Length - 1
                 If srcFFA.Find(check(i), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(check(i)), check(i).Length)
-                    srcFFA.SelectedText = "gameOpt commonOption.respawnDelay 0.0000"
+                    srcFFA.SelectedText = "gameOpt commonOption.respawnDelay 7.5000"
                 End If
             Next
         End If
@@ -180,7 +180,7 @@ Partial Public Class Form1
             For i As Integer = 0 To check.Length - 1
                 If srcFFA.Find(check(i), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(check(i)), check(i).Length)
-                    srcFFA.SelectedText = "gameOpt commonOption.respawnDelay 0.0000"
+                    srcFFA.SelectedText = "gameOpt commonOption.respawnDelay 7.5000"
                 End If
             Next
         End If
@@ -188,7 +188,7 @@ Partial Public Class Form1
         ' The target value must differ from every source value a later block searches for.
         ' Otherwise the text written here would be matched again further down.
         If ListRespawn.SelectedItem = "10 Sec." Then
-            Dim check() As String = {"gameOpt commonOption.respawnDelay 0.0000"}
+            Dim check() As String = {"gameOpt commonOption.respawnDelay 0.0000", "gameOpt commonOption.respawnDelay 7.5000"}
             For i As Integer = 0 To check.Length - 1
                 If srcFFA.Find(check(i), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(check(i)), check(i).Length)
@@ -238,7 +238,7 @@ Partial Public Class Form1
         End If
 
         If ListRespawn.SelectedItem = "15 Sec." Then
-            Dim check() As String = {"gameOpt commonOption.respawnDelay 0.0000"}
+            Dim check() As String = {"gameOpt commonOption.respawnDelay 0.0000", "gameOpt commonOption.respawnDelay 7.5000"}
             For i As Integer = 0 To check.Length - 1
                 If srcFFA.Find(check(i), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(check(i)), check(i).Length)
@@ -290,7 +290,7 @@ Partial Public Class Form1
         ' The 30-second blocks come last, so no later block can rewrite the 30.0000 value they
         ' write.
         If ListRespawn.SelectedItem = "30 Sec." Then
-            Dim check() As String = {"gameOpt commonOption.respawnDelay 0.0000"}
+            Dim check() As String = {"gameOpt commonOption.respawnDelay 0.0000", "gameOpt commonOption.respawnDelay 7.5000"}
             For i As Integer = 0 To check.Length - 1
                 If srcFFA.Find(check(i), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(check(i)), check(i).Length)
