@@ -286,27 +286,26 @@ Partial Public Class Form1
         End If
     End Sub
     ''' <summary>
-    ''' The four steps run in this order for "On". If the line reads 1, the first step turns it to 0
-    ''' and the last step turns it back to 1. If it reads 0, only the last step changes it. Either
-    ''' way the first forceRespawn line ends at 1. Any other item leaves the text untouched.
+    ''' The four steps run in this order. The first two run for "Off" and the last two for "On", so
+    ''' the first forceRespawn line ends at 0 or 1 whether it read 0 or 1. Any other item leaves
+    ''' the text untouched.
     ''' </summary>
     Private Sub ListForceSpawn_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListForceSpawn.SelectedIndexChanged
         ' Comparing the Object SelectedItem with a string needs Option Strict Off. When nothing is
         ' selected, SelectedItem is Nothing, which compares equal only to an empty string, so no
         ' step runs.
-        If ListForceSpawn.SelectedItem = "On" Then
+        If ListForceSpawn.SelectedItem = "Off" Then
             Dim fndMe As String() = {"gameOpt commonOption.forceRespawn 1"}
             Dim x As Integer
             For x = 0 To fndMe.Length - 1
                 If srcFFA.Find(fndMe(x), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(fndMe(x)), fndMe(x).Length)
-                    ' The third step looks for a 1, and this step's 0 is what lets the fourth step
-                    ' find the line and write the 1.
+                    ' The second step then finds this 0 and writes the same characters back.
                     srcFFA.SelectedText = "gameOpt commonOption.forceRespawn 0"
                 End If
             Next
         End If
-        If ListForceSpawn.SelectedItem = "On" Then
+        If ListForceSpawn.SelectedItem = "Off" Then
             Dim fndMe As String() = {"gameOpt commonOption.forceRespawn 0"}
             Dim x As Integer
             For x = 0 To fndMe.Length - 1
@@ -338,11 +337,11 @@ Partial Public Class Form1
         End If
     End Sub
     ''' <summary>
-    ''' Same four-step order as the forceRespawn handler. For "On", the first friendlyFire line ends
-    ''' at 1 whether it read 0 or 1. Any other item leaves the text untouched.
+    ''' Same four-step order as the forceRespawn handler. For "On" the first friendlyFire line ends
+    ''' at 1, and for "Off" at 0, whether it read 0 or 1. Any other item leaves the text untouched.
     ''' </summary>
     Private Sub ListFF_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListFF.SelectedIndexChanged
-        If ListFF.SelectedItem = "On" Then
+        If ListFF.SelectedItem = "Off" Then
             Dim fndMe As String() = {"gameOpt commonOption.friendlyFire 1"}
             Dim x As Integer
             For x = 0 To fndMe.Length - 1
@@ -352,7 +351,7 @@ Partial Public Class Form1
                 End If
             Next
         End If
-        If ListFF.SelectedItem = "On" Then
+        If ListFF.SelectedItem = "Off" Then
             Dim fndMe As String() = {"gameOpt commonOption.friendlyFire 0"}
             Dim x As Integer
             For x = 0 To fndMe.Length - 1
