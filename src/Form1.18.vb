@@ -681,13 +681,14 @@ Partial Public Class Form1
             ' drops whatever proficiency was chosen before, so a weapon change always resets this
             ' choice.
             PriFertig.Items.Clear()
-            ' Every rifle in this handler gets the same six proficiency entries in the same order.
+            ' Every rifle in this handler gets the same seven proficiency entries in the same order.
             PriFertig.Items.Add("Finish")
             PriFertig.Items.Add("Kick")
             PriFertig.Items.Add("Impact")
             PriFertig.Items.Add("Attachment")
             PriFertig.Items.Add("Focus")
             PriFertig.Items.Add("Breath")
+            PriFertig.Items.Add("Stability")
             PriFertig.SelectedItem = "Stability"
             ' The attachment lists are rebuilt from scratch for the same reason, so previous
             ' attachment picks are gone after any rifle change.
@@ -727,6 +728,7 @@ Partial Public Class Form1
             PriFertig.Items.Add("Attachment")
             PriFertig.Items.Add("Focus")
             PriFertig.Items.Add("Breath")
+            PriFertig.Items.Add("Stability")
             PriFertig.SelectedItem = "Stability"
             PriPerk1.Items.Clear()
             PriPerk1.Items.Add("Red Dot Sight")
@@ -771,6 +773,7 @@ Partial Public Class Form1
             PriFertig.Items.Add("Attachment")
             PriFertig.Items.Add("Focus")
             PriFertig.Items.Add("Breath")
+            PriFertig.Items.Add("Stability")
             PriFertig.SelectedItem = "Stability"
             PriPerk1.Items.Clear()
             PriPerk1.Items.Add("Red Dot Sight")
@@ -804,6 +807,7 @@ Partial Public Class Form1
             PriFertig.Items.Add("Attachment")
             PriFertig.Items.Add("Focus")
             PriFertig.Items.Add("Breath")
+            PriFertig.Items.Add("Stability")
             PriFertig.SelectedItem = "Stability"
             PriPerk1.Items.Clear()
             PriPerk1.Items.Add("Red Dot Sight")
@@ -837,6 +841,7 @@ Partial Public Class Form1
             PriFertig.Items.Add("Attachment")
             PriFertig.Items.Add("Focus")
             PriFertig.Items.Add("Breath")
+            PriFertig.Items.Add("Stability")
             PriFertig.SelectedItem = "Stability"
             PriPerk1.Items.Clear()
             PriPerk1.Items.Add("Red Dot Sight")
@@ -874,6 +879,7 @@ Partial Public Class Form1
             PriFertig.Items.Add("Attachment")
             PriFertig.Items.Add("Focus")
             PriFertig.Items.Add("Breath")
+            PriFertig.Items.Add("Stability")
             PriFertig.SelectedItem = "Stability"
             PriPerk1.Items.Clear()
             PriPerk1.Items.Add("Red Dot Sight")
@@ -907,6 +913,7 @@ Partial Public Class Form1
             PriFertig.Items.Add("Attachment")
             PriFertig.Items.Add("Focus")
             PriFertig.Items.Add("Breath")
+            PriFertig.Items.Add("Stability")
             PriFertig.SelectedItem = "Stability"
             PriPerk1.Items.Clear()
             PriPerk1.Items.Add("Red Dot Sight")
@@ -940,6 +947,7 @@ Partial Public Class Form1
             PriFertig.Items.Add("Attachment")
             PriFertig.Items.Add("Focus")
             PriFertig.Items.Add("Breath")
+            PriFertig.Items.Add("Stability")
             PriFertig.SelectedItem = "Stability"
             PriPerk1.Items.Clear()
             PriPerk1.Items.Add("Red Dot Sight")
@@ -977,6 +985,7 @@ Partial Public Class Form1
             PriFertig.Items.Add("Attachment")
             PriFertig.Items.Add("Focus")
             PriFertig.Items.Add("Breath")
+            PriFertig.Items.Add("Stability")
             PriFertig.SelectedItem = "Stability"
             PriPerk1.Items.Clear()
             PriPerk1.Items.Add("Red Dot Sight")
@@ -1010,6 +1019,7 @@ Partial Public Class Form1
             PriFertig.Items.Add("Attachment")
             PriFertig.Items.Add("Focus")
             PriFertig.Items.Add("Breath")
+            PriFertig.Items.Add("Stability")
             PriFertig.SelectedItem = "Stability"
             PriPerk1.Items.Clear()
             PriPerk1.Items.Add("Red Dot Sight")
