@@ -361,7 +361,7 @@ Partial Public Class Form1
             ' drops the earlier proficiency choice, so the user has to choose again after each
             ' weapon change.
             PriFertig.Items.Clear()
-            ' The six proficiencies are added in a fixed order, so an index into this list always
+            ' The seven proficiencies are added in a fixed order, so an index into this list always
             ' means the same proficiency for every submachine gun.
             PriFertig.Items.Add("Finish")
             PriFertig.Items.Add("Kick")
@@ -369,6 +369,7 @@ Partial Public Class Form1
             PriFertig.Items.Add("Attachment")
             PriFertig.Items.Add("Focus")
             PriFertig.Items.Add("Melee")
+            PriFertig.Items.Add("Stability")
             PriFertig.SelectedItem = "Stability"
             ' Both attachment lists get the same nine entries in the same order, so an index means
             ' the same attachment in either list. Nothing here stops the same attachment from
@@ -408,6 +409,7 @@ Partial Public Class Form1
             PriFertig.Items.Add("Attachment")
             PriFertig.Items.Add("Focus")
             PriFertig.Items.Add("Melee")
+            PriFertig.Items.Add("Stability")
             PriFertig.SelectedItem = "Stability"
             PriPerk1.Items.Clear()
             PriPerk1.Items.Add("Red Dot Sight")
@@ -440,6 +442,7 @@ Partial Public Class Form1
             PriFertig.Items.Add("Attachment")
             PriFertig.Items.Add("Focus")
             PriFertig.Items.Add("Melee")
+            PriFertig.Items.Add("Stability")
             PriFertig.SelectedItem = "Stability"
             PriPerk1.Items.Clear()
             PriPerk1.Items.Add("Red Dot Sight")
@@ -472,6 +475,7 @@ Partial Public Class Form1
             PriFertig.Items.Add("Attachment")
             PriFertig.Items.Add("Focus")
             PriFertig.Items.Add("Melee")
+            PriFertig.Items.Add("Stability")
             PriFertig.SelectedItem = "Stability"
             PriPerk1.Items.Clear()
             PriPerk1.Items.Add("Red Dot Sight")
@@ -505,6 +509,7 @@ Partial Public Class Form1
             PriFertig.Items.Add("Attachment")
             PriFertig.Items.Add("Focus")
             PriFertig.Items.Add("Melee")
+            PriFertig.Items.Add("Stability")
             PriFertig.SelectedItem = "Stability"
             PriPerk1.Items.Clear()
             PriPerk1.Items.Add("Red Dot Sight")
@@ -538,6 +543,7 @@ Partial Public Class Form1
             PriFertig.Items.Add("Attachment")
             PriFertig.Items.Add("Focus")
             PriFertig.Items.Add("Melee")
+            PriFertig.Items.Add("Stability")
             PriFertig.SelectedItem = "Stability"
             PriPerk1.Items.Clear()
             PriPerk1.Items.Add("Red Dot Sight")
