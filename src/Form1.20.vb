@@ -303,6 +303,7 @@ Partial Public Class Form1
             PriFertig.Items.Add("Focus")
             PriFertig.Items.Add("Speed")
             PriFertig.Items.Add("Damage")
+            PriFertig.Items.Add("Stability")
             PriFertig.SelectedItem = "Stability"
             ' PriPerk1 is rebuilt from empty with twelve attachments, so any earlier attachment
             ' choice is lost.
@@ -345,6 +346,7 @@ Partial Public Class Form1
             PriFertig.Items.Add("Focus")
             PriFertig.Items.Add("Speed")
             PriFertig.Items.Add("Damage")
+            PriFertig.Items.Add("Stability")
             PriFertig.SelectedItem = "Stability"
             PriPerk1.Items.Clear()
             PriPerk1.Items.Add("Red Dot Sight")
@@ -383,6 +385,7 @@ Partial Public Class Form1
             PriFertig.Items.Add("Focus")
             PriFertig.Items.Add("Speed")
             PriFertig.Items.Add("Damage")
+            PriFertig.Items.Add("Stability")
             PriFertig.SelectedItem = "Stability"
             PriPerk1.Items.Clear()
             PriPerk1.Items.Add("Red Dot Sight")
@@ -421,6 +424,7 @@ Partial Public Class Form1
             PriFertig.Items.Add("Focus")
             PriFertig.Items.Add("Speed")
             PriFertig.Items.Add("Damage")
+            PriFertig.Items.Add("Stability")
             PriFertig.SelectedItem = "Stability"
             PriPerk1.Items.Clear()
             PriPerk1.Items.Add("Red Dot Sight")
@@ -459,6 +463,7 @@ Partial Public Class Form1
             PriFertig.Items.Add("Focus")
             PriFertig.Items.Add("Speed")
             PriFertig.Items.Add("Damage")
+            PriFertig.Items.Add("Stability")
             PriFertig.SelectedItem = "Stability"
             PriPerk1.Items.Clear()
             PriPerk1.Items.Add("Red Dot Sight")
