@@ -338,6 +338,7 @@ Partial Public Class Form1
             PriFertig.Items.Add("Focus")
             PriFertig.Items.Add("Speed")
             PriFertig.Items.Add("Damage")
+            PriFertig.Items.Add("Stability")
             PriFertig.SelectedItem = "Stability"
             ' PriPerk1 and PriPerk2 get the same five options. Every rifle below fills them with
             ' this same set.
@@ -369,6 +370,7 @@ Partial Public Class Form1
             PriFertig.Items.Add("Focus")
             PriFertig.Items.Add("Speed")
             PriFertig.Items.Add("Damage")
+            PriFertig.Items.Add("Stability")
             PriFertig.SelectedItem = "Stability"
             PriPerk1.Items.Clear()
             PriPerk1.Items.Add("ACOG Scope")
@@ -397,6 +399,7 @@ Partial Public Class Form1
             PriFertig.Items.Add("Focus")
             PriFertig.Items.Add("Speed")
             PriFertig.Items.Add("Damage")
+            PriFertig.Items.Add("Stability")
             PriFertig.SelectedItem = "Stability"
             PriPerk1.Items.Clear()
             PriPerk1.Items.Add("ACOG Scope")
@@ -422,6 +425,7 @@ Partial Public Class Form1
             PriFertig.Items.Add("Focus")
             PriFertig.Items.Add("Speed")
             PriFertig.Items.Add("Damage")
+            PriFertig.Items.Add("Stability")
             PriFertig.SelectedItem = "Stability"
             PriPerk1.Items.Clear()
             PriPerk1.Items.Add("ACOG Scope")
@@ -447,6 +451,7 @@ Partial Public Class Form1
             PriFertig.Items.Add("Focus")
             PriFertig.Items.Add("Speed")
             PriFertig.Items.Add("Damage")
+            PriFertig.Items.Add("Stability")
             PriFertig.SelectedItem = "Stability"
             PriPerk1.Items.Clear()
             PriPerk1.Items.Add("ACOG Scope")
@@ -472,6 +477,7 @@ Partial Public Class Form1
             PriFertig.Items.Add("Focus")
             PriFertig.Items.Add("Speed")
             PriFertig.Items.Add("Damage")
+            PriFertig.Items.Add("Stability")
             PriFertig.SelectedItem = "Stability"
             PriPerk1.Items.Clear()
             PriPerk1.Items.Add("ACOG Scope")
