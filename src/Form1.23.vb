@@ -14,10 +14,9 @@ Partial Public Class Form1
         ' The five blocks differ only in that index, so a new proficiency has to be added to every
         ' block and to the preview list at the end.
         If lblCCA.Text = "CustomClass5" Then
-            ' Unlike every other choice, this writes a .weapon key instead of a .buff value.
-            ' Afterwards the edited line no longer holds the buff prefix. A later pick for this
-            ' class then edits the next line that starts with the prefix, or nothing when there is
-            ' none.
+            ' Like every other choice, this writes a .buff value, not a .weapon key.
+            ' Afterwards the edited line still starts with the buff prefix. A later pick for this
+            ' class then edits the same line again.
             If PriFertig.SelectedItem = "Attachment" Then
                 ' The array holds a single key, so the loop body runs exactly once. The key is a
                 ' prefix of the line, not the whole line.
@@ -29,7 +28,7 @@ Partial Public Class Form1
                         ' line stays in place behind the inserted text. Find gives the start of
                         ' the first occurrence, so one pick changes at most one line.
                         srcFFA.Select(srcFFA.Find(SuchIdS3_1), SuchIdS3_1.Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[4].class.weaponSetups.[0].weapon iw5_usas12 // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[4].class.weaponSetups.[0].buff specialty_bling // ["
                     End If
                 Next
             End If
@@ -116,9 +115,9 @@ Partial Public Class Form1
                 For Each SuchIdS3_1 As String In {"gameOpt defaultClasses.axis.[3].class.weaponSetups.[0].buff"} 'Class 4 Pri. Waffe 1
                     If srcFFA.Find(SuchIdS3_1, RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(SuchIdS3_1), SuchIdS3_1.Length)
-                        ' After this write, the buff prefix for axis.[3] is gone from this line,
+                        ' After this write, the buff prefix for axis.[3] still starts this line,
                         ' as in the CustomClass5 block.
-                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[3].class.weaponSetups.[0].weapon iw5_usas12 // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[3].class.weaponSetups.[0].buff specialty_bling // ["
                     End If
                 Next
             End If
@@ -194,7 +193,7 @@ Partial Public Class Form1
                 For Each SuchIdS3_1 As String In {"gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].buff"} 'Class 3 Pri. Waffe 1
                     If srcFFA.Find(SuchIdS3_1, RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(SuchIdS3_1), SuchIdS3_1.Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].weapon iw5_usas12 // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].buff specialty_bling // ["
                     End If
                 Next
             End If
@@ -270,7 +269,7 @@ Partial Public Class Form1
                 For Each SuchIdS3_1 As String In {"gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].buff"} 'Class 2 Pri. Waffe 1
                     If srcFFA.Find(SuchIdS3_1, RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(SuchIdS3_1), SuchIdS3_1.Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].weapon iw5_usas12 // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].buff specialty_bling // ["
                     End If
                 Next
             End If
@@ -346,7 +345,7 @@ Partial Public Class Form1
                 For Each SuchIdS3_1 As String In {"gameOpt defaultClasses.axis.[0].class.weaponSetups.[0].buff"} 'Class 1 Pri. Waffe 1
                     If srcFFA.Find(SuchIdS3_1, RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(SuchIdS3_1), SuchIdS3_1.Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[0].class.weaponSetups.[0].weapon iw5_usas12 // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[0].class.weaponSetups.[0].buff specialty_bling // ["
                     End If
                 Next
             End If
