@@ -9,7 +9,7 @@ Partial Public Class Form1
         If lblCCA.Text = "CustomClass5" Then
             ' A selection that matches none of the five names, or no selection at all, leaves this
             ' class's line unchanged.
-            If HandGun.SelectedItem = "Red Dot Sight" Then
+            If SecPerk.SelectedItem = "Red Dot Sight" Then
                 ' Only the key prefix is searched, not the whole line, so the match succeeds
                 ' whatever value follows it now. The array holds one key, so the loop body runs
                 ' once. Any keys added to it would each get the same replacement.
@@ -31,7 +31,7 @@ Partial Public Class Form1
                     End If
                 Next i
             End If
-            If HandGun.SelectedItem = "Silencer" Then
+            If SecPerk.SelectedItem = "Silencer" Then
                 Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[4].class.weaponSetups.[1].attachment.[0]"}
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -41,7 +41,7 @@ Partial Public Class Form1
                 Next
             End If
 
-            If HandGun.SelectedItem = "Holographic Sight" Then
+            If SecPerk.SelectedItem = "Holographic Sight" Then
                 Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[4].class.weaponSetups.[1].attachment.[0]"}
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -52,7 +52,7 @@ Partial Public Class Form1
 
             End If
 
-            If HandGun.SelectedItem = "Extended Mags" Then
+            If SecPerk.SelectedItem = "Extended Mags" Then
                 Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[4].class.weaponSetups.[1].attachment.[0]"}
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -62,7 +62,7 @@ Partial Public Class Form1
                 Next
 
             End If
-            If HandGun.SelectedItem = "Akimbo" Then
+            If SecPerk.SelectedItem = "Akimbo" Then
                 Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[4].class.weaponSetups.[1].attachment.[0]"}
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -76,7 +76,7 @@ Partial Public Class Form1
 
         ' This is the same pattern as the CustomClass5 block, but it edits slot [3].
         If lblCCA.Text = "CustomClass4" Then
-            If HandGun.SelectedItem = "Red Dot Sight" Then
+            If SecPerk.SelectedItem = "Red Dot Sight" Then
                 Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[3].class.weaponSetups.[1].attachment.[0]"}
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -85,7 +85,7 @@ Partial Public Class Form1
                     End If
                 Next i
             End If
-            If HandGun.SelectedItem = "Silencer" Then
+            If SecPerk.SelectedItem = "Silencer" Then
                 Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[3].class.weaponSetups.[1].attachment.[0]"}
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -95,7 +95,7 @@ Partial Public Class Form1
                 Next
             End If
 
-            If HandGun.SelectedItem = "Holographic Sight" Then
+            If SecPerk.SelectedItem = "Holographic Sight" Then
                 Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[3].class.weaponSetups.[1].attachment.[0]"}
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -106,7 +106,7 @@ Partial Public Class Form1
 
             End If
 
-            If HandGun.SelectedItem = "Extended Mags" Then
+            If SecPerk.SelectedItem = "Extended Mags" Then
                 Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[3].class.weaponSetups.[1].attachment.[0]"}
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -116,7 +116,7 @@ Partial Public Class Form1
                 Next
 
             End If
-            If HandGun.SelectedItem = "Akimbo" Then
+            If SecPerk.SelectedItem = "Akimbo" Then
                 Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[3].class.weaponSetups.[1].attachment.[0]"}
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -130,7 +130,7 @@ Partial Public Class Form1
 
         ' This is the same pattern, but it edits slot [2].
         If lblCCA.Text = "CustomClass3" Then
-            If HandGun.SelectedItem = "Red Dot Sight" Then
+            If SecPerk.SelectedItem = "Red Dot Sight" Then
                 Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[2].class.weaponSetups.[1].attachment.[0]"}
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -139,7 +139,7 @@ Partial Public Class Form1
                     End If
                 Next i
             End If
-            If HandGun.SelectedItem = "Silencer" Then
+            If SecPerk.SelectedItem = "Silencer" Then
                 Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[2].class.weaponSetups.[1].attachment.[0]"}
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -149,7 +149,7 @@ Partial Public Class Form1
                 Next
             End If
 
-            If HandGun.SelectedItem = "Holographic Sight" Then
+            If SecPerk.SelectedItem = "Holographic Sight" Then
                 Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[2].class.weaponSetups.[1].attachment.[0]"}
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -160,7 +160,7 @@ Partial Public Class Form1
 
             End If
 
-            If HandGun.SelectedItem = "Extended Mags" Then
+            If SecPerk.SelectedItem = "Extended Mags" Then
                 Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[2].class.weaponSetups.[1].attachment.[0]"}
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -170,7 +170,7 @@ Partial Public Class Form1
                 Next
 
             End If
-            If HandGun.SelectedItem = "Akimbo" Then
+            If SecPerk.SelectedItem = "Akimbo" Then
                 Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[2].class.weaponSetups.[1].attachment.[0]"}
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -184,7 +184,7 @@ Partial Public Class Form1
 
         ' This is the same pattern, but it edits slot [1].
         If lblCCA.Text = "CustomClass2" Then
-            If HandGun.SelectedItem = "Red Dot Sight" Then
+            If SecPerk.SelectedItem = "Red Dot Sight" Then
                 Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[1].class.weaponSetups.[1].attachment.[0]"}
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -193,7 +193,7 @@ Partial Public Class Form1
                     End If
                 Next i
             End If
-            If HandGun.SelectedItem = "Silencer" Then
+            If SecPerk.SelectedItem = "Silencer" Then
                 Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[1].class.weaponSetups.[1].attachment.[0]"}
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -203,7 +203,7 @@ Partial Public Class Form1
                 Next
             End If
 
-            If HandGun.SelectedItem = "Holographic Sight" Then
+            If SecPerk.SelectedItem = "Holographic Sight" Then
                 Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[1].class.weaponSetups.[1].attachment.[0]"}
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -214,7 +214,7 @@ Partial Public Class Form1
 
             End If
 
-            If HandGun.SelectedItem = "Extended Mags" Then
+            If SecPerk.SelectedItem = "Extended Mags" Then
                 Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[1].class.weaponSetups.[1].attachment.[0]"}
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -224,7 +224,7 @@ Partial Public Class Form1
                 Next
 
             End If
-            If HandGun.SelectedItem = "Akimbo" Then
+            If SecPerk.SelectedItem = "Akimbo" Then
                 Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[1].class.weaponSetups.[1].attachment.[0]"}
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -238,7 +238,7 @@ Partial Public Class Form1
 
         ' This is the same pattern, but it edits slot [0].
         If lblCCA.Text = "CustomClass1" Then
-            If HandGun.SelectedItem = "Red Dot Sight" Then
+            If SecPerk.SelectedItem = "Red Dot Sight" Then
                 Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[0].class.weaponSetups.[1].attachment.[0]"}
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -247,7 +247,7 @@ Partial Public Class Form1
                     End If
                 Next i
             End If
-            If HandGun.SelectedItem = "Silencer" Then
+            If SecPerk.SelectedItem = "Silencer" Then
                 Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[0].class.weaponSetups.[1].attachment.[0]"}
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -257,7 +257,7 @@ Partial Public Class Form1
                 Next
             End If
 
-            If HandGun.SelectedItem = "Holographic Sight" Then
+            If SecPerk.SelectedItem = "Holographic Sight" Then
                 Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[0].class.weaponSetups.[1].attachment.[0]"}
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -268,7 +268,7 @@ Partial Public Class Form1
 
             End If
 
-            If HandGun.SelectedItem = "Extended Mags" Then
+            If SecPerk.SelectedItem = "Extended Mags" Then
                 Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[0].class.weaponSetups.[1].attachment.[0]"}
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -278,7 +278,7 @@ Partial Public Class Form1
                 Next
 
             End If
-            If HandGun.SelectedItem = "Akimbo" Then
+            If SecPerk.SelectedItem = "Akimbo" Then
                 Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[0].class.weaponSetups.[1].attachment.[0]"}
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
@@ -325,12 +325,11 @@ Partial Public Class Form1
             For i As Integer = 0 To srchTxtCsName1.Length - 1
                 If srcFFA.Find(srchTxtCsName1(i), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(srchTxtCsName1(i)), srchTxtCsName1(i).Length)
-                    ' The text is appended directly after the key with no separator added. For
-                    ' example, "key Old" with the text box set to "Sniper" becomes "keySniper
-                    ' Old". An empty text box rewrites the key to itself, so the line is
-                    ' unchanged. A second click inserts the new text before the earlier one,
-                    ' because the key still matches at the same place.
-                    srcFFA.SelectedText = "gameOpt defaultClasses.axis.[4].class.name" & txtTC1Name.Text
+                    ' The text follows the key after a space, and the old value is commented
+                    ' out as with the attachments. For example, "key Old" with the text box set
+                    ' to "Sniper" becomes "key Sniper // [ Old". A second click inserts the new
+                    ' text before the earlier one, because the key still matches at the same place.
+                    srcFFA.SelectedText = "gameOpt defaultClasses.axis.[4].class.name " & txtTC1Name.Text & " // ["
                 End If
             Next i
         End If
@@ -341,7 +340,7 @@ Partial Public Class Form1
             For i As Integer = 0 To srchTxtCsName1.Length - 1
                 If srcFFA.Find(srchTxtCsName1(i), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(srchTxtCsName1(i)), srchTxtCsName1(i).Length)
-                    srcFFA.SelectedText = "gameOpt defaultClasses.axis.[3].class.name" & txtTC1Name.Text
+                    srcFFA.SelectedText = "gameOpt defaultClasses.axis.[3].class.name " & txtTC1Name.Text & " // ["
                 End If
             Next i
         End If
@@ -351,7 +350,7 @@ Partial Public Class Form1
             For i As Integer = 0 To srchTxtCsName1.Length - 1
                 If srcFFA.Find(srchTxtCsName1(i), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(srchTxtCsName1(i)), srchTxtCsName1(i).Length)
-                    srcFFA.SelectedText = "gameOpt defaultClasses.axis.[2].class.name" & txtTC1Name.Text
+                    srcFFA.SelectedText = "gameOpt defaultClasses.axis.[2].class.name " & txtTC1Name.Text & " // ["
                 End If
             Next i
         End If
@@ -362,7 +361,7 @@ Partial Public Class Form1
             For i As Integer = 0 To srchTxtCsName1.Length - 1
                 If srcFFA.Find(srchTxtCsName1(i), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(srchTxtCsName1(i)), srchTxtCsName1(i).Length)
-                    srcFFA.SelectedText = "gameOpt defaultClasses.axis.[1].class.name" & txtTC1Name.Text
+                    srcFFA.SelectedText = "gameOpt defaultClasses.axis.[1].class.name " & txtTC1Name.Text & " // ["
                 End If
             Next i
         End If
@@ -373,7 +372,7 @@ Partial Public Class Form1
             For i As Integer = 0 To srchTxtCsName1.Length - 1
                 If srcFFA.Find(srchTxtCsName1(i), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(srchTxtCsName1(i)), srchTxtCsName1(i).Length)
-                    srcFFA.SelectedText = "gameOpt defaultClasses.axis.[0].class.name" & txtTC1Name.Text
+                    srcFFA.SelectedText = "gameOpt defaultClasses.axis.[0].class.name " & txtTC1Name.Text & " // ["
                 End If
             Next i
         End If
