@@ -540,13 +540,14 @@ Partial Public Class Form1
             ' Clearing first keeps repeated weapon picks from appending a second copy of the list.
             ' Clearing also drops the current selection.
             PriFertig1.Items.Clear()
-            ' All ten rifles get the same six proficiency entries in the same order.
+            ' All ten rifles get the same seven proficiency entries in the same order.
             PriFertig1.Items.Add("Finish")
             PriFertig1.Items.Add("Kick")
             PriFertig1.Items.Add("Impact")
             PriFertig1.Items.Add("Attachment")
             PriFertig1.Items.Add("Focus")
             PriFertig1.Items.Add("Breath")
+            PriFertig1.Items.Add("Stability")
             PriFertig1.SelectedItem = "Stability"
             ' PriPerk11 and PriPerk21 receive identical lists. A change to one weapon's attachment
             ' list has to be made in both.
@@ -587,6 +588,7 @@ Partial Public Class Form1
             PriFertig1.Items.Add("Attachment")
             PriFertig1.Items.Add("Focus")
             PriFertig1.Items.Add("Breath")
+            PriFertig1.Items.Add("Stability")
             PriFertig1.SelectedItem = "Stability"
             PriPerk11.Items.Clear()
             PriPerk11.Items.Add("Red Dot Sight")
@@ -628,6 +630,7 @@ Partial Public Class Form1
             PriFertig1.Items.Add("Attachment")
             PriFertig1.Items.Add("Focus")
             PriFertig1.Items.Add("Breath")
+            PriFertig1.Items.Add("Stability")
             PriFertig1.SelectedItem = "Stability"
             PriPerk11.Items.Clear()
             PriPerk11.Items.Add("Red Dot Sight")
@@ -664,6 +667,7 @@ Partial Public Class Form1
             PriFertig1.Items.Add("Attachment")
             PriFertig1.Items.Add("Focus")
             PriFertig1.Items.Add("Breath")
+            PriFertig1.Items.Add("Stability")
             PriFertig1.SelectedItem = "Stability"
             PriPerk11.Items.Clear()
             PriPerk11.Items.Add("Red Dot Sight")
@@ -699,6 +703,7 @@ Partial Public Class Form1
             PriFertig1.Items.Add("Attachment")
             PriFertig1.Items.Add("Focus")
             PriFertig1.Items.Add("Breath")
+            PriFertig1.Items.Add("Stability")
             PriFertig1.SelectedItem = "Stability"
             PriPerk11.Items.Clear()
             PriPerk11.Items.Add("Red Dot Sight")
@@ -736,6 +741,7 @@ Partial Public Class Form1
             PriFertig1.Items.Add("Attachment")
             PriFertig1.Items.Add("Focus")
             PriFertig1.Items.Add("Breath")
+            PriFertig1.Items.Add("Stability")
             PriFertig1.SelectedItem = "Stability"
             PriPerk11.Items.Clear()
             PriPerk11.Items.Add("Red Dot Sight")
@@ -771,6 +777,7 @@ Partial Public Class Form1
             PriFertig1.Items.Add("Attachment")
             PriFertig1.Items.Add("Focus")
             PriFertig1.Items.Add("Breath")
+            PriFertig1.Items.Add("Stability")
             PriFertig1.SelectedItem = "Stability"
             PriPerk11.Items.Clear()
             PriPerk11.Items.Add("Red Dot Sight")
@@ -806,6 +813,7 @@ Partial Public Class Form1
             PriFertig1.Items.Add("Attachment")
             PriFertig1.Items.Add("Focus")
             PriFertig1.Items.Add("Breath")
+            PriFertig1.Items.Add("Stability")
             PriFertig1.SelectedItem = "Stability"
             PriPerk11.Items.Clear()
             PriPerk11.Items.Add("Red Dot Sight")
@@ -843,6 +851,7 @@ Partial Public Class Form1
             PriFertig1.Items.Add("Attachment")
             PriFertig1.Items.Add("Focus")
             PriFertig1.Items.Add("Breath")
+            PriFertig1.Items.Add("Stability")
             PriFertig1.SelectedItem = "Stability"
             PriPerk11.Items.Clear()
             PriPerk11.Items.Add("Red Dot Sight")
@@ -879,6 +888,7 @@ Partial Public Class Form1
             PriFertig1.Items.Add("Attachment")
             PriFertig1.Items.Add("Focus")
             PriFertig1.Items.Add("Breath")
+            PriFertig1.Items.Add("Stability")
             PriFertig1.SelectedItem = "Stability"
             PriPerk11.Items.Clear()
             PriPerk11.Items.Add("Red Dot Sight")
