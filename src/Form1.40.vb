@@ -368,7 +368,7 @@ Partial Public Class Form1
         ' Reading My.Forms.Team1Class1 creates that form instance if it does not exist yet.
         If Sniper2.SelectedItem = "BARETTKAL.50" Then
             My.Forms.Team1Class1.ImgPri.Image = My.Resources.m82
-            ' Clearing first keeps the list from growing by seven entries on every selection
+            ' Clearing first keeps the list from growing by eight entries on every selection
             ' change. The entries come back in this order, which is the order the list shows them.
             PriFertig1.Items.Clear()
             PriFertig1.Items.Add("Finish")
@@ -378,6 +378,7 @@ Partial Public Class Form1
             PriFertig1.Items.Add("Focus")
             PriFertig1.Items.Add("Speed")
             PriFertig1.Items.Add("Damage")
+            PriFertig1.Items.Add("Stability")
             PriFertig1.SelectedItem = "Stability"
             ' PriPerk11 and PriPerk21 receive the same five entries, so both slots offer identical
             ' choices. Clearing them drops whatever was chosen there before, so a rifle change
@@ -409,6 +410,7 @@ Partial Public Class Form1
             PriFertig1.Items.Add("Focus")
             PriFertig1.Items.Add("Speed")
             PriFertig1.Items.Add("Damage")
+            PriFertig1.Items.Add("Stability")
             PriFertig1.SelectedItem = "Stability"
             PriPerk11.Items.Clear()
             PriPerk11.Items.Add("ACOG Scope")
@@ -436,6 +438,7 @@ Partial Public Class Form1
             PriFertig1.Items.Add("Focus")
             PriFertig1.Items.Add("Speed")
             PriFertig1.Items.Add("Damage")
+            PriFertig1.Items.Add("Stability")
             PriFertig1.SelectedItem = "Stability"
             PriPerk11.Items.Clear()
             PriPerk11.Items.Add("ACOG Scope")
@@ -461,6 +464,7 @@ Partial Public Class Form1
             PriFertig1.Items.Add("Focus")
             PriFertig1.Items.Add("Speed")
             PriFertig1.Items.Add("Damage")
+            PriFertig1.Items.Add("Stability")
             PriFertig1.SelectedItem = "Stability"
             PriPerk11.Items.Clear()
             PriPerk11.Items.Add("ACOG Scope")
@@ -488,6 +492,7 @@ Partial Public Class Form1
             PriFertig1.Items.Add("Focus")
             PriFertig1.Items.Add("Speed")
             PriFertig1.Items.Add("Damage")
+            PriFertig1.Items.Add("Stability")
             PriFertig1.SelectedItem = "Stability"
             PriPerk11.Items.Clear()
             PriPerk11.Items.Add("ACOG Scope")
@@ -513,6 +518,7 @@ Partial Public Class Form1
             PriFertig1.Items.Add("Focus")
             PriFertig1.Items.Add("Speed")
             PriFertig1.Items.Add("Damage")
+            PriFertig1.Items.Add("Stability")
             PriFertig1.SelectedItem = "Stability"
             PriPerk11.Items.Clear()
             PriPerk11.Items.Add("ACOG Scope")
