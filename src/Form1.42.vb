@@ -30,11 +30,10 @@ Partial Public Class Form1
                         ' Only the first occurrence is selected, and only as many characters as
                         ' the key itself. Anything after the key on that line stays in place.
                         srcFFA.Select(srcFFA.Find(rcPrimary(i)), rcPrimary(i).Length)
-                        ' Attachment writes the ".weapon iw5_usas12" key over the ".buff" key.
-                        ' Afterwards the buff key no longer starts that line. Later picks for this
-                        ' class find no match there unless another ".buff" occurrence exists
-                        ' further on in the text.
-                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].weapon iw5_usas12 // [")
+                        ' Attachment writes the attachment buff behind the ".buff" key.
+                        ' The buff key still starts that line, so later picks for this class
+                        ' find the same line again.
+                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].buff specialty_bling // [")
                     End If
                 Next
             End If
@@ -135,9 +134,8 @@ Partial Public Class Form1
                     If (srcFFA.Find(rcPrimary(i), RichTextBoxFinds.MatchCase) <> -1) Then
                         srcFFA.Select(srcFFA.Find(rcPrimary(i)), rcPrimary(i).Length)
                         ' Same as the other Attachment branches: the buff key of slot [3] is
-                        ' overwritten with a weapon key, so later buff picks for this class find
-                        ' no match on that line.
-                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].weapon iw5_usas12 // [")
+                        ' kept, so later buff picks for this class find that line again.
+                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].buff specialty_bling // [")
                     End If
                 Next
             End If
@@ -230,7 +228,7 @@ Partial Public Class Form1
                 For i = 0 To rcPrimary.Length - 1
                     If (srcFFA.Find(rcPrimary(i), RichTextBoxFinds.MatchCase) <> -1) Then
                         srcFFA.Select(srcFFA.Find(rcPrimary(i)), rcPrimary(i).Length)
-                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].weapon iw5_usas12 // [")
+                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].buff specialty_bling // [")
                     End If
                 Next
             End If
@@ -323,7 +321,7 @@ Partial Public Class Form1
                 For i = 0 To rcPrimary.Length - 1
                     If (srcFFA.Find(rcPrimary(i), RichTextBoxFinds.MatchCase) <> -1) Then
                         srcFFA.Select(srcFFA.Find(rcPrimary(i)), rcPrimary(i).Length)
-                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].weapon iw5_usas12 // [")
+                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].buff specialty_bling // [")
                     End If
                 Next
             End If
@@ -416,7 +414,7 @@ Partial Public Class Form1
                 For i = 0 To rcPrimary.Length - 1
                     If (srcFFA.Find(rcPrimary(i), RichTextBoxFinds.MatchCase) <> -1) Then
                         srcFFA.Select(srcFFA.Find(rcPrimary(i)), rcPrimary(i).Length)
-                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].weapon iw5_usas12 // [")
+                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].buff specialty_bling // [")
                     End If
                 Next
             End If
