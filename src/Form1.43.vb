@@ -1,6 +1,10 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
+    ' The entries this handler last removed from PriPerk21, and the entries it left there.
+    Private pri21Removed As Object() = {}
+    Private pri21Left As Object() = {}
+
     ''' <summary>
     ''' Runs on every change to PriPerk11's selection, including changes made from code. The Handles
     ''' clause wires it to PriPerk11, whatever the method name says. The first part writes the
@@ -626,9 +630,15 @@ Partial Public Class Form1
         End If
 
         ' From here on nothing depends on lblCCA1, so these steps run even when no settings line
-        ' was written. The preview shown is always Team1Class1.ImgAuf. This handler only removes
-        ' items from PriPerk21 and never adds any back, so removed entries stay gone after
-        ' PriPerk11 changes again.
+        ' was written. The preview shown is always Team1Class1.ImgAuf. The entries removed on the
+        ' last change come back at the end of PriPerk21, unless a weapon pick has refilled it
+        ' since, before the new choice removes its own.
+        If PriPerk21.Items.Cast(Of Object)().SequenceEqual(pri21Left) Then
+            For Each item As Object In pri21Removed
+                PriPerk21.Items.Add(item)
+            Next
+        End If
+        Dim pri21Before As Object() = PriPerk21.Items.Cast(Of Object)().ToArray()
         If PriPerk11.SelectedItem = "Red Dot Sight" Then
             Team1Class1.ImgAuf.Image = My.Resources.reddot
             ' The six sights are Red Dot Sight, HAMR Scope, ACOG Scope, Holographic Sight, Hybrid
@@ -746,5 +756,8 @@ Partial Public Class Form1
             Team1Class1.ImgAuf.Image = My.Resources.Rapid
             PriPerk21.Items.Remove("Rapid Fire")
         End If
+
+        pri21Left = PriPerk21.Items.Cast(Of Object)().ToArray()
+        pri21Removed = pri21Before.Except(pri21Left).ToArray()
     End Sub
 End Class
