@@ -14,7 +14,7 @@ Partial Public Class Form1
         If lblCCA1.Text = "CustomClass5" Then
             ' When no item is selected, SelectedItem is Nothing and none of the attachment
             ' branches match, so the text is left as it was.
-            If HandGun1.SelectedItem = "Red Dot Sight" Then
+            If SecPerk1.SelectedItem = "Red Dot Sight" Then
                 ' The array holds a single key, so the loop body runs exactly once.
                 Dim findclass3999(0) As String
                 findclass3999(0) = "gameOpt defaultClasses.allies.[4].class.weaponSetups.[1].attachment.[0]"
@@ -33,7 +33,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If HandGun1.SelectedItem = "Silencer" Then
+            If SecPerk1.SelectedItem = "Silencer" Then
                 Dim findclass3099(0) As String
                 findclass3099(0) = "gameOpt defaultClasses.allies.[4].class.weaponSetups.[1].attachment.[0]"
                 For h3 As Integer = 0 To findclass3099.Length - 1
@@ -43,7 +43,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If HandGun1.SelectedItem = "Holographic Sight" Then
+            If SecPerk1.SelectedItem = "Holographic Sight" Then
                 Dim findclass399(0) As String
                 findclass399(0) = "gameOpt defaultClasses.allies.[4].class.weaponSetups.[1].attachment.[0]"
                 For h3 As Integer = 0 To findclass399.Length - 1
@@ -54,7 +54,7 @@ Partial Public Class Form1
                 Next
             End If
             ' Extended Mags is written as the token xmags.
-            If HandGun1.SelectedItem = "Extended Mags" Then
+            If SecPerk1.SelectedItem = "Extended Mags" Then
                 Dim findclass989(0) As String
                 findclass989(0) = "gameOpt defaultClasses.allies.[4].class.weaponSetups.[1].attachment.[0]"
                 For h3 As Integer = 0 To findclass989.Length - 1
@@ -65,7 +65,7 @@ Partial Public Class Form1
                 Next
             End If
             ' Akimbo is written as the token akimbo.
-            If HandGun1.SelectedItem = "Akimbo" Then
+            If SecPerk1.SelectedItem = "Akimbo" Then
                 Dim findclass5099(0) As String
                 findclass5099(0) = "gameOpt defaultClasses.allies.[4].class.weaponSetups.[1].attachment.[0]"
                 For h3 As Integer = 0 To findclass5099.Length - 1
@@ -80,7 +80,7 @@ Partial Public Class Form1
         'Gewehr 2 -Aufmunition 1
         If lblCCA1.Text = "CustomClass4" Then
             ' This block follows the CustomClass5 pattern, but for CustomClass4 and allies.[3].
-            If HandGun1.SelectedItem = "Red Dot Sight" Then
+            If SecPerk1.SelectedItem = "Red Dot Sight" Then
                 Dim findclass389(0) As String
                 findclass389(0) = "gameOpt defaultClasses.allies.[3].class.weaponSetups.[1].attachment.[0]"
                 For h3 As Integer = 0 To findclass389.Length - 1
@@ -90,17 +90,17 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If HandGun1.SelectedItem = "Silencer" Then
+            If SecPerk1.SelectedItem = "Silencer" Then
                 Dim findclass2389(0) As String
                 findclass2389(0) = "gameOpt defaultClasses.allies.[3].class.weaponSetups.[1].attachment.[0]"
                 For h3 As Integer = 0 To findclass2389.Length - 1
                     If srcFFA.Find(findclass2389(h3), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(findclass2389(h3)), findclass2389(h3).Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[3].class.weaponSetups.[1].attachment.[0] silencer02 // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[3].class.weaponSetups.[1].attachment.[0] silencer // ["
                     End If
                 Next
             End If
-            If HandGun1.SelectedItem = "Holographic Sight" Then
+            If SecPerk1.SelectedItem = "Holographic Sight" Then
                 Dim findclass33389(0) As String
                 findclass33389(0) = "gameOpt defaultClasses.allies.[3].class.weaponSetups.[1].attachment.[0]"
                 For h3 As Integer = 0 To findclass33389.Length - 1
@@ -110,7 +110,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If HandGun1.SelectedItem = "Extended Mags" Then
+            If SecPerk1.SelectedItem = "Extended Mags" Then
                 Dim findclass3895(0) As String
                 findclass3895(0) = "gameOpt defaultClasses.allies.[3].class.weaponSetups.[1].attachment.[0]"
                 For h3 As Integer = 0 To findclass3895.Length - 1
@@ -120,7 +120,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If HandGun1.SelectedItem = "Akimbo" Then
+            If SecPerk1.SelectedItem = "Akimbo" Then
                 Dim findclass3476459(0) As String
                 findclass3476459(0) = "gameOpt defaultClasses.allies.[3].class.weaponSetups.[1].attachment.[0]"
                 For h3 As Integer = 0 To findclass3476459.Length - 1
@@ -135,7 +135,7 @@ Partial Public Class Form1
         'Gewehr 2 -Aufmunition 1
         If lblCCA1.Text = "CustomClass3" Then
             ' This block follows the same pattern for CustomClass3 and allies.[2].
-            If HandGun1.SelectedItem = "Red Dot Sight" Then
+            If SecPerk1.SelectedItem = "Red Dot Sight" Then
                 Dim findclass2222(0) As String
                 findclass2222(0) = "gameOpt defaultClasses.allies.[2].class.weaponSetups.[1].attachment.[0]"
                 For h3 As Integer = 0 To findclass2222.Length - 1
@@ -145,7 +145,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If HandGun1.SelectedItem = "Silencer" Then
+            If SecPerk1.SelectedItem = "Silencer" Then
                 Dim findclass2222334(0) As String
                 findclass2222334(0) = "gameOpt defaultClasses.allies.[2].class.weaponSetups.[1].attachment.[0]"
                 For h3 As Integer = 0 To findclass2222334.Length - 1
@@ -155,7 +155,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If HandGun1.SelectedItem = "Holographic Sight" Then
+            If SecPerk1.SelectedItem = "Holographic Sight" Then
                 Dim findclass22223(0) As String
                 findclass22223(0) = "gameOpt defaultClasses.allies.[2].class.weaponSetups.[1].attachment.[0]"
                 For h3 As Integer = 0 To findclass22223.Length - 1
@@ -165,7 +165,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If HandGun1.SelectedItem = "Extended Mags" Then
+            If SecPerk1.SelectedItem = "Extended Mags" Then
                 Dim findclass22233(0) As String
                 findclass22233(0) = "gameOpt defaultClasses.allies.[2].class.weaponSetups.[1].attachment.[0]"
                 For h3 As Integer = 0 To findclass22233.Length - 1
@@ -175,7 +175,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If HandGun1.SelectedItem = "Akimbo" Then
+            If SecPerk1.SelectedItem = "Akimbo" Then
                 Dim findclass22230(0) As String
                 findclass22230(0) = "gameOpt defaultClasses.allies.[2].class.weaponSetups.[1].attachment.[0]"
                 For h3 As Integer = 0 To findclass22230.Length - 1
@@ -190,7 +190,7 @@ Partial Public Class Form1
         'Gewehr 2 -Aufmunition 1
         If lblCCA1.Text = "CustomClass2" Then
             ' This block follows the same pattern for CustomClass2 and allies.[1].
-            If HandGun1.SelectedItem = "Red Dot Sight" Then
+            If SecPerk1.SelectedItem = "Red Dot Sight" Then
                 Dim findclass1111(0) As String
                 findclass1111(0) = "gameOpt defaultClasses.allies.[1].class.weaponSetups.[1].attachment.[0]"
                 For h3 As Integer = 0 To findclass1111.Length - 1
@@ -200,7 +200,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If HandGun1.SelectedItem = "Silencer" Then
+            If SecPerk1.SelectedItem = "Silencer" Then
                 Dim findclass01(0) As String
                 findclass01(0) = "gameOpt defaultClasses.allies.[1].class.weaponSetups.[1].attachment.[0]"
                 For h3 As Integer = 0 To findclass01.Length - 1
@@ -210,7 +210,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If HandGun1.SelectedItem = "Holographic Sight" Then
+            If SecPerk1.SelectedItem = "Holographic Sight" Then
                 Dim findclass00(0) As String
                 findclass00(0) = "gameOpt defaultClasses.allies.[1].class.weaponSetups.[1].attachment.[0]"
                 For h3 As Integer = 0 To findclass00.Length - 1
@@ -220,7 +220,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If HandGun1.SelectedItem = "Extended Mags" Then
+            If SecPerk1.SelectedItem = "Extended Mags" Then
                 Dim findclass0999(0) As String
                 findclass0999(0) = "gameOpt defaultClasses.allies.[1].class.weaponSetups.[1].attachment.[0]"
                 For h3 As Integer = 0 To findclass0999.Length - 1
@@ -230,7 +230,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If HandGun1.SelectedItem = "Akimbo" Then
+            If SecPerk1.SelectedItem = "Akimbo" Then
                 Dim findclass08(0) As String
                 findclass08(0) = "gameOpt defaultClasses.allies.[1].class.weaponSetups.[1].attachment.[0]"
                 For h3 As Integer = 0 To findclass08.Length - 1
@@ -245,7 +245,7 @@ Partial Public Class Form1
         'Gewehr 2 -Aufmunition 1
         If lblCCA1.Text = "CustomClass1" Then
             ' This block follows the same pattern for CustomClass1 and allies.[0].
-            If HandGun1.SelectedItem = "Red Dot Sight" Then
+            If SecPerk1.SelectedItem = "Red Dot Sight" Then
                 Dim findclass222(0) As String
                 findclass222(0) = "gameOpt defaultClasses.allies.[0].class.weaponSetups.[1].attachment.[0]"
                 For h3 As Integer = 0 To findclass222.Length - 1
@@ -255,7 +255,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If HandGun1.SelectedItem = "Silencer" Then
+            If SecPerk1.SelectedItem = "Silencer" Then
                 Dim findclass2333334(0) As String
                 findclass2333334(0) = "gameOpt defaultClasses.allies.[0].class.weaponSetups.[1].attachment.[0]"
                 For h3 As Integer = 0 To findclass2333334.Length - 1
@@ -265,7 +265,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If HandGun1.SelectedItem = "Holographic Sight" Then
+            If SecPerk1.SelectedItem = "Holographic Sight" Then
                 Dim findclass2232233(0) As String
                 findclass2232233(0) = "gameOpt defaultClasses.allies.[0].class.weaponSetups.[1].attachment.[0]"
                 For h3 As Integer = 0 To findclass2232233.Length - 1
@@ -275,7 +275,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If HandGun1.SelectedItem = "Extended Mags" Then
+            If SecPerk1.SelectedItem = "Extended Mags" Then
                 Dim findclass2223230(0) As String
                 findclass2223230(0) = "gameOpt defaultClasses.allies.[0].class.weaponSetups.[1].attachment.[0]"
                 For h3 As Integer = 0 To findclass2223230.Length - 1
@@ -285,7 +285,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If HandGun1.SelectedItem = "Akimbo" Then
+            If SecPerk1.SelectedItem = "Akimbo" Then
                 Dim findclass22230091(0) As String
                 findclass22230091(0) = "gameOpt defaultClasses.allies.[0].class.weaponSetups.[1].attachment.[0]"
                 For h3 As Integer = 0 To findclass22230091.Length - 1
