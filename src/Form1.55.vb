@@ -230,17 +230,17 @@ Partial Public Class Form1
         Dim priPassKeys() As String = New String() {"PriPass"}
         For u As Integer = 0 To priPassKeys.Length - 1
             If txtServerCFG.Find(priPassKeys(u), RichTextBoxFinds.MatchCase) <> -1 Then
-                txtServerCFG.Select(txtServerCFG.Find(priPassKeys(u)), priPassKeys(u).Length)
+                txtServerCFG.Select(txtServerCFG.Find(priPassKeys(u), RichTextBoxFinds.MatchCase), priPassKeys(u).Length)
                 ' The value goes between two copies of lblapo.Text. That label's text is written
                 ' into every line built here, so editing it changes the output format.
-                txtServerCFG.SelectedText = "seta sv_privatePassword" & ChrW(1) & lblapo.Text & txtPriPass.Text & lblapo.Text
+                txtServerCFG.SelectedText = "seta sv_privatePassword " & lblapo.Text & txtPriPass.Text & lblapo.Text
             End If
         Next
         Dim hostNameKeys() As String = New String() {"HostName"}
         For n As Integer = 0 To hostNameKeys.Length - 1
             If txtServerCFG.Find(hostNameKeys(n), RichTextBoxFinds.MatchCase) <> -1 Then
-                txtServerCFG.Select(txtServerCFG.Find(hostNameKeys(n)), hostNameKeys(n).Length)
-                txtServerCFG.SelectedText = "seta sv_hostname" & ChrW(1) & lblapo.Text & txtHostName.Text & lblapo.Text
+                txtServerCFG.Select(txtServerCFG.Find(hostNameKeys(n), RichTextBoxFinds.MatchCase), hostNameKeys(n).Length)
+                txtServerCFG.SelectedText = "seta sv_hostname " & lblapo.Text & txtHostName.Text & lblapo.Text
             End If
         Next
         ' "Slots" is also found inside "PriSlots". The template must have "Slots" before
@@ -249,32 +249,32 @@ Partial Public Class Form1
         Dim slotsKeys() As String = New String() {"Slots"}
         For t As Integer = 0 To slotsKeys.Length - 1
             If txtServerCFG.Find(slotsKeys(t), RichTextBoxFinds.MatchCase) <> -1 Then
-                txtServerCFG.Select(txtServerCFG.Find(slotsKeys(t)), slotsKeys(t).Length)
+                txtServerCFG.Select(txtServerCFG.Find(slotsKeys(t), RichTextBoxFinds.MatchCase), slotsKeys(t).Length)
                 ' The TrackBar value is an Integer and is joined as its decimal text, for example
                 ' 18 gives "18".
-                txtServerCFG.SelectedText = "seta sv_maxclients" & ChrW(1) & lblapo.Text & TrackBar1.Value & lblapo.Text
+                txtServerCFG.SelectedText = "seta sv_maxclients " & lblapo.Text & TrackBar1.Value & lblapo.Text
             End If
         Next
         Dim priSlotsKeys() As String = New String() {"PriSlots"}
         For q As Integer = 0 To priSlotsKeys.Length - 1
             If txtServerCFG.Find(priSlotsKeys(q), RichTextBoxFinds.MatchCase) <> -1 Then
-                txtServerCFG.Select(txtServerCFG.Find(priSlotsKeys(q)), priSlotsKeys(q).Length)
-                txtServerCFG.SelectedText = "seta sv_privateClients" & ChrW(1) & lblapo.Text & TrackBar2.Value & lblapo.Text
+                txtServerCFG.Select(txtServerCFG.Find(priSlotsKeys(q), RichTextBoxFinds.MatchCase), priSlotsKeys(q).Length)
+                txtServerCFG.SelectedText = "seta sv_privateClients " & lblapo.Text & TrackBar2.Value & lblapo.Text
             End If
         Next
         ' The template placeholder must be spelled exactly "SeverPW" with this casing to be found.
         Dim serverPwKeys() As String = New String() {"SeverPW"}
         For s As Integer = 0 To serverPwKeys.Length - 1
             If txtServerCFG.Find(serverPwKeys(s), RichTextBoxFinds.MatchCase) <> -1 Then
-                txtServerCFG.Select(txtServerCFG.Find(serverPwKeys(s)), serverPwKeys(s).Length)
-                txtServerCFG.SelectedText = "seta g_password" & ChrW(1) & lblapo.Text & txtServerPW.Text & lblapo.Text
+                txtServerCFG.Select(txtServerCFG.Find(serverPwKeys(s), RichTextBoxFinds.MatchCase), serverPwKeys(s).Length)
+                txtServerCFG.SelectedText = "seta g_password " & lblapo.Text & txtServerPW.Text & lblapo.Text
             End If
         Next
         Dim rconPwKeys() As String = New String() {"RconPW"}
         For r As Integer = 0 To rconPwKeys.Length - 1
             If txtServerCFG.Find(rconPwKeys(r), RichTextBoxFinds.MatchCase) <> -1 Then
-                txtServerCFG.Select(txtServerCFG.Find(rconPwKeys(r)), rconPwKeys(r).Length)
-                txtServerCFG.SelectedText = "seta rcon_password" & ChrW(1) & lblapo.Text & txtRconPW.Text & lblapo.Text
+                txtServerCFG.Select(txtServerCFG.Find(rconPwKeys(r), RichTextBoxFinds.MatchCase), rconPwKeys(r).Length)
+                txtServerCFG.SelectedText = "seta rcon_password " & lblapo.Text & txtRconPW.Text & lblapo.Text
             End If
         Next
         ' The three voice choices give 0, 1 and 2. If the selected item matches none of them, or
@@ -283,8 +283,8 @@ Partial Public Class Form1
             Dim voiceOffKeys() As String = New String() {"Voice"}
             For s As Integer = 0 To voiceOffKeys.Length - 1
                 If txtServerCFG.Find(voiceOffKeys(s), RichTextBoxFinds.MatchCase) <> -1 Then
-                    txtServerCFG.Select(txtServerCFG.Find(voiceOffKeys(s)), voiceOffKeys(s).Length)
-                    txtServerCFG.SelectedText = "seta sv_voice" & ChrW(1) & lblapo.Text & "0" & lblapo.Text
+                    txtServerCFG.Select(txtServerCFG.Find(voiceOffKeys(s), RichTextBoxFinds.MatchCase), voiceOffKeys(s).Length)
+                    txtServerCFG.SelectedText = "seta sv_voice " & lblapo.Text & "0" & lblapo.Text
                 End If
             Next
         End If
@@ -292,8 +292,8 @@ Partial Public Class Form1
             Dim voiceAllKeys() As String = New String() {"Voice"}
             For a As Integer = 0 To voiceAllKeys.Length - 1
                 If txtServerCFG.Find(voiceAllKeys(a), RichTextBoxFinds.MatchCase) <> -1 Then
-                    txtServerCFG.Select(txtServerCFG.Find(voiceAllKeys(a)), voiceAllKeys(a).Length)
-                    txtServerCFG.SelectedText = "seta sv_voice" & ChrW(1) & lblapo.Text & "1" & lblapo.Text
+                    txtServerCFG.Select(txtServerCFG.Find(voiceAllKeys(a), RichTextBoxFinds.MatchCase), voiceAllKeys(a).Length)
+                    txtServerCFG.SelectedText = "seta sv_voice " & lblapo.Text & "1" & lblapo.Text
                 End If
             Next
         End If
@@ -301,8 +301,8 @@ Partial Public Class Form1
             Dim voiceTeamKeys() As String = New String() {"Voice"}
             For b As Integer = 0 To voiceTeamKeys.Length - 1
                 If txtServerCFG.Find(voiceTeamKeys(b), RichTextBoxFinds.MatchCase) <> -1 Then
-                    txtServerCFG.Select(txtServerCFG.Find(voiceTeamKeys(b)), voiceTeamKeys(b).Length)
-                    txtServerCFG.SelectedText = "seta sv_voice" & ChrW(1) & lblapo.Text & "2" & lblapo.Text
+                    txtServerCFG.Select(txtServerCFG.Find(voiceTeamKeys(b), RichTextBoxFinds.MatchCase), voiceTeamKeys(b).Length)
+                    txtServerCFG.SelectedText = "seta sv_voice " & lblapo.Text & "2" & lblapo.Text
                 End If
             Next
         End If
@@ -311,8 +311,8 @@ Partial Public Class Form1
             Dim voteYesKeys() As String = New String() {"Vote"}
             For c As Integer = 0 To voteYesKeys.Length - 1
                 If txtServerCFG.Find(voteYesKeys(c), RichTextBoxFinds.MatchCase) <> -1 Then
-                    txtServerCFG.Select(txtServerCFG.Find(voteYesKeys(c)), voteYesKeys(c).Length)
-                    txtServerCFG.SelectedText = "seta g_allowVote" & ChrW(1) & lblapo.Text & "1" & lblapo.Text
+                    txtServerCFG.Select(txtServerCFG.Find(voteYesKeys(c), RichTextBoxFinds.MatchCase), voteYesKeys(c).Length)
+                    txtServerCFG.SelectedText = "seta g_allowVote " & lblapo.Text & "1" & lblapo.Text
                 End If
             Next
         End If
@@ -320,8 +320,8 @@ Partial Public Class Form1
             Dim voteNoKeys() As String = New String() {"Vote"}
             For f As Integer = 0 To voteNoKeys.Length - 1
                 If txtServerCFG.Find(voteNoKeys(f), RichTextBoxFinds.MatchCase) <> -1 Then
-                    txtServerCFG.Select(txtServerCFG.Find(voteNoKeys(f)), voteNoKeys(f).Length)
-                    txtServerCFG.SelectedText = "seta g_allowVote" & ChrW(1) & lblapo.Text & "0" & lblapo.Text
+                    txtServerCFG.Select(txtServerCFG.Find(voteNoKeys(f), RichTextBoxFinds.MatchCase), voteNoKeys(f).Length)
+                    txtServerCFG.SelectedText = "seta g_allowVote " & lblapo.Text & "0" & lblapo.Text
                 End If
             Next
         End If
@@ -330,8 +330,8 @@ Partial Public Class Form1
             Dim deadChatYesKeys() As String = New String() {"DeadChat"}
             For g As Integer = 0 To deadChatYesKeys.Length - 1
                 If txtServerCFG.Find(deadChatYesKeys(g), RichTextBoxFinds.MatchCase) <> -1 Then
-                    txtServerCFG.Select(txtServerCFG.Find(deadChatYesKeys(g)), deadChatYesKeys(g).Length)
-                    txtServerCFG.SelectedText = "seta g_deadChat" & ChrW(1) & lblapo.Text & "1" & lblapo.Text
+                    txtServerCFG.Select(txtServerCFG.Find(deadChatYesKeys(g), RichTextBoxFinds.MatchCase), deadChatYesKeys(g).Length)
+                    txtServerCFG.SelectedText = "seta g_deadChat " & lblapo.Text & "1" & lblapo.Text
                 End If
             Next
         End If
@@ -339,8 +339,8 @@ Partial Public Class Form1
             Dim deadChatNoKeys() As String = New String() {"DeadChat"}
             For h As Integer = 0 To deadChatNoKeys.Length - 1
                 If txtServerCFG.Find(deadChatNoKeys(h), RichTextBoxFinds.MatchCase) <> -1 Then
-                    txtServerCFG.Select(txtServerCFG.Find(deadChatNoKeys(h)), deadChatNoKeys(h).Length)
-                    txtServerCFG.SelectedText = "seta g_deadChat" & ChrW(1) & lblapo.Text & "0" & lblapo.Text
+                    txtServerCFG.Select(txtServerCFG.Find(deadChatNoKeys(h), RichTextBoxFinds.MatchCase), deadChatNoKeys(h).Length)
+                    txtServerCFG.SelectedText = "seta g_deadChat " & lblapo.Text & "0" & lblapo.Text
                 End If
             Next
         End If
@@ -348,8 +348,8 @@ Partial Public Class Form1
         Dim banKeys() As String = New String() {"Ban"}
         For v As Integer = 0 To banKeys.Length - 1
             If txtServerCFG.Find(banKeys(v), RichTextBoxFinds.MatchCase) <> -1 Then
-                txtServerCFG.Select(txtServerCFG.Find(banKeys(v)), banKeys(v).Length)
-                txtServerCFG.SelectedText = "seta sv_kickBanTime" & ChrW(1) & lblapo.Text & TrackBar3.Value & lblapo.Text
+                txtServerCFG.Select(txtServerCFG.Find(banKeys(v), RichTextBoxFinds.MatchCase), banKeys(v).Length)
+                txtServerCFG.SelectedText = "seta sv_kickBanTime " & lblapo.Text & TrackBar3.Value & lblapo.Text
             End If
         Next
         ' If neither "Yes" nor "No" is selected, the "Flood" placeholder is left as is.
@@ -357,8 +357,8 @@ Partial Public Class Form1
             Dim floodYesKeys() As String = New String() {"Flood"}
             For m As Integer = 0 To floodYesKeys.Length - 1
                 If txtServerCFG.Find(floodYesKeys(m), RichTextBoxFinds.MatchCase) <> -1 Then
-                    txtServerCFG.Select(txtServerCFG.Find(floodYesKeys(m)), floodYesKeys(m).Length)
-                    txtServerCFG.SelectedText = "seta sv_floodProtect" & ChrW(1) & lblapo.Text & "1" & lblapo.Text
+                    txtServerCFG.Select(txtServerCFG.Find(floodYesKeys(m), RichTextBoxFinds.MatchCase), floodYesKeys(m).Length)
+                    txtServerCFG.SelectedText = "seta sv_floodProtect " & lblapo.Text & "1" & lblapo.Text
                 End If
             Next
         End If
@@ -366,36 +366,35 @@ Partial Public Class Form1
             Dim floodNoKeys() As String = New String() {"Flood"}
             For l As Integer = 0 To floodNoKeys.Length - 1
                 If txtServerCFG.Find(floodNoKeys(l), RichTextBoxFinds.MatchCase) <> -1 Then
-                    txtServerCFG.Select(txtServerCFG.Find(floodNoKeys(l)), floodNoKeys(l).Length)
-                    txtServerCFG.SelectedText = "seta sv_floodProtect" & ChrW(1) & lblapo.Text & "0" & lblapo.Text
+                    txtServerCFG.Select(txtServerCFG.Find(floodNoKeys(l), RichTextBoxFinds.MatchCase), floodNoKeys(l).Length)
+                    txtServerCFG.SelectedText = "seta sv_floodProtect " & lblapo.Text & "0" & lblapo.Text
                 End If
             Next
         End If
         Dim afkKeys() As String = New String() {"AFK"}
         For k As Integer = 0 To afkKeys.Length - 1
             If txtServerCFG.Find(afkKeys(k), RichTextBoxFinds.MatchCase) <> -1 Then
-                txtServerCFG.Select(txtServerCFG.Find(afkKeys(k)), afkKeys(k).Length)
-                txtServerCFG.SelectedText = "seta g_inactivity" & ChrW(1) & lblapo.Text & TrackBar4.Value & lblapo.Text
+                txtServerCFG.Select(txtServerCFG.Find(afkKeys(k), RichTextBoxFinds.MatchCase), afkKeys(k).Length)
+                txtServerCFG.SelectedText = "seta g_inactivity " & lblapo.Text & TrackBar4.Value & lblapo.Text
             End If
         Next
         Dim mapRotationKeys() As String = New String() {"MapRO"}
         For r As Integer = 0 To mapRotationKeys.Length - 1
             If txtServerCFG.Find(mapRotationKeys(r), RichTextBoxFinds.MatchCase) <> -1 Then
-                txtServerCFG.Select(txtServerCFG.Find(mapRotationKeys(r)), mapRotationKeys(r).Length)
+                txtServerCFG.Select(txtServerCFG.Find(mapRotationKeys(r), RichTextBoxFinds.MatchCase), mapRotationKeys(r).Length)
                 ' txtMapRo's text goes in unchanged between the lblapo.Text copies.
-                txtServerCFG.SelectedText = "seta sv_maprotation" & ChrW(1) & lblapo.Text & txtMapRo.Text & lblapo.Text
+                txtServerCFG.SelectedText = "seta sv_maprotation " & lblapo.Text & txtMapRo.Text & lblapo.Text
             End If
         Next
         ' This filter limits the dialog to .cfg files.
         SaveServerCFG.Filter = "cfg(*.cfg)| *.cfg"
-        Save.FileName = "server"
+        SaveServerCFG.FileName = "server"
         ' The placeholders above are already replaced before this dialog opens, so cancelling
-        ' still leaves txtServerCFG changed.
-        SaveServerCFG.ShowDialog()
-        ' An empty FileName skips the write. A non-empty one gets the whole txtServerCFG text, and
-        ' Append False means any existing file there is overwritten.
-        If Not SaveServerCFG.FileName = "" Then
-            FileOpen(1, Save.FileName, OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
+        ' still leaves txtServerCFG changed. Cancelling or an empty FileName skips the write. A
+        ' non-empty one gets the whole txtServerCFG text, and Append False means any existing file
+        ' there is overwritten.
+        If SaveServerCFG.ShowDialog() = System.Windows.Forms.DialogResult.OK AndAlso Not SaveServerCFG.FileName = "" Then
+            FileOpen(1, SaveServerCFG.FileName, OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
             FileClose(1)
             My.Computer.FileSystem.WriteAllText(SaveServerCFG.FileName, txtServerCFG.Text, False)
         End If
