@@ -108,11 +108,10 @@ vbNewLine & txtMission.Text & vbNewLine & txtBootLeg.Text & vbNewLine & txtLockD
 
         ' The filter takes the form "description|pattern".
         SaveMapCycle1.Filter = "dspl(*.dspl)| *.dspl"
-        Save.FileName = "server"
-        SaveMapCycle1.ShowDialog()
-        ' An empty FileName means no file name was chosen, and nothing is written.
-        If SaveMapCycle1.FileName <> "" Then
-            FileOpen(1, Save.FileName, OpenMode.Output)
+        SaveMapCycle1.FileName = "server"
+        ' Nothing is written unless the user confirms a file name in the dialog.
+        If SaveMapCycle1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            FileOpen(1, SaveMapCycle1.FileName, OpenMode.Output)
             FileClose(1)
             ' Passing False for append replaces any existing file content with the built text.
             My.Computer.FileSystem.WriteAllText(SaveMapCycle1.FileName, SaveMapCyCle.Text, False)
