@@ -17,6 +17,10 @@ Partial Public Class Form1
         Select Case e.Argument
             Case True
                 For i As Integer = 0 To 449
+                    If bgw.CancellationPending Then
+                        e.Cancel = True
+                        Exit For
+                    End If
                     ' The width goes in UserState, and the handler reads it from there. The
                     ' percent argument carries the same number only as a copy.
                     bgw.ReportProgress(i, i)
@@ -24,6 +28,10 @@ Partial Public Class Form1
                 Next
             Case False
                 For i As Integer = 449 To 0 Step -1
+                    If bgw.CancellationPending Then
+                        e.Cancel = True
+                        Exit For
+                    End If
                     bgw.ReportProgress(i, i)
                     Thread.Sleep(20)
                 Next
@@ -73,7 +81,7 @@ Partial Public Class Form1
 
     Private Sub MButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MButton3.Click
         Save.Filter = "dsr(*.dsr)| *.dsr"
-        Save.ShowDialog()
+        If Save.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         ' An empty FileName means no file was chosen, so nothing is written.
         If (Save.FileName <> "") Then
             FileOpen(1, Save.FileName, OpenMode.Output)
