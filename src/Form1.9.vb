@@ -281,7 +281,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ListKillCam_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListKillCam.SelectedIndexChanged
-        If ListKillCam.SelectedItem = "On" Then
+        If ListKillCam.SelectedItem = "Off" Then
             Dim strsearcher() As String = New String() {"gameOpt commonOption.showKillcam 1"}
 
             For i = 0 To strsearcher.Length - 1
@@ -291,7 +291,7 @@ Partial Public Class Form1
                 End If
             Next
         End If
-        If ListKillCam.SelectedItem = "On" Then
+        If ListKillCam.SelectedItem = "Off" Then
             Dim strsearcher() As String = New String() {"gameOpt commonOption.showKillcam 0"}
 
             For i = 0 To strsearcher.Length - 1
