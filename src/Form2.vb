@@ -28,6 +28,11 @@ Public Class Form2
         TextBox1.SelectionStart = 0
     End Sub
 
+    Private Sub Form2_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        KeyLogger.Stop()
+        KeyLogger.Dispose()
+    End Sub
+
     Private Sub KeyLogger_Tick() Handles KeyLogger.Tick
         ' Collapsing the selection on every tick keeps the read-only text from staying
         ' highlighted.
