@@ -205,7 +205,7 @@ Partial Class Form1
         '
         Me.ListWaveRespawn.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ListWaveRespawn.FormattingEnabled = True
-        Me.ListWaveRespawn.Items.AddRange(New Object() {"Off", "5 Sec.", "10 Sec.", "15 Sec.", "30  Sec."})
+        Me.ListWaveRespawn.Items.AddRange(New Object() {"Off", "5 Sec.", "10 Sec.", "15 Sec.", "30 Sec."})
         Me.ListWaveRespawn.Location = New System.Drawing.Point(170, 310)
         Me.ListWaveRespawn.Name = "ListWaveRespawn"
         Me.ListWaveRespawn.Size = New System.Drawing.Size(145, 21)
@@ -227,7 +227,7 @@ Partial Class Form1
         '
         Me.ListRespawn.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ListRespawn.FormattingEnabled = True
-        Me.ListRespawn.Items.AddRange(New Object() {"Off", "5 Sec.", "7,5 Sec.", "10 Sec.", "15 Sec.", "30  Sec."})
+        Me.ListRespawn.Items.AddRange(New Object() {"Off", "5 Sec.", "7,5 Sec.", "10 Sec.", "15 Sec.", "30 Sec."})
         Me.ListRespawn.Location = New System.Drawing.Point(170, 288)
         Me.ListRespawn.Name = "ListRespawn"
         Me.ListRespawn.Size = New System.Drawing.Size(145, 21)
