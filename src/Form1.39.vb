@@ -282,6 +282,7 @@ Partial Public Class Form1
             PriFertig1.Items.Add("Focus")
             PriFertig1.Items.Add("Speed")
             PriFertig1.Items.Add("Damage")
+            PriFertig1.Items.Add("Stability")
             PriFertig1.SelectedItem = "Stability"
 
             ' The first attachment list has 12 entries, including "Rapid Fire".
@@ -327,6 +328,7 @@ Partial Public Class Form1
             PriFertig1.Items.Add("Focus")
             PriFertig1.Items.Add("Speed")
             PriFertig1.Items.Add("Damage")
+            PriFertig1.Items.Add("Stability")
             PriFertig1.SelectedItem = "Stability"
 
             PriPerk11.Items.Clear()
@@ -368,6 +370,7 @@ Partial Public Class Form1
             PriFertig1.Items.Add("Focus")
             PriFertig1.Items.Add("Speed")
             PriFertig1.Items.Add("Damage")
+            PriFertig1.Items.Add("Stability")
             PriFertig1.SelectedItem = "Stability"
 
             PriPerk11.Items.Clear()
@@ -409,6 +412,7 @@ Partial Public Class Form1
             PriFertig1.Items.Add("Focus")
             PriFertig1.Items.Add("Speed")
             PriFertig1.Items.Add("Damage")
+            PriFertig1.Items.Add("Stability")
             PriFertig1.SelectedItem = "Stability"
 
             PriPerk11.Items.Clear()
@@ -450,6 +454,7 @@ Partial Public Class Form1
             PriFertig1.Items.Add("Focus")
             PriFertig1.Items.Add("Speed")
             PriFertig1.Items.Add("Damage")
+            PriFertig1.Items.Add("Stability")
             PriFertig1.SelectedItem = "Stability"
 
             PriPerk11.Items.Clear()
