@@ -1,6 +1,10 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
+    ' The entries this handler last removed from PriPerk2, and the entries it left there.
+    Private pri2Removed As Object() = {}
+    Private pri2Left As Object() = {}
+
     ''' <summary>
     ''' Handles a change of the first primary attachment. It works in three steps. It rewrites the
     ''' attachment token in srcFFA for the class named by lblCCA, sets the preview image, and
@@ -662,9 +666,15 @@ Partial Public Class Form1
             End If
         End If
         ' The preview and the PriPerk2 pruning run for every class, and they always target
-        ' Team1Class1.ImgAuf whatever lblCCA holds. This handler only removes entries. An item
-        ' taken out by an earlier choice stays out of PriPerk2 after PriPerk1 changes to something
-        ' else.
+        ' Team1Class1.ImgAuf whatever lblCCA holds. The entries removed on the last change come
+        ' back at the end of PriPerk2, unless a weapon pick has refilled it since, before the new
+        ' choice removes its own.
+        If PriPerk2.Items.Cast(Of Object)().SequenceEqual(pri2Left) Then
+            For Each item As Object In pri2Removed
+                PriPerk2.Items.Add(item)
+            Next
+        End If
+        Dim pri2Before As Object() = PriPerk2.Items.Cast(Of Object)().ToArray()
         If PriPerk1.SelectedItem = "Red Dot Sight" Then
             Team1Class1.ImgAuf.Image = My.Resources.reddot
             ' Any optic choice (Red Dot Sight, HAMR Scope, ACOG Scope, Holographic Sight, Hybrid
@@ -757,5 +767,7 @@ Partial Public Class Form1
             Team1Class1.ImgAuf.Image = My.Resources.Rapid
             PriPerk2.Items.Remove("Rapid Fire")
         End If
+        pri2Left = PriPerk2.Items.Cast(Of Object)().ToArray()
+        pri2Removed = pri2Before.Except(pri2Left).ToArray()
     End Sub
 End Class
