@@ -317,9 +317,8 @@ Partial Public Class Form1
     ''' <summary>
     ''' Writes the typed class name onto the name line of the class chosen by lblCCA1.Text, using
     ''' the same label-to-index mapping as the attachment handler. Only the key is selected, so any
-    ''' existing name stays after the inserted text. An empty text box replaces the key with itself
-    ''' and leaves the text unchanged. Only the first matching line is touched, and a missing key
-    ''' changes nothing.
+    ''' existing name stays after the inserted text. Only the first matching line is touched, and a
+    ''' missing key changes nothing.
     ''' </summary>
     Private Sub btnSetTC1Name_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetTC1.Click
         If lblCCA1.Text = "CustomClass5" Then
@@ -328,9 +327,9 @@ Partial Public Class Form1
             For h3 As Integer = 0 To findclass3.Length - 1
                 If srcFFA.Find(findclass3(h3), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(findclass3(h3)), findclass3(h3).Length)
-                    ' txtTC2Name.Text is appended directly after the key, and its characters are
-                    ' used exactly as typed.
-                    srcFFA.SelectedText = "gameOpt defaultClasses.allies.[4].class.name" + txtTC2Name.Text
+                    ' txtTC2Name.Text follows the key after a space, as typed, and the old value
+                    ' is commented out behind it.
+                    srcFFA.SelectedText = "gameOpt defaultClasses.allies.[4].class.name " + txtTC2Name.Text + " // ["
                 End If
             Next
         End If
@@ -340,7 +339,7 @@ Partial Public Class Form1
             For h5 As Integer = 0 To findclass4.Length - 1
                 If srcFFA.Find(findclass4(h5), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(findclass4(h5)), findclass4(h5).Length)
-                    srcFFA.SelectedText = "gameOpt defaultClasses.allies.[3].class.name" + txtTC2Name.Text
+                    srcFFA.SelectedText = "gameOpt defaultClasses.allies.[3].class.name " + txtTC2Name.Text + " // ["
                 End If
             Next
         End If
@@ -350,7 +349,7 @@ Partial Public Class Form1
             For h6 As Integer = 0 To findclass5.Length - 1
                 If srcFFA.Find(findclass5(h6), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(findclass5(h6)), findclass5(h6).Length)
-                    srcFFA.SelectedText = "gameOpt defaultClasses.allies.[2].class.name" + txtTC2Name.Text
+                    srcFFA.SelectedText = "gameOpt defaultClasses.allies.[2].class.name " + txtTC2Name.Text + " // ["
                 End If
             Next
         End If
@@ -360,7 +359,7 @@ Partial Public Class Form1
             For h2 As Integer = 0 To findclass2.Length - 1
                 If srcFFA.Find(findclass2(h2), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(findclass2(h2)), findclass2(h2).Length)
-                    srcFFA.SelectedText = "gameOpt defaultClasses.allies.[1].class.name" + txtTC2Name.Text
+                    srcFFA.SelectedText = "gameOpt defaultClasses.allies.[1].class.name " + txtTC2Name.Text + " // ["
                 End If
             Next
         End If
@@ -371,7 +370,7 @@ Partial Public Class Form1
             For h As Integer = 0 To findclass.Length - 1
                 If srcFFA.Find(findclass(h), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(findclass(h)), findclass(h).Length)
-                    srcFFA.SelectedText = "gameOpt defaultClasses.allies.[0].class.name" + txtTC2Name.Text
+                    srcFFA.SelectedText = "gameOpt defaultClasses.allies.[0].class.name " + txtTC2Name.Text + " // ["
                 End If
             Next
         End If
