@@ -42,7 +42,19 @@ Public Class RecipeTests
             Assert.Equal("gameOpt commonOption.respawnDelay 10.0000", Ui.Line(f, "gameOpt commonOption.respawnDelay"))
             f.ListRespawn.SelectedItem = "5 Sec."
             Assert.Equal("gameOpt commonOption.respawnDelay 5.0000", Ui.Line(f, "gameOpt commonOption.respawnDelay"))
+            f.ListRespawn.SelectedItem = "7,5 Sec."
+            Assert.Equal("gameOpt commonOption.respawnDelay 7.5000", Ui.Line(f, "gameOpt commonOption.respawnDelay"))
+            f.ListRespawn.SelectedItem = "30 Sec."
+            Assert.Equal("gameOpt commonOption.respawnDelay 30.0000", Ui.Line(f, "gameOpt commonOption.respawnDelay"))
             Assert.Single(f.srcFFA.Lines.Where(Function(l) l.StartsWith("gameOpt commonOption.respawnDelay")))
+            Dim onOff() As ComboBox = {f.ListFF, f.ListForceSpawn, f.ListKillCam}
+            Dim keys() As String = {"gameOpt commonOption.friendlyFire", "gameOpt commonOption.forceRespawn", "gameOpt commonOption.showKillcam"}
+            For i As Integer = 0 To 2
+                onOff(i).SelectedItem = "On"
+                Assert.Equal(keys(i) & " 1", Ui.Line(f, keys(i)))
+                onOff(i).SelectedItem = "Off"
+                Assert.Equal(keys(i) & " 0", Ui.Line(f, keys(i)))
+            Next
         Finally
             f.Dispose()
         End Try
@@ -71,6 +83,18 @@ Public Class RecipeTests
             f.Assault.SelectedItem = "SCAR-L"
             Assert.StartsWith("gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].weapon iw5_scar // [", Ui.Line(f, "gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].weapon"))
             Assert.Equal("gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].weapon iw5_m4", Ui.Line(f, "gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].weapon"))
+            Assert.Equal("Stability", f.PriFertig.SelectedItem)
+            f.PriFertig.SelectedItem = "Attachment"
+            Assert.StartsWith("gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].buff specialty_bling // [", Ui.Line(f, "gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].buff"))
+            Assert.StartsWith("gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].weapon iw5_scar // [", Ui.Line(f, "gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].weapon"))
+            f.PriPerk1.SelectedItem = "Red Dot Sight"
+            Assert.DoesNotContain("ACOG Scope", f.PriPerk2.Items.Cast(Of String)())
+            f.PriPerk1.SelectedItem = "Silencer"
+            Assert.Contains("ACOG Scope", f.PriPerk2.Items.Cast(Of String)())
+            Assert.DoesNotContain("Silencer", f.PriPerk2.Items.Cast(Of String)())
+            f.HandGun.SelectedItem = "P99"
+            f.SecPerk.SelectedItem = "Akimbo"
+            Assert.StartsWith("gameOpt defaultClasses.axis.[2].class.weaponSetups.[1].attachment.[0] akimbo // [", Ui.Line(f, "gameOpt defaultClasses.axis.[2].class.weaponSetups.[1].attachment.[0]"))
         Finally
             f.Dispose()
         End Try

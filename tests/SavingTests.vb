@@ -6,7 +6,7 @@ Public Class SavingTests
     Public Sub New()
         Dir = Path.Combine(Path.GetTempPath(), "wts-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Dir)
-        ' The cfg and map cycle saves also open a file named "server" in the working folder.
+        ' A save must write the chosen file only, and nothing in the working folder.
         Environment.CurrentDirectory = Dir
     End Sub
 
@@ -27,6 +27,10 @@ Public Class SavingTests
             Assert.Equal(f.srcFFA.Text, saved)
             Assert.StartsWith("gametype dom", saved)
             Assert.Contains("gameOpt commonOption.timeLimit 30.0000 // [", saved)
+            f.ListTime.SelectedItem = "20 Min."
+            Ui.AnswerSaveDialog(Nothing)
+            Ui.Click(f.MButton3)
+            Assert.Equal(saved, File.ReadAllText(target))
         Finally
             f.Dispose()
         End Try
@@ -36,7 +40,7 @@ Public Class SavingTests
     Public Sub ServerConfigReplacesEveryPlaceholder()
         Dim f As Form1 = Ui.Start()
         Try
-            f.txtHostName.Text = "My Host"
+            f.txtHostName.Text = "My Urban Host"
             f.txtPriPass.Text = "pp"
             f.txtServerPW.Text = "sp"
             f.txtRconPW.Text = "rc"
@@ -56,9 +60,9 @@ Public Class SavingTests
             Ui.AnswerSaveDialog(target)
             Ui.Click(f.MButton21)
             Dim q As String = """"
-            Dim sep As String = ChrW(1)
+            Dim sep As String = " "
             Dim expected() As String = {
-                "seta sv_hostname" & sep & q & "My Host" & q, "seta sv_privatePassword" & sep & q & "pp" & q,
+                "seta sv_hostname" & sep & q & "My Urban Host" & q, "seta sv_privatePassword" & sep & q & "pp" & q,
                 "seta g_password" & sep & q & "sp" & q, "seta rcon_password" & sep & q & "rc" & q,
                 "seta sv_maxclients" & sep & q & "12" & q, "seta sv_privateClients" & sep & q & "2" & q,
                 "seta sv_voice" & sep & q & "2" & q, "seta g_allowVote" & sep & q & "0" & q,
@@ -66,6 +70,7 @@ Public Class SavingTests
                 "seta sv_floodProtect" & sep & q & "0" & q, "seta g_inactivity" & sep & q & "90" & q,
                 "seta sv_maprotation" & sep & q & "gametype war map mp_dome" & q}
             Assert.Equal(expected, File.ReadAllLines(target))
+            Assert.Equal({target}, Directory.GetFiles(Dir))
         Finally
             f.Dispose()
         End Try
@@ -95,6 +100,7 @@ Public Class SavingTests
             Assert.Equal("mp_village,TDM_mine,7", lines(2))
             Assert.Equal("mp_seatown,TDM_mine,7", lines(4))
             Assert.Equal(14, lines.Count(Function(l) l = ""))
+            Assert.Equal({target}, Directory.GetFiles(Dir))
         Finally
             f.Dispose()
         End Try

@@ -9,13 +9,13 @@ Public Class TeamPageTests
             Ui.Click(f.MButton19)
             f.txtTC2Name.Text = "Medic"
             Ui.Click(f.btnSetTC1)
-            Assert.StartsWith(Allies1 & "nameMedic", Ui.Line(f, Allies1 & "name"))
+            Assert.StartsWith(Allies1 & "name Medic // [", Ui.Line(f, Allies1 & "name"))
             Assert.Equal(Axis1 & "name ""Class 2""", Ui.Line(f, Axis1 & "name"))
             Ui.Click(f.MButton5)
             f.txtTC1Name.Text = "Scout"
             Ui.Click(f.btnSetTC1Name)
-            Assert.StartsWith(Axis1 & "nameScout", Ui.Line(f, Axis1 & "name"))
-            Assert.StartsWith(Allies1 & "nameMedic ", Ui.Line(f, Allies1 & "name"))
+            Assert.StartsWith(Axis1 & "name Scout // [", Ui.Line(f, Axis1 & "name"))
+            Assert.StartsWith(Allies1 & "name Medic // [", Ui.Line(f, Allies1 & "name"))
         Finally
             f.Dispose()
         End Try
@@ -105,6 +105,8 @@ Public Class TeamPageTests
             Assert.False(f.Launchers1.Visible)
             f.HandGun1.SelectedItem = "P99"
             Assert.StartsWith(Allies1 & "weaponSetups.[1].weapon iw5_p99 // [", Ui.Line(f, Allies1 & "weaponSetups.[1].weapon"))
+            f.SecPerk1.SelectedItem = "Silencer"
+            Assert.StartsWith(Allies1 & "weaponSetups.[1].attachment.[0] silencer // [", Ui.Line(f, Allies1 & "weaponSetups.[1].attachment.[0]"))
             f.ListSecin1.SelectedItem = "Launchers"
             Assert.True(f.Launchers1.Visible)
             Assert.False(f.SecPerk1.Visible)
