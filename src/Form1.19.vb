@@ -7,7 +7,7 @@ Partial Public Class Form1
     ''' the proficiency and attachment lists. The second job runs whatever lblCCA says, so the
     ''' display changes even when no config line was touched.
     ''' </summary>
-    Private Sub SuBMA_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SuBMA.SelectedIndexChanged
+    Private Sub SuBMA_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SuBMA.SelectedIndexChanged
         ' The label text must equal one of "CustomClass1" to "CustomClass5" exactly, or the config
         ' edit is skipped. Class N maps to axis index N − 1, so CustomClass5 edits axis.[4] and
         ' CustomClass1 edits axis.[0]. Only axis entries and only the first weapon setup, [0], are

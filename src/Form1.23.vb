@@ -8,7 +8,7 @@ Partial Public Class Form1
     ''' set from code, so any such assignment edits srcFFA as well. When lblCCA names none of the
     ''' five classes, only the preview part at the end takes effect.
     ''' </summary>
-    Private Sub PriFertig2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PriFertig.SelectedIndexChanged
+    Private Sub PriFertig_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PriFertig.SelectedIndexChanged
         ' CustomClass5 maps to axis.[4]. Each block below uses the class number minus one, so
         ' CustomClass1 maps to axis.[0]. Only weaponSetups.[0] of the axis entries is edited here.
         ' The five blocks differ only in that index, so a new proficiency has to be added to every

@@ -8,7 +8,7 @@ Partial Public Class Form1
     ''' changes nothing. If lblCCA holds text other than CustomClass1 to CustomClass5, the settings
     ''' text is left untouched.
     ''' </summary>
-    Private Sub MachinePistols_SelectedIndexChanged_1(sender As System.Object, e As System.EventArgs) Handles MachinePistols.SelectedIndexChanged
+    Private Sub MachinePistols_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles MachinePistols.SelectedIndexChanged
 
         ' Class numbers on the label start at 1, but the settings index starts at 0. For example,
         ' CustomClass5 writes axis.[4] and CustomClass1 writes axis.[0]. Every rewrite here

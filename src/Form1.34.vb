@@ -7,7 +7,7 @@ Partial Public Class Form1
     ''' display text of the pick, so renaming an item in HandGun without changing every matching
     ''' string here leaves the config, the picture and SecPerk unchanged.
     ''' </summary>
-    Private Sub HandGun_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles HandGun.SelectedIndexChanged
+    Private Sub HandGun_SelectedIndexChanged(sender As Object, e As EventArgs) Handles HandGun.SelectedIndexChanged
         ' The label counts classes from 1 but the config key counts from 0, so CustomClass5 edits
         ' axis.[4] and CustomClass1 edits axis.[0]. Any other label text skips the config edit,
         ' but the picture and attachments below are still updated.

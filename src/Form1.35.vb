@@ -316,7 +316,7 @@ Partial Public Class Form1
     ''' slot mapping as the attachment handler, so CustomClassN edits axis.[N-1]. If the label text
     ''' matches no class, nothing is written.
     ''' </summary>
-    Private Sub btnSetTC1Name1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetTC1Name.Click
+    Private Sub btnSetTC1Name_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetTC1Name.Click
         If lblCCA.Text = "CustomClass5" Then
 
             ' As with the attachments, only the key is matched and replaced, and the rest of the

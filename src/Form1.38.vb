@@ -8,7 +8,7 @@ Partial Public Class Form1
     ''' picture and option lists for the chosen weapon. The second job does not depend on the first,
     ''' so the lists still refresh when no config line was found or the label names no custom class.
     ''' </summary>
-    Private Sub SuBMA2_SelectedIndexChanged_1(sender As System.Object, e As System.EventArgs) Handles SuBMA2.SelectedIndexChanged
+    Private Sub SuBMA2_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles SuBMA2.SelectedIndexChanged
         ' The label text picks the loadout: "CustomClassN" maps to allies.[N-1], so CustomClass5
         ' edits index [4] and CustomClass1 edits index [0]. This is an exact string match, and any
         ' other label text skips the config edit entirely.

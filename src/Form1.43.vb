@@ -6,12 +6,11 @@ Partial Public Class Form1
     Private pri21Left As Object() = {}
 
     ''' <summary>
-    ''' Runs on every change to PriPerk11's selection, including changes made from code. The Handles
-    ''' clause wires it to PriPerk11, whatever the method name says. The first part writes the
-    ''' chosen attachment into srcFFA for the class named in lblCCA1. The second part updates the
-    ''' preview image and trims PriPerk21, whatever the label says.
+    ''' Runs on every change to PriPerk11's selection, including changes made from code. The first
+    ''' part writes the chosen attachment into srcFFA for the class named in lblCCA1. The second
+    ''' part updates the preview image and trims PriPerk21, whatever the label says.
     ''' </summary>
-    Private Sub PriPerk12_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles PriPerk11.SelectedIndexChanged
+    Private Sub PriPerk11_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles PriPerk11.SelectedIndexChanged
         ' i and f are shared by every branch below. Each branch assigns a fresh one-element array
         ' to f before its loop, so the loop body runs exactly once per matching branch.
         Dim i As Integer

@@ -11,7 +11,7 @@ Partial Public Class Form1
     ''' so all of them are checked on each change. The label and the item can each equal only one
     ''' literal, so at most one line is rewritten per change.
     ''' </summary>
-    Private Sub PriPerk22_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PriPerk21.SelectedIndexChanged
+    Private Sub PriPerk21_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PriPerk21.SelectedIndexChanged
         ' The label text picks the class slot. CustomClass5 maps to allies.[4], CustomClass4 to
         ' [3], and so on down to CustomClass1 at [0]. Any other label text rewrites nothing, but
         ' the picture below is still updated.

@@ -10,7 +10,7 @@ Partial Public Class Form1
     ''' Hand". An item that matches none of the five names leaves both the editor text and the icon
     ''' unchanged.
     ''' </summary>
-    Private Sub ListPerk12_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListPerk11.SelectedIndexChanged
+    Private Sub ListPerk11_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListPerk11.SelectedIndexChanged
         ' The class label picks the zero-based class index in the key: the label number minus one.
         ' For example, "CustomClass5" edits allies.[4] and "CustomClass1" edits allies.[0]. Any
         ' other label text skips every rewrite below, but the icon is still updated.

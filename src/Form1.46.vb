@@ -5,7 +5,7 @@ Partial Public Class Form1
     ''' Rewrites the second-perk line of the settings text for the class named by lblCCA1, then
     ''' shows the perk's icon. A selection that matches no listed perk changes nothing.
     ''' </summary>
-    Private Sub ListPerk22_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListPerk21.SelectedIndexChanged
+    Private Sub ListPerk21_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListPerk21.SelectedIndexChanged
         ' The class number maps to a zero-based index in the key: CustomClass5 writes allies.[4],
         ' and CustomClass1 writes allies.[0]. Only the allies team is ever edited here.
         If lblCCA1.Text = "CustomClass5" Then

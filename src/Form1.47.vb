@@ -7,7 +7,7 @@ Partial Public Class Form1
     ''' the label holds none of the five class names, only the picture changes. If no item is
     ''' selected, nothing changes at all, because none of the perk names match.
     ''' </summary>
-    Private Sub ListPerk32_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListPerk31.SelectedIndexChanged
+    Private Sub ListPerk31_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListPerk31.SelectedIndexChanged
         ' CustomClassN maps to allies.[N-1]. For example, CustomClass5 writes allies.[4] and
         ' CustomClass1 writes allies.[0]. Keep this offset the same in all five blocks.
         If lblCCA1.Text = "CustomClass5" Then

@@ -6,7 +6,7 @@ Partial Public Class Form1
     ''' renaming a list entry such as "Bouncing Betty" stops both the text rewrite and the picture
     ''' change for it. Each of the five class blocks below checks the same six names.
     ''' </summary>
-    Private Sub ListLet2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListLet1.SelectedIndexChanged
+    Private Sub ListLet1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListLet1.SelectedIndexChanged
         ' The label text must equal "CustomClass5" exactly, or this block is skipped. Class N
         ' writes to allies index N-1, so CustomClass5 maps to [4]. Only allies entries are edited,
         ' and only slot perks.[0].

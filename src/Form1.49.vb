@@ -5,13 +5,13 @@ Partial Public Class Form1
 #Region "Classes"
 
     'CLASSEN 1 Element
-    Private Sub ListTac2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListTac1.SelectedIndexChanged
+    Private Sub ListTac1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListTac1.SelectedIndexChanged
 
         'Team1 Class1 Tactical
         If lblCCA1.Text = "CustomClass5" Then
             '1 Flash Grenade
             If ListTac1.SelectedItem = "Flash Grenade" Then
-                ' Despite its name, this handler runs for ListTac1.SelectedIndexChanged. It
+                ' This handler runs for ListTac1.SelectedIndexChanged. It
                 ' rewrites one perks.[6] line in srcFFA and then sets the preview picture. lblCCA1
                 ' picks which allies entry is edited. The index is the class number minus one, so
                 ' CustomClass5 maps to [4] and CustomClass1 maps to [0].

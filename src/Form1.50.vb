@@ -6,7 +6,7 @@ Partial Public Class Form1
     ''' the loaded settings text in srcFFA for the class named in lblCCA1, then updates the preview
     ''' picture.
     ''' </summary>
-    Private Sub ListDeath2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListDeath1.SelectedIndexChanged
+    Private Sub ListDeath1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListDeath1.SelectedIndexChanged
         ' Class labels map to zero-based slots: CustomClass5 is allies.[4] and CustomClass1 is
         ' allies.[0]. A label outside these five leaves the text untouched, but the picture below
         ' is still updated.

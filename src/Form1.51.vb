@@ -8,7 +8,7 @@ Partial Public Class Form1
     ''' label chooses the class and the selected item chooses the weapon. A label or item outside
     ''' the listed values leaves the text alone.
     ''' </summary>
-    Private Sub Launchers2_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles Launchers1.SelectedIndexChanged
+    Private Sub Launchers1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles Launchers1.SelectedIndexChanged
 
         'STARTING CCA5
 

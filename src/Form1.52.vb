@@ -12,7 +12,7 @@ Partial Public Class Form1
     ''' refreshed. The refresh still happens when the label names no known slot or the key is not in
     ''' the text.
     ''' </summary>
-    Private Sub MachinePistols2_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MachinePistols1.SelectedIndexChanged
+    Private Sub MachinePistols1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MachinePistols1.SelectedIndexChanged
 
         ' The slot label picks which class entry is rewritten: CustomClassN maps to allies.[N-1].
         ' For example, CustomClass5 edits allies.[4] and CustomClass1 edits allies.[0]. The slot

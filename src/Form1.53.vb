@@ -6,7 +6,7 @@ Partial Public Class Form1
     ''' rewrites the weapon line of the loadout named in lblCCA1. The second updates the picture and
     ''' the attachment list, and it does not look at lblCCA1 at all.
     ''' </summary>
-    Private Sub HandGun2_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles HandGun1.SelectedIndexChanged
+    Private Sub HandGun1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles HandGun1.SelectedIndexChanged
         ' The label text picks the loadout. Label CustomClassN writes allies.[N-1], so
         ' CustomClass5 maps to index [4]. The text must match exactly; any other label skips the
         ' text rewrite entirely. Every block writes weaponSetups.[1], the slot this box controls.

@@ -9,7 +9,7 @@ Partial Public Class Form1
     ''' branches test exact, case-sensitive strings, so at most one class block and one attachment
     ''' branch do any work per call.
     ''' </summary>
-    Private Sub SecPerk2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecPerk1.SelectedIndexChanged
+    Private Sub SecPerk1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecPerk1.SelectedIndexChanged
         'Gewehr 2 -Aufmunition 1
         If lblCCA1.Text = "CustomClass5" Then
             ' When no item is selected, SelectedItem is Nothing and none of the attachment
@@ -320,7 +320,7 @@ Partial Public Class Form1
     ''' existing name stays after the inserted text. Only the first matching line is touched, and a
     ''' missing key changes nothing.
     ''' </summary>
-    Private Sub btnSetTC1Name_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetTC1.Click
+    Private Sub btnSetTC1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetTC1.Click
         If lblCCA1.Text = "CustomClass5" Then
             Dim findclass3(0) As String
             findclass3(0) = "gameOpt defaultClasses.allies.[4].class.name"

@@ -6,7 +6,7 @@ Partial Public Class Form1
     ''' happens. ForeColor stores the on/off state: White means in use (1) and Red means not in use
     ''' (0). The checks below read that colour, not Checked.
     ''' </summary>
-    Private Sub CheckBox2_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox3.CheckedChanged
+    Private Sub CheckBox3_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox3.CheckedChanged
         If lblCCA1.Text = "CustomClass5" Then
             If CheckBox3.Checked = True Then
                 CheckBox3.ForeColor = Color.White

@@ -91,11 +91,11 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub MButton2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MButton2.Click
+    Private Sub MButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MButton2.Click
         Form2.Show()
     End Sub
 
-    Private Sub MButton1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MButton1.Click
+    Private Sub MButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MButton1.Click
         Me.Close()
     End Sub
 End Class

@@ -12,7 +12,7 @@ Public Class Form2
 
     Private Declare Function GetAsyncKeyState Lib "user32" (ByVal vKey As Integer) As Short
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim st As IO.Stream = System.Reflection.Assembly.GetExecutingAssembly().GetManifestResourceStream("White_Theme_Sample.dEViATED.nfo")
 
         If st IsNot Nothing Then
