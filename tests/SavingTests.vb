@@ -110,19 +110,23 @@ Public Class SavingTests
     Public Sub CloseButtonEndsTheProgram()
         Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WhiteThemeSample.exe")
         Using p As Process = Process.Start(New ProcessStartInfo("mono", """" & exe & """") With {.UseShellExecute = False})
-            Dim id As String = ""
-            For i As Integer = 1 To 60
-                Threading.Thread.Sleep(500)
-                Dim search As Process = Process.Start(New ProcessStartInfo("xdotool", "search --onlyvisible --name ""^MW3 DedServer Configurator$""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                id = search.StandardOutput.ReadToEnd().Trim()
-                search.WaitForExit()
-                If id <> "" Then Exit For
-            Next
-            Assert.NotEqual("", id)
+            ' Mono may still be setting the window up, so the window is searched for until xdotool
+            ' reports its geometry.
+            Dim geometry As Func(Of Dictionary(Of String, Integer)) =
+                Function()
+                    For i As Integer = 1 To 60
+                        Threading.Thread.Sleep(500)
+                        Dim search As Process = Process.Start(New ProcessStartInfo("xdotool", "search --onlyvisible --name ""^MW3 DedServer Configurator$"" getwindowgeometry --shell") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                        Dim shell() As String = search.StandardOutput.ReadToEnd().Split({ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
+                        search.WaitForExit()
+                        If shell.Any(Function(l) l.StartsWith("WIDTH=")) Then Return shell.Select(Function(l) l.Split("="c)).ToDictionary(Function(kv) kv(0), Function(kv) CInt(kv(1)))
+                    Next
+                    Return Nothing
+                End Function
+            Assert.NotNull(geometry())
             Threading.Thread.Sleep(1000)
             ' The X button sits at the right end of the title bar.
-            Ui.XdoLater(0, "getwindowgeometry --shell " & id & " > /tmp/wts-geo").WaitForExit()
-            Dim geo As Dictionary(Of String, Integer) = File.ReadAllLines("/tmp/wts-geo").Select(Function(l) l.Split("="c)).ToDictionary(Function(kv) kv(0), Function(kv) CInt(kv(1)))
+            Dim geo As Dictionary(Of String, Integer) = geometry()
             Ui.XdoLater(0, "mousemove " & (geo("X") + geo("WIDTH") - 12) & " " & (geo("Y") + 12), "click 1").WaitForExit()
             Assert.True(p.WaitForExit(15000))
             Assert.Equal(0, p.ExitCode)
