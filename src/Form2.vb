@@ -37,9 +37,9 @@ Public Class Form2
         ' Collapsing the selection on every tick keeps the read-only text from staying
         ' highlighted.
         TextBox1.Select(0, 0)
-        ' Key code 35 is End. GetAsyncKeyState reads the key system-wide, so pressing End in any
-        ' application closes this window.
-        If GetAsyncKeyState(35) Then
+        ' GetAsyncKeyState reads the key system-wide, so pressing End in any application closes
+        ' this window.
+        If GetAsyncKeyState(Keys.End) Then
             Me.Close()
         End If
     End Sub
