@@ -17,15 +17,15 @@ Partial Public Class Form1
                 ' whatever perk is currently stored. The array holds one key, so the loop below
                 ' runs once.
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[4].class.perks.[2]"}
-                For perkOBSAFEN = 0 To oldnewperk.Length - 1
+                For perkIndex = 0 To oldnewperk.Length - 1
                     ' Find returns -1 when the key is absent. In that case the text is left
                     ' unchanged and no line is added. MatchCase means the key must appear with
                     ' this exact casing.
-                    If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
+                    If Me.srcFFA.Find(oldnewperk(perkIndex), RichTextBoxFinds.MatchCase) <> -1 Then
                         ' Find scans from the start of the text, so only the first occurrence of
                         ' the key is selected and rewritten. The selection covers exactly the
                         ' key's length, not the rest of the line.
-                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkOBSAFEN)), oldnewperk(perkOBSAFEN).Length)
+                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkIndex)), oldnewperk(perkIndex).Length)
                         ' The written value is the settings token, not the display name. The text
                         ' keeps the key unchanged, so a later change of perk can find the same
                         ' line again.
@@ -37,9 +37,9 @@ Partial Public Class Form1
             If ListPerk21.SelectedItem = "Hardline" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[4].class.perks.[2]"}
 
-                For perkOBSAFEN = 0 To oldnewperk.Length - 1
-                    If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
-                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkOBSAFEN)), oldnewperk(perkOBSAFEN).Length)
+                For perkIndex = 0 To oldnewperk.Length - 1
+                    If Me.srcFFA.Find(oldnewperk(perkIndex), RichTextBoxFinds.MatchCase) <> -1 Then
+                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkIndex)), oldnewperk(perkIndex).Length)
                         Me.srcFFA.SelectedText = "gameOpt defaultClasses.allies.[4].class.perks.[2] specialty_hardline // ["
                     End If
                 Next
@@ -49,9 +49,9 @@ Partial Public Class Form1
             ' kept exactly as written in every class block.
             If ListPerk21.SelectedItem = "Blast Shield" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[4].class.perks.[2]"}
-                For perkOBSAFEN = 0 To oldnewperk.Length - 1
-                    If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
-                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkOBSAFEN)), oldnewperk(perkOBSAFEN).Length)
+                For perkIndex = 0 To oldnewperk.Length - 1
+                    If Me.srcFFA.Find(oldnewperk(perkIndex), RichTextBoxFinds.MatchCase) <> -1 Then
+                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkIndex)), oldnewperk(perkIndex).Length)
                         Me.srcFFA.SelectedText = "gameOpt defaultClasses.allies.[4].class.perks.[2] _specialty_blastshield // ["
                     End If
                 Next
@@ -60,9 +60,9 @@ Partial Public Class Form1
             ' The display name "Assassin" is written as the token specialty_coldblooded.
             If ListPerk21.SelectedItem = "Assassin" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[4].class.perks.[2]"}
-                For perkOBSAFEN = 0 To oldnewperk.Length - 1
-                    If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
-                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkOBSAFEN)), oldnewperk(perkOBSAFEN).Length)
+                For perkIndex = 0 To oldnewperk.Length - 1
+                    If Me.srcFFA.Find(oldnewperk(perkIndex), RichTextBoxFinds.MatchCase) <> -1 Then
+                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkIndex)), oldnewperk(perkIndex).Length)
                         Me.srcFFA.SelectedText = "gameOpt defaultClasses.allies.[4].class.perks.[2] specialty_coldblooded // ["
                     End If
                 Next
@@ -72,9 +72,9 @@ Partial Public Class Form1
             If ListPerk21.SelectedItem = "Overkill" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[4].class.perks.[2]"}
 
-                For perkOBSAFEN = 0 To oldnewperk.Length - 1
-                    If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
-                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkOBSAFEN)), oldnewperk(perkOBSAFEN).Length)
+                For perkIndex = 0 To oldnewperk.Length - 1
+                    If Me.srcFFA.Find(oldnewperk(perkIndex), RichTextBoxFinds.MatchCase) <> -1 Then
+                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkIndex)), oldnewperk(perkIndex).Length)
                         Me.srcFFA.SelectedText = "gameOpt defaultClasses.allies.[4].class.perks.[2] specialty_twoprimaries // ["
                     End If
                 Next
@@ -87,9 +87,9 @@ Partial Public Class Form1
         If lblCCA1.Text = "CustomClass4" Then
             If ListPerk21.SelectedItem = "Quickdraw" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[3].class.perks.[2]"}
-                For perkOBSAFEN = 0 To oldnewperk.Length - 1
-                    If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
-                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkOBSAFEN)), oldnewperk(perkOBSAFEN).Length)
+                For perkIndex = 0 To oldnewperk.Length - 1
+                    If Me.srcFFA.Find(oldnewperk(perkIndex), RichTextBoxFinds.MatchCase) <> -1 Then
+                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkIndex)), oldnewperk(perkIndex).Length)
                         Me.srcFFA.SelectedText = "gameOpt defaultClasses.allies.[3].class.perks.[2] specialty_quickdraw // ["
                     End If
                 Next
@@ -98,9 +98,9 @@ Partial Public Class Form1
             If ListPerk21.SelectedItem = "Hardline" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[3].class.perks.[2]"}
 
-                For perkOBSAFEN = 0 To oldnewperk.Length - 1
-                    If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
-                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkOBSAFEN)), oldnewperk(perkOBSAFEN).Length)
+                For perkIndex = 0 To oldnewperk.Length - 1
+                    If Me.srcFFA.Find(oldnewperk(perkIndex), RichTextBoxFinds.MatchCase) <> -1 Then
+                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkIndex)), oldnewperk(perkIndex).Length)
                         Me.srcFFA.SelectedText = "gameOpt defaultClasses.allies.[3].class.perks.[2] specialty_hardline // ["
                     End If
                 Next
@@ -108,9 +108,9 @@ Partial Public Class Form1
 
             If ListPerk21.SelectedItem = "Blast Shield" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[3].class.perks.[2]"}
-                For perkOBSAFEN = 0 To oldnewperk.Length - 1
-                    If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
-                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkOBSAFEN)), oldnewperk(perkOBSAFEN).Length)
+                For perkIndex = 0 To oldnewperk.Length - 1
+                    If Me.srcFFA.Find(oldnewperk(perkIndex), RichTextBoxFinds.MatchCase) <> -1 Then
+                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkIndex)), oldnewperk(perkIndex).Length)
                         Me.srcFFA.SelectedText = "gameOpt defaultClasses.allies.[3].class.perks.[2] _specialty_blastshield // ["
                     End If
                 Next
@@ -118,9 +118,9 @@ Partial Public Class Form1
 
             If ListPerk21.SelectedItem = "Assassin" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[3].class.perks.[2]"}
-                For perkOBSAFEN = 0 To oldnewperk.Length - 1
-                    If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
-                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkOBSAFEN)), oldnewperk(perkOBSAFEN).Length)
+                For perkIndex = 0 To oldnewperk.Length - 1
+                    If Me.srcFFA.Find(oldnewperk(perkIndex), RichTextBoxFinds.MatchCase) <> -1 Then
+                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkIndex)), oldnewperk(perkIndex).Length)
                         Me.srcFFA.SelectedText = "gameOpt defaultClasses.allies.[3].class.perks.[2] specialty_coldblooded // ["
                     End If
                 Next
@@ -129,9 +129,9 @@ Partial Public Class Form1
             If ListPerk21.SelectedItem = "Overkill" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[3].class.perks.[2]"}
 
-                For perkOBSAFEN = 0 To oldnewperk.Length - 1
-                    If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
-                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkOBSAFEN)), oldnewperk(perkOBSAFEN).Length)
+                For perkIndex = 0 To oldnewperk.Length - 1
+                    If Me.srcFFA.Find(oldnewperk(perkIndex), RichTextBoxFinds.MatchCase) <> -1 Then
+                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkIndex)), oldnewperk(perkIndex).Length)
                         Me.srcFFA.SelectedText = "gameOpt defaultClasses.allies.[3].class.perks.[2] specialty_twoprimaries // ["
                     End If
                 Next
@@ -142,9 +142,9 @@ Partial Public Class Form1
         If lblCCA1.Text = "CustomClass3" Then
             If ListPerk21.SelectedItem = "Quickdraw" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[2].class.perks.[2]"}
-                For perkOBSAFEN = 0 To oldnewperk.Length - 1
-                    If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
-                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkOBSAFEN)), oldnewperk(perkOBSAFEN).Length)
+                For perkIndex = 0 To oldnewperk.Length - 1
+                    If Me.srcFFA.Find(oldnewperk(perkIndex), RichTextBoxFinds.MatchCase) <> -1 Then
+                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkIndex)), oldnewperk(perkIndex).Length)
                         Me.srcFFA.SelectedText = "gameOpt defaultClasses.allies.[2].class.perks.[2] specialty_quickdraw // ["
                     End If
                 Next
@@ -153,9 +153,9 @@ Partial Public Class Form1
             If ListPerk21.SelectedItem = "Hardline" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[2].class.perks.[2]"}
 
-                For perkOBSAFEN = 0 To oldnewperk.Length - 1
-                    If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
-                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkOBSAFEN)), oldnewperk(perkOBSAFEN).Length)
+                For perkIndex = 0 To oldnewperk.Length - 1
+                    If Me.srcFFA.Find(oldnewperk(perkIndex), RichTextBoxFinds.MatchCase) <> -1 Then
+                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkIndex)), oldnewperk(perkIndex).Length)
                         Me.srcFFA.SelectedText = "gameOpt defaultClasses.allies.[2].class.perks.[2] specialty_hardline // ["
                     End If
                 Next
@@ -163,9 +163,9 @@ Partial Public Class Form1
 
             If ListPerk21.SelectedItem = "Blast Shield" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[2].class.perks.[2]"}
-                For perkOBSAFEN = 0 To oldnewperk.Length - 1
-                    If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
-                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkOBSAFEN)), oldnewperk(perkOBSAFEN).Length)
+                For perkIndex = 0 To oldnewperk.Length - 1
+                    If Me.srcFFA.Find(oldnewperk(perkIndex), RichTextBoxFinds.MatchCase) <> -1 Then
+                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkIndex)), oldnewperk(perkIndex).Length)
                         Me.srcFFA.SelectedText = "gameOpt defaultClasses.allies.[2].class.perks.[2] _specialty_blastshield // ["
                     End If
                 Next
@@ -173,9 +173,9 @@ Partial Public Class Form1
 
             If ListPerk21.SelectedItem = "Assassin" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[2].class.perks.[2]"}
-                For perkOBSAFEN = 0 To oldnewperk.Length - 1
-                    If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
-                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkOBSAFEN)), oldnewperk(perkOBSAFEN).Length)
+                For perkIndex = 0 To oldnewperk.Length - 1
+                    If Me.srcFFA.Find(oldnewperk(perkIndex), RichTextBoxFinds.MatchCase) <> -1 Then
+                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkIndex)), oldnewperk(perkIndex).Length)
                         Me.srcFFA.SelectedText = "gameOpt defaultClasses.allies.[2].class.perks.[2] specialty_coldblooded // ["
                     End If
                 Next
@@ -184,9 +184,9 @@ Partial Public Class Form1
             If ListPerk21.SelectedItem = "Overkill" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[2].class.perks.[2]"}
 
-                For perkOBSAFEN = 0 To oldnewperk.Length - 1
-                    If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
-                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkOBSAFEN)), oldnewperk(perkOBSAFEN).Length)
+                For perkIndex = 0 To oldnewperk.Length - 1
+                    If Me.srcFFA.Find(oldnewperk(perkIndex), RichTextBoxFinds.MatchCase) <> -1 Then
+                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkIndex)), oldnewperk(perkIndex).Length)
                         Me.srcFFA.SelectedText = "gameOpt defaultClasses.allies.[2].class.perks.[2] specialty_twoprimaries // ["
                     End If
                 Next
@@ -197,9 +197,9 @@ Partial Public Class Form1
         If lblCCA1.Text = "CustomClass2" Then
             If ListPerk21.SelectedItem = "Quickdraw" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[1].class.perks.[2]"}
-                For perkOBSAFEN = 0 To oldnewperk.Length - 1
-                    If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
-                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkOBSAFEN)), oldnewperk(perkOBSAFEN).Length)
+                For perkIndex = 0 To oldnewperk.Length - 1
+                    If Me.srcFFA.Find(oldnewperk(perkIndex), RichTextBoxFinds.MatchCase) <> -1 Then
+                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkIndex)), oldnewperk(perkIndex).Length)
                         Me.srcFFA.SelectedText = "gameOpt defaultClasses.allies.[1].class.perks.[2] specialty_quickdraw // ["
                     End If
                 Next
@@ -208,9 +208,9 @@ Partial Public Class Form1
             If ListPerk21.SelectedItem = "Hardline" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[1].class.perks.[2]"}
 
-                For perkOBSAFEN = 0 To oldnewperk.Length - 1
-                    If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
-                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkOBSAFEN)), oldnewperk(perkOBSAFEN).Length)
+                For perkIndex = 0 To oldnewperk.Length - 1
+                    If Me.srcFFA.Find(oldnewperk(perkIndex), RichTextBoxFinds.MatchCase) <> -1 Then
+                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkIndex)), oldnewperk(perkIndex).Length)
                         Me.srcFFA.SelectedText = "gameOpt defaultClasses.allies.[1].class.perks.[2] specialty_hardline // ["
                     End If
                 Next
@@ -218,9 +218,9 @@ Partial Public Class Form1
 
             If ListPerk21.SelectedItem = "Blast Shield" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[1].class.perks.[2]"}
-                For perkOBSAFEN = 0 To oldnewperk.Length - 1
-                    If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
-                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkOBSAFEN)), oldnewperk(perkOBSAFEN).Length)
+                For perkIndex = 0 To oldnewperk.Length - 1
+                    If Me.srcFFA.Find(oldnewperk(perkIndex), RichTextBoxFinds.MatchCase) <> -1 Then
+                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkIndex)), oldnewperk(perkIndex).Length)
                         Me.srcFFA.SelectedText = "gameOpt defaultClasses.allies.[1].class.perks.[2] _specialty_blastshield // ["
                     End If
                 Next
@@ -228,9 +228,9 @@ Partial Public Class Form1
 
             If ListPerk21.SelectedItem = "Assassin" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[1].class.perks.[2]"}
-                For perkOBSAFEN = 0 To oldnewperk.Length - 1
-                    If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
-                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkOBSAFEN)), oldnewperk(perkOBSAFEN).Length)
+                For perkIndex = 0 To oldnewperk.Length - 1
+                    If Me.srcFFA.Find(oldnewperk(perkIndex), RichTextBoxFinds.MatchCase) <> -1 Then
+                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkIndex)), oldnewperk(perkIndex).Length)
                         Me.srcFFA.SelectedText = "gameOpt defaultClasses.allies.[1].class.perks.[2] specialty_coldblooded // ["
                     End If
                 Next
@@ -239,9 +239,9 @@ Partial Public Class Form1
             If ListPerk21.SelectedItem = "Overkill" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[1].class.perks.[2]"}
 
-                For perkOBSAFEN = 0 To oldnewperk.Length - 1
-                    If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
-                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkOBSAFEN)), oldnewperk(perkOBSAFEN).Length)
+                For perkIndex = 0 To oldnewperk.Length - 1
+                    If Me.srcFFA.Find(oldnewperk(perkIndex), RichTextBoxFinds.MatchCase) <> -1 Then
+                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkIndex)), oldnewperk(perkIndex).Length)
                         Me.srcFFA.SelectedText = "gameOpt defaultClasses.allies.[1].class.perks.[2] specialty_twoprimaries // ["
                     End If
                 Next
@@ -252,9 +252,9 @@ Partial Public Class Form1
         If lblCCA1.Text = "CustomClass1" Then
             If ListPerk21.SelectedItem = "Quickdraw" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[0].class.perks.[2]"}
-                For perkOBSAFEN = 0 To oldnewperk.Length - 1
-                    If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
-                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkOBSAFEN)), oldnewperk(perkOBSAFEN).Length)
+                For perkIndex = 0 To oldnewperk.Length - 1
+                    If Me.srcFFA.Find(oldnewperk(perkIndex), RichTextBoxFinds.MatchCase) <> -1 Then
+                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkIndex)), oldnewperk(perkIndex).Length)
                         Me.srcFFA.SelectedText = "gameOpt defaultClasses.allies.[0].class.perks.[2] specialty_quickdraw // ["
                     End If
                 Next
@@ -263,9 +263,9 @@ Partial Public Class Form1
             If ListPerk21.SelectedItem = "Hardline" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[0].class.perks.[2]"}
 
-                For perkOBSAFEN = 0 To oldnewperk.Length - 1
-                    If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
-                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkOBSAFEN)), oldnewperk(perkOBSAFEN).Length)
+                For perkIndex = 0 To oldnewperk.Length - 1
+                    If Me.srcFFA.Find(oldnewperk(perkIndex), RichTextBoxFinds.MatchCase) <> -1 Then
+                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkIndex)), oldnewperk(perkIndex).Length)
                         Me.srcFFA.SelectedText = "gameOpt defaultClasses.allies.[0].class.perks.[2] specialty_hardline // ["
                     End If
                 Next
@@ -273,9 +273,9 @@ Partial Public Class Form1
 
             If ListPerk21.SelectedItem = "Blast Shield" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[0].class.perks.[2]"}
-                For perkOBSAFEN = 0 To oldnewperk.Length - 1
-                    If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
-                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkOBSAFEN)), oldnewperk(perkOBSAFEN).Length)
+                For perkIndex = 0 To oldnewperk.Length - 1
+                    If Me.srcFFA.Find(oldnewperk(perkIndex), RichTextBoxFinds.MatchCase) <> -1 Then
+                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkIndex)), oldnewperk(perkIndex).Length)
                         Me.srcFFA.SelectedText = "gameOpt defaultClasses.allies.[0].class.perks.[2] _specialty_blastshield // ["
                     End If
                 Next
@@ -283,9 +283,9 @@ Partial Public Class Form1
 
             If ListPerk21.SelectedItem = "Assassin" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[0].class.perks.[2]"}
-                For perkOBSAFEN = 0 To oldnewperk.Length - 1
-                    If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
-                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkOBSAFEN)), oldnewperk(perkOBSAFEN).Length)
+                For perkIndex = 0 To oldnewperk.Length - 1
+                    If Me.srcFFA.Find(oldnewperk(perkIndex), RichTextBoxFinds.MatchCase) <> -1 Then
+                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkIndex)), oldnewperk(perkIndex).Length)
                         Me.srcFFA.SelectedText = "gameOpt defaultClasses.allies.[0].class.perks.[2] specialty_coldblooded // ["
                     End If
                 Next
@@ -294,9 +294,9 @@ Partial Public Class Form1
             If ListPerk21.SelectedItem = "Overkill" Then
                 Dim oldnewperk() As String = {"gameOpt defaultClasses.allies.[0].class.perks.[2]"}
 
-                For perkOBSAFEN = 0 To oldnewperk.Length - 1
-                    If Me.srcFFA.Find(oldnewperk(perkOBSAFEN), RichTextBoxFinds.MatchCase) <> -1 Then
-                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkOBSAFEN)), oldnewperk(perkOBSAFEN).Length)
+                For perkIndex = 0 To oldnewperk.Length - 1
+                    If Me.srcFFA.Find(oldnewperk(perkIndex), RichTextBoxFinds.MatchCase) <> -1 Then
+                        Me.srcFFA.Select(srcFFA.Find(oldnewperk(perkIndex)), oldnewperk(perkIndex).Length)
                         Me.srcFFA.SelectedText = "gameOpt defaultClasses.allies.[0].class.perks.[2] specialty_twoprimaries // ["
                     End If
                 Next
