@@ -350,7 +350,7 @@ Partial Public Class Form1
             SecPerk1.Items.Add("Akimbo")
             SecPerk1.Items.Add("Tactical Knife")
             SecPerk1.Items.Add("Red Dot Sight")
-            SecPerk1.Items.Add("Holograpic Sight")
+            SecPerk1.Items.Add("Holographic Sight")
             SecPerk1.Items.Add("Extended Mags")
             ' "Finish" is reselected so the list is not left without a selection after the refill.
             ' This text has to match the first entry added above exactly.
@@ -369,7 +369,7 @@ Partial Public Class Form1
             SecPerk1.Items.Add("Akimbo")
             SecPerk1.Items.Add("Tactical Knife")
             SecPerk1.Items.Add("Red Dot Sight")
-            SecPerk1.Items.Add("Holograpic Sight")
+            SecPerk1.Items.Add("Holographic Sight")
             SecPerk1.Items.Add("Extended Mags")
             SecPerk1.SelectedItem = "Finish"
 
@@ -384,7 +384,7 @@ Partial Public Class Form1
             SecPerk1.Items.Add("Akimbo")
             SecPerk1.Items.Add("Tactical Knife")
             SecPerk1.Items.Add("Red Dot Sight")
-            SecPerk1.Items.Add("Holograpic Sight")
+            SecPerk1.Items.Add("Holographic Sight")
             SecPerk1.Items.Add("Extended Mags")
             SecPerk1.SelectedItem = "Finish"
 
@@ -399,7 +399,7 @@ Partial Public Class Form1
             SecPerk1.Items.Add("Akimbo")
             SecPerk1.Items.Add("Tactical Knife")
             SecPerk1.Items.Add("Red Dot Sight")
-            SecPerk1.Items.Add("Holograpic Sight")
+            SecPerk1.Items.Add("Holographic Sight")
             SecPerk1.Items.Add("Extended Mags")
             SecPerk1.SelectedItem = "Finish"
 

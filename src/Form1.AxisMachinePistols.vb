@@ -276,7 +276,7 @@ Partial Public Class Form1
             SecPerk.Items.Add("Akimbo")
             SecPerk.Items.Add("Tactical Knife")
             SecPerk.Items.Add("Red Dot Sight")
-            SecPerk.Items.Add("Holograpic Sight")
+            SecPerk.Items.Add("Holographic Sight")
             SecPerk.Items.Add("Extended Mags")
             ' This has to come after the Add calls, because SelectedItem can only select an entry
             ' that is already in Items.
@@ -291,7 +291,7 @@ Partial Public Class Form1
             SecPerk.Items.Add("Akimbo")
             SecPerk.Items.Add("Tactical Knife")
             SecPerk.Items.Add("Red Dot Sight")
-            SecPerk.Items.Add("Holograpic Sight")
+            SecPerk.Items.Add("Holographic Sight")
             SecPerk.Items.Add("Extended Mags")
             SecPerk.SelectedItem = "Finish"
         End If
@@ -304,7 +304,7 @@ Partial Public Class Form1
             SecPerk.Items.Add("Akimbo")
             SecPerk.Items.Add("Tactical Knife")
             SecPerk.Items.Add("Red Dot Sight")
-            SecPerk.Items.Add("Holograpic Sight")
+            SecPerk.Items.Add("Holographic Sight")
             SecPerk.Items.Add("Extended Mags")
             SecPerk.SelectedItem = "Finish"
         End If
@@ -317,7 +317,7 @@ Partial Public Class Form1
             SecPerk.Items.Add("Akimbo")
             SecPerk.Items.Add("Tactical Knife")
             SecPerk.Items.Add("Red Dot Sight")
-            SecPerk.Items.Add("Holograpic Sight")
+            SecPerk.Items.Add("Holographic Sight")
             SecPerk.Items.Add("Extended Mags")
             SecPerk.SelectedItem = "Finish"
         End If
