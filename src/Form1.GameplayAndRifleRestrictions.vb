@@ -260,20 +260,20 @@ Partial Public Class Form1
         End If
 
         If ResHoLo.ForeColor = Color.Red Then
-            Dim searchValues() As String = {"gameOpt commonOption.attachmentRestricted.grip"}
+            Dim searchValues() As String = {"gameOpt commonOption.attachmentRestricted.eotech"}
             For i As Integer = 0 To searchValues.Length - 1
                 If srcFFA.Find(searchValues(i), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.[Select](srcFFA.Find(searchValues(i)), searchValues(i).Length)
-                    srcFFA.SelectedText = "gameOpt commonOption.attachmentRestricted.grip 1 //["
+                    srcFFA.SelectedText = "gameOpt commonOption.attachmentRestricted.eotech 1 //["
                 End If
             Next
         End If
         If ResHoLo.ForeColor = Color.White Then
-            Dim searchValues() As String = {"gameOpt commonOption.attachmentRestricted.grip"}
+            Dim searchValues() As String = {"gameOpt commonOption.attachmentRestricted.eotech"}
             For i As Integer = 0 To searchValues.Length - 1
                 If srcFFA.Find(searchValues(i), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.[Select](srcFFA.Find(searchValues(i)), searchValues(i).Length)
-                    srcFFA.SelectedText = "gameOpt commonOption.attachmentRestricted.grip 0 //["
+                    srcFFA.SelectedText = "gameOpt commonOption.attachmentRestricted.eotech 0 //["
                 End If
             Next
         End If

@@ -228,8 +228,7 @@ Partial Public Class Form1
         End If
     End Sub
     ''' <summary>
-    ''' Same steps as ResM16A4_CheckedChanged, but this box writes the iw5_mp9 key even though the
-    ''' control is named ResPM9.
+    ''' Same steps as ResM16A4_CheckedChanged, for the iw5_m9 key.
     ''' </summary>
     Private Sub ResPM9_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResPM9.CheckedChanged
         If ResPM9.Checked = True Then
@@ -239,20 +238,20 @@ Partial Public Class Form1
         End If
 
         If ResPM9.ForeColor = Color.Red Then
-            Dim dump1 As String() = {"gameOpt commonOption.weaponRestricted.iw5_mp9"}
+            Dim dump1 As String() = {"gameOpt commonOption.weaponRestricted.iw5_m9"}
             For i As Integer = 0 To dump1.Length - 1
                 If srcFFA.Find(dump1(i), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(dump1(i)), dump1(i).Length)
-                    srcFFA.SelectedText = "gameOpt commonOption.weaponRestricted.iw5_mp9 1 //["
+                    srcFFA.SelectedText = "gameOpt commonOption.weaponRestricted.iw5_m9 1 //["
                 End If
             Next
         End If
         If ResPM9.ForeColor = Color.White Then
-            Dim dump2 As String() = {"gameOpt commonOption.weaponRestricted.iw5_mp9"}
+            Dim dump2 As String() = {"gameOpt commonOption.weaponRestricted.iw5_m9"}
             For i As Integer = 0 To dump2.Length - 1
                 If srcFFA.Find(dump2(i), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(dump2(i)), dump2(i).Length)
-                    srcFFA.SelectedText = "gameOpt commonOption.weaponRestricted.iw5_mp9 0 //["
+                    srcFFA.SelectedText = "gameOpt commonOption.weaponRestricted.iw5_m9 0 //["
                 End If
             Next
         End If

@@ -408,27 +408,27 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ResRedDot_CheckedChanged(sender As Object, e As EventArgs) Handles ResRedDot.CheckedChanged
-        If ResHybrid.Checked = True Then
-            ResHybrid.ForeColor = Color.Red
-        ElseIf ResHybrid.Checked = False Then
-            ResHybrid.ForeColor = Color.White
+        If ResRedDot.Checked = True Then
+            ResRedDot.ForeColor = Color.Red
+        ElseIf ResRedDot.Checked = False Then
+            ResRedDot.ForeColor = Color.White
         End If
 
-        If ResHybrid.ForeColor = Color.Red Then
-            Dim srb() As String = {"gameOpt commonOption.attachmentRestricted.hybrid"}
+        If ResRedDot.ForeColor = Color.Red Then
+            Dim srb() As String = {"gameOpt commonOption.attachmentRestricted.reflex"}
             For i As Integer = 0 To srb.Length - 1
                 If srcFFA.Find(srb(i), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(srb(i)), srb(i).Length)
-                    srcFFA.SelectedText = "gameOpt commonOption.attachmentRestricted.hybrid 1 //["
+                    srcFFA.SelectedText = "gameOpt commonOption.attachmentRestricted.reflex 1 //["
                 End If
             Next
         End If
-        If ResHybrid.ForeColor = Color.White Then
-            Dim srb() As String = {"gameOpt commonOption.attachmentRestricted.hybrid"}
+        If ResRedDot.ForeColor = Color.White Then
+            Dim srb() As String = {"gameOpt commonOption.attachmentRestricted.reflex"}
             For i As Integer = 0 To srb.Length - 1
                 If srcFFA.Find(srb(i), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(srb(i)), srb(i).Length)
-                    srcFFA.SelectedText = "gameOpt commonOption.attachmentRestricted.hybrid 0 //["
+                    srcFFA.SelectedText = "gameOpt commonOption.attachmentRestricted.reflex 0 //["
                 End If
             Next
         End If
@@ -445,20 +445,20 @@ Partial Public Class Form1
         End If
 
         If ResRapidFire.ForeColor = Color.Red Then
-            Dim srb() As String = {"gameOpt commonOption.attachmentRestricted.hybrid"}
+            Dim srb() As String = {"gameOpt commonOption.attachmentRestricted.rof"}
             For i As Integer = 0 To srb.Length - 1
                 If srcFFA.Find(srb(i), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(srb(i)), srb(i).Length)
-                    srcFFA.SelectedText = "gameOpt commonOption.attachmentRestricted.hybrid 1 //["
+                    srcFFA.SelectedText = "gameOpt commonOption.attachmentRestricted.rof 1 //["
                 End If
             Next
         End If
         If ResRapidFire.ForeColor = Color.White Then
-            Dim srb() As String = {"gameOpt commonOption.attachmentRestricted.hybrid"}
+            Dim srb() As String = {"gameOpt commonOption.attachmentRestricted.rof"}
             For i As Integer = 0 To srb.Length - 1
                 If srcFFA.Find(srb(i), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(srb(i)), srb(i).Length)
-                    srcFFA.SelectedText = "gameOpt commonOption.attachmentRestricted.hybrid 0 //["
+                    srcFFA.SelectedText = "gameOpt commonOption.attachmentRestricted.rof 0 //["
                 End If
             Next
         End If
