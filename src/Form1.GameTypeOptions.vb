@@ -429,7 +429,7 @@ Partial Public Class Form1
     End Sub
     ''' <summary>
     ''' Each item writes a fixed number to hqData.HQLifetime: "Unlimetet" writes 0.0000, "30 Sec."
-    ''' 0.3000, "45 Sec." 0.4500, "1 Min." 1.0000, "1,5 Min." 1.5000 and "2 Min." 2.0000. The item
+    ''' 0.5000, "45 Sec." 0.7500, "1 Min." 1.0000, "1,5 Min." 1.5000 and "2 Min." 2.0000. The item
     ''' texts are compared exactly, so any list entry spelled differently writes nothing.
     ''' </summary>
     Private Sub ListHauptLive_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ListHauptLive.SelectedIndexChanged
@@ -452,7 +452,7 @@ Partial Public Class Form1
             For intCounter As Integer = 0 To arrsearchHqlive.Length - 1
                 If srcFFA.Find(arrsearchHqlive(intCounter), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(arrsearchHqlive(intCounter)), arrsearchHqlive(intCounter).Length)
-                    srcFFA.SelectedText = "gameOpt hqData.HQLifetime 0.3000 // ["
+                    srcFFA.SelectedText = "gameOpt hqData.HQLifetime 0.5000 // ["
                 End If
 
             Next
@@ -464,7 +464,7 @@ Partial Public Class Form1
             For intCounter As Integer = 0 To arrsearchHqlive.Length - 1
                 If srcFFA.Find(arrsearchHqlive(intCounter), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(arrsearchHqlive(intCounter)), arrsearchHqlive(intCounter).Length)
-                    srcFFA.SelectedText = "gameOpt hqData.HQLifetime 0.4500// ["
+                    srcFFA.SelectedText = "gameOpt hqData.HQLifetime 0.7500// ["
                 End If
 
             Next

@@ -324,43 +324,43 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ListRadar_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListRadar.SelectedIndexChanged
-        If ListRadar.SelectedItem = "On" Then
-            Dim strsearcher() As String = New String() {"gameOpt commonOption.showKillcam 1"}
+        If ListRadar.SelectedItem = "Off" Then
+            Dim strsearcher() As String = New String() {"gameOpt commonOption.radarAlwaysOn 1"}
 
             For i = 0 To strsearcher.Length - 1
                 If srcFFA.Find(strsearcher(i), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(strsearcher(i)), strsearcher(i).Length)
-                    srcFFA.SelectedText = "gameOpt commonOption.spectateModeAllowed 0"
+                    srcFFA.SelectedText = "gameOpt commonOption.radarAlwaysOn 0"
+                End If
+            Next
+        End If
+        If ListRadar.SelectedItem = "Off" Then
+            Dim strsearcher() As String = New String() {"gameOpt commonOption.radarAlwaysOn 0"}
+
+            For i = 0 To strsearcher.Length - 1
+                If srcFFA.Find(strsearcher(i), RichTextBoxFinds.MatchCase) <> -1 Then
+                    srcFFA.Select(srcFFA.Find(strsearcher(i)), strsearcher(i).Length)
+                    srcFFA.SelectedText = "gameOpt commonOption.radarAlwaysOn 0"
                 End If
             Next
         End If
         If ListRadar.SelectedItem = "On" Then
-            Dim strsearcher() As String = New String() {"gameOpt commonOption.showKillcam 0"}
+            Dim strsearcher() As String = New String() {"gameOpt commonOption.radarAlwaysOn 1"}
 
             For i = 0 To strsearcher.Length - 1
                 If srcFFA.Find(strsearcher(i), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(strsearcher(i)), strsearcher(i).Length)
-                    srcFFA.SelectedText = "gameOpt commonOption.spectateModeAllowed 0"
+                    srcFFA.SelectedText = "gameOpt commonOption.radarAlwaysOn 1"
                 End If
             Next
         End If
         If ListRadar.SelectedItem = "On" Then
-            Dim strsearcher() As String = New String() {"gameOpt commonOption.showKillcam 1"}
+            Dim strsearcher() As String = New String() {"gameOpt commonOption.radarAlwaysOn 0"}
 
             For i = 0 To strsearcher.Length - 1
                 If srcFFA.Find(strsearcher(i), RichTextBoxFinds.MatchCase) <> -1 Then
                     srcFFA.Select(srcFFA.Find(strsearcher(i)), strsearcher(i).Length)
-                    srcFFA.SelectedText = "gameOpt commonOption.spectateModeAllowed 1"
-                End If
-            Next
-        End If
-        If ListRadar.SelectedItem = "On" Then
-            Dim strsearcher() As String = New String() {"gameOpt commonOption.showKillcam 0"}
-
-            For i = 0 To strsearcher.Length - 1
-                If srcFFA.Find(strsearcher(i), RichTextBoxFinds.MatchCase) <> -1 Then
-                    srcFFA.Select(srcFFA.Find(strsearcher(i)), strsearcher(i).Length)
-                    srcFFA.SelectedText = "gameOpt commonOption.spectateModeAllowed 1"
+                    srcFFA.SelectedText = "gameOpt commonOption.radarAlwaysOn 1"
                 End If
             Next
         End If
