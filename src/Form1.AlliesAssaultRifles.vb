@@ -15,7 +15,7 @@ Partial Public Class Form1
         If lblCCA1.Text = "CustomClass5" Then
             ' The weapon labels must equal Assault2's item text exactly. Each label maps to a
             ' fixed token: M4A1 to iw5_m4, M16A4 to iw5_m16, SCAR-L to iw5_scar, CM901 to
-            ' iw5_cm901, TYP95 to iw5_type95, G36C to iw5_g36c6, ACR6.8 to iw5_acr, MK14 to
+            ' iw5_cm901, TYP95 to iw5_type95, G36C to iw5_g36c, ACR6.8 to iw5_acr, MK14 to
             ' iw5_mk14, AK-47 to iw5_ak47, and FAD to iw5_fad. Renaming an item in Assault2 means
             ' changing it in all five class blocks and in the picture and list section below.
             If Assault2.SelectedItem = "M4A1" Then
@@ -85,14 +85,13 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            ' The label "G36C" writes iw5_g36c6. The token differs from the label text, so it has
-            ' to be kept as it stands.
+            ' The label "G36C" writes iw5_g36c, the id that the G36C restriction uses too.
             If Assault2.SelectedItem = "G36C" Then
                 Dim Wort() = New String() {"gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].weapon"}
                 For a = 0 To Wort.Length - 1
                     If srcFFA.Find(Wort(a), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(Wort(a)), Wort(a).Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].weapon iw5_g36c6 // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].weapon iw5_g36c // ["
                     End If
                 Next
             End If
@@ -188,7 +187,7 @@ Partial Public Class Form1
                 For a = 0 To Wort.Length - 1
                     If srcFFA.Find(Wort(a), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(Wort(a)), Wort(a).Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].weapon iw5_g36c6 // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].weapon iw5_g36c // ["
                     End If
                 Next
             End If
@@ -279,14 +278,14 @@ Partial Public Class Form1
                 Next
             End If
 
-            ' Writes iw5_g36c6 for allies.[2]. This keeps the same token as the other class
+            ' Writes iw5_g36c for allies.[2]. This keeps the same token as the other class
             ' blocks.
             If Assault2.SelectedItem = "G36C" Then
                 Dim Wort() = New String() {"gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].weapon"}
                 For a = 0 To Wort.Length - 1
                     If srcFFA.Find(Wort(a), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(Wort(a)), Wort(a).Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].weapon iw5_g36c6 // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].weapon iw5_g36c // ["
                     End If
                 Next
             End If
@@ -385,7 +384,7 @@ Partial Public Class Form1
                 For a = 0 To Wort.Length - 1
                     If srcFFA.Find(Wort(a), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(Wort(a)), Wort(a).Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].weapon iw5_g36c6 // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].weapon iw5_g36c // ["
                     End If
                 Next
             End If
@@ -484,7 +483,7 @@ Partial Public Class Form1
                 For a = 0 To Wort.Length - 1
                     If srcFFA.Find(Wort(a), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(Wort(a)), Wort(a).Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].weapon iw5_g36c6 // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].weapon iw5_g36c // ["
                     End If
                 Next
             End If

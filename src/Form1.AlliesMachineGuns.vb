@@ -33,7 +33,7 @@ Partial Public Class Form1
                         ' Because the inserted text starts with the same key, a later selection
                         ' finds that key again and inserts in front of the earlier text rather
                         ' than replacing it.
-                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].weapon iw5_mp5 // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].weapon iw5_sa80 // ["
                     End If
                 Next c
             End If
@@ -81,7 +81,7 @@ Partial Public Class Form1
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(clist(c)), clist(c).Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].weapon iw5_mp5 // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].weapon iw5_sa80 // ["
                     End If
                 Next c
             End If
@@ -129,7 +129,7 @@ Partial Public Class Form1
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(clist(c)), clist(c).Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].weapon iw5_mp5 // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].weapon iw5_sa80 // ["
                     End If
                 Next c
             End If
@@ -177,7 +177,7 @@ Partial Public Class Form1
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(clist(c)), clist(c).Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].weapon iw5_mp5 // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].weapon iw5_sa80 // ["
                     End If
                 Next c
             End If
@@ -225,7 +225,7 @@ Partial Public Class Form1
                 For c = 0 To clist.Length - 1
                     If srcFFA.Find(clist(c), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(clist(c)), clist(c).Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].weapon iw5_mp5 // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].weapon iw5_sa80 // ["
                     End If
                 Next c
             End If

@@ -74,10 +74,10 @@ Partial Public Class Form1
                     If srcFFA.Find(lines(index), RichTextBoxFinds.MatchCase) <> -1 Then
 
                         srcFFA.[Select](srcFFA.Find(lines(index)), lines(index).Length)
-                        ' The list item "PM-9" is written to the config as iw5_fmg9, which is not
+                        ' The list item "PM-9" is written to the config as iw5_m9, which is not
                         ' built from the item text. The picture resource used further down is pm9,
                         ' so these three names have to be kept in step by hand.
-                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].weapon iw5_fmg9 // [")
+                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].weapon iw5_m9 // [")
                     End If
                 Next
             End If
@@ -141,7 +141,7 @@ Partial Public Class Form1
                     If srcFFA.Find(lines(index), RichTextBoxFinds.MatchCase) <> -1 Then
 
                         srcFFA.[Select](srcFFA.Find(lines(index)), lines(index).Length)
-                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].weapon iw5_fmg9 // [")
+                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].weapon iw5_m9 // [")
                     End If
                 Next
             End If
@@ -203,7 +203,7 @@ Partial Public Class Form1
                     If srcFFA.Find(lines(index), RichTextBoxFinds.MatchCase) <> -1 Then
 
                         srcFFA.[Select](srcFFA.Find(lines(index)), lines(index).Length)
-                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].weapon iw5_fmg9 // [")
+                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].weapon iw5_m9 // [")
                     End If
                 Next
             End If
@@ -265,7 +265,7 @@ Partial Public Class Form1
                     If srcFFA.Find(lines(index), RichTextBoxFinds.MatchCase) <> -1 Then
 
                         srcFFA.[Select](srcFFA.Find(lines(index)), lines(index).Length)
-                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].weapon iw5_fmg9 // [")
+                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].weapon iw5_m9 // [")
                     End If
                 Next
             End If
@@ -329,7 +329,7 @@ Partial Public Class Form1
                     If srcFFA.Find(lines(index), RichTextBoxFinds.MatchCase) <> -1 Then
 
                         srcFFA.[Select](srcFFA.Find(lines(index)), lines(index).Length)
-                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].weapon iw5_fmg9 // [")
+                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].weapon iw5_m9 // [")
                     End If
                 Next
             End If
@@ -483,7 +483,7 @@ Partial Public Class Form1
         End If
         If SuBMA2.SelectedItem = ("PM-9") Then
             ' The resource name pm9 follows the list item "PM-9", while the config value written
-            ' above is iw5_fmg9.
+            ' above is iw5_m9.
             My.Forms.Team1Class1.ImgPri.Image = My.Resources.pm9
             PriFertig1.Items.Clear()
             PriFertig1.Items.Add("Finish")

@@ -109,10 +109,10 @@ Partial Public Class Form1
                     With srcFFA
                         If .Find(names(i), RichTextBoxFinds.MatchCase) <> -1 Then
                             .Select(.Find(names(i)), names(i).Length)
-                            ' The G36C token is iw5_g36c6 in all five class blocks. Keep it
+                            ' The G36C token is iw5_g36c in all five class blocks. Keep it
                             ' identical in each so every class writes the same value for the same
                             ' pick.
-                            .SelectedText = "gameOpt defaultClasses.axis.[4].class.weaponSetups.[0].weapon iw5_g36c6 // ["
+                            .SelectedText = "gameOpt defaultClasses.axis.[4].class.weaponSetups.[0].weapon iw5_g36c // ["
                         End If
                     End With
                 Next 'Loop
@@ -241,7 +241,7 @@ Partial Public Class Form1
                     With srcFFA
                         If .Find(names(i), RichTextBoxFinds.MatchCase) <> -1 Then
                             .Select(.Find(names(i)), names(i).Length)
-                            .SelectedText = "gameOpt defaultClasses.axis.[3].class.weaponSetups.[0].weapon iw5_g36c6 // ["
+                            .SelectedText = "gameOpt defaultClasses.axis.[3].class.weaponSetups.[0].weapon iw5_g36c // ["
                         End If
                     End With
                 Next 'Loop
@@ -366,7 +366,7 @@ Partial Public Class Form1
                     With srcFFA
                         If .Find(names(i), RichTextBoxFinds.MatchCase) <> -1 Then
                             .Select(.Find(names(i)), names(i).Length)
-                            .SelectedText = "gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].weapon iw5_g36c6 // ["
+                            .SelectedText = "gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].weapon iw5_g36c // ["
                         End If
                     End With
                 Next 'Loop
@@ -491,7 +491,7 @@ Partial Public Class Form1
                     With srcFFA
                         If .Find(names(i), RichTextBoxFinds.MatchCase) <> -1 Then
                             .Select(.Find(names(i)), names(i).Length)
-                            .SelectedText = "gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].weapon iw5_g36c6 // ["
+                            .SelectedText = "gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].weapon iw5_g36c // ["
                         End If
                     End With
                 Next 'Loop
@@ -615,7 +615,7 @@ Partial Public Class Form1
                     With srcFFA
                         If .Find(names(i), RichTextBoxFinds.MatchCase) <> -1 Then
                             .Select(.Find(names(i)), names(i).Length)
-                            .SelectedText = "gameOpt defaultClasses.axis.[0].class.weaponSetups.[0].weapon iw5_g36c6 // ["
+                            .SelectedText = "gameOpt defaultClasses.axis.[0].class.weaponSetups.[0].weapon iw5_g36c // ["
                         End If
                     End With
                 Next 'Loop

@@ -37,7 +37,7 @@ Partial Public Class Form1
                         ' The replacement begins with the same key it replaces, so the line can
                         ' still be found on the next pick. Text that dropped or changed the key
                         ' would make every later pick for this loadout do nothing.
-                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[4].class.weaponSetups.[0].weapon iw5_mp5 // [" 'Replace value
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[4].class.weaponSetups.[0].weapon iw5_sa80 // [" 'Replace value
                     End If
                 Next
             End If
@@ -96,7 +96,7 @@ Partial Public Class Form1
                 For i As Integer = 0 To search.Length - 1 'Look if it can find the value
                     If srcFFA.Find(search(i), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(search(i)), search(i).Length) 'Select found value
-                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[3].class.weaponSetups.[0].weapon iw5_mp5 // [" 'Replace value
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[3].class.weaponSetups.[0].weapon iw5_sa80 // [" 'Replace value
                     End If
                 Next
             End If
@@ -146,7 +146,7 @@ Partial Public Class Form1
                 For i As Integer = 0 To search.Length - 1 'Look if it can find the value
                     If srcFFA.Find(search(i), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(search(i)), search(i).Length) 'Select found value
-                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].weapon iw5_mp5 // [" 'Replace value
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].weapon iw5_sa80 // [" 'Replace value
                     End If
                 Next
             End If
@@ -196,7 +196,7 @@ Partial Public Class Form1
                 For i As Integer = 0 To search.Length - 1 'Look if it can find the value
                     If srcFFA.Find(search(i), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(search(i)), search(i).Length) 'Select found value
-                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].weapon iw5_mp5 // [" 'Replace value
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].weapon iw5_sa80 // [" 'Replace value
                     End If
                 Next
             End If
@@ -246,7 +246,7 @@ Partial Public Class Form1
                 For i As Integer = 0 To search.Length - 1 'Look if it can find the value
                     If srcFFA.Find(search(i), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(search(i)), search(i).Length) 'Select found value
-                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[0].class.weaponSetups.[0].weapon iw5_mp5 // [" 'Replace value
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[0].class.weaponSetups.[0].weapon iw5_sa80 // [" 'Replace value
                     End If
                 Next
             End If

@@ -73,7 +73,7 @@ Partial Public Class Form1
                     End If
                 Next i
             End If
-            ' The list entry "PM-9" writes the ID iw5_fmg9, so here the list text and the config
+            ' The list entry "PM-9" writes the ID iw5_m9, so here the list text and the config
             ' ID differ. Matching is always on the list text, so renaming the list entry means
             ' changing this comparison too.
             If SuBMA.SelectedItem = "PM-9" Then
@@ -82,7 +82,7 @@ Partial Public Class Form1
                 For i = 0 To stringsFFA.Length - 1
                     If srcFFA.Find(stringsFFA(i), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(stringsFFA(i)), stringsFFA(i).Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[4].class.weaponSetups.[0].weapon iw5_fmg9 // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[4].class.weaponSetups.[0].weapon iw5_m9 // ["
                     End If
                 Next i
             End If
@@ -147,7 +147,7 @@ Partial Public Class Form1
                 For i = 0 To stringsFFA.Length - 1
                     If srcFFA.Find(stringsFFA(i), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(stringsFFA(i)), stringsFFA(i).Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[3].class.weaponSetups.[0].weapon iw5_fmg9 // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[3].class.weaponSetups.[0].weapon iw5_m9 // ["
                     End If
                 Next i
             End If
@@ -210,7 +210,7 @@ Partial Public Class Form1
                 For i = 0 To stringsFFA.Length - 1
                     If srcFFA.Find(stringsFFA(i), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(stringsFFA(i)), stringsFFA(i).Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].weapon iw5_fmg9 // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].weapon iw5_m9 // ["
                     End If
                 Next i
             End If
@@ -273,7 +273,7 @@ Partial Public Class Form1
                 For i = 0 To stringsFFA.Length - 1
                     If srcFFA.Find(stringsFFA(i), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(stringsFFA(i)), stringsFFA(i).Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].weapon iw5_fmg9 // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].weapon iw5_m9 // ["
                     End If
                 Next i
             End If
@@ -336,7 +336,7 @@ Partial Public Class Form1
                 For i = 0 To stringsFFA.Length - 1
                     If srcFFA.Find(stringsFFA(i), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(stringsFFA(i)), stringsFFA(i).Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[0].class.weaponSetups.[0].weapon iw5_fmg9 // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[0].class.weaponSetups.[0].weapon iw5_m9 // ["
                     End If
                 Next i
             End If
@@ -498,7 +498,7 @@ Partial Public Class Form1
             PriPerk2.Items.Add("Extended Mags")
             PriPerk2.Items.Add("Thermal")
         End If
-        ' The picture resource is named pm9, while the config line above writes iw5_fmg9. The
+        ' The picture resource is named pm9, while the config line above writes iw5_m9. The
         ' resource name follows the list text, not the config ID.
         If SuBMA.SelectedItem = "PM-9" Then
             Team1Class1.ImgPri.Image = My.Resources.pm9
