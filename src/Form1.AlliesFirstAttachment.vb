@@ -160,6 +160,24 @@ Partial Public Class Form1
                     End If
                 Next
             End If
+            If PriPerk11.SelectedItem = "Holographic Sight" Then
+                f = New String() {"gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].attachment.[0]"}
+                For i = 0 To f.Length - 1
+                    If Me.srcFFA.Find(f(i), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(f(i)), f(i).Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].attachment.[0] eotech // ["
+                    End If
+                Next
+            End If
+            If PriPerk11.SelectedItem = "Rapid Fire" Then
+                f = New String() {"gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].attachment.[0]"}
+                For i = 0 To f.Length - 1
+                    If Me.srcFFA.Find(f(i), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(f(i)), f(i).Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].attachment.[0] rof // ["
+                    End If
+                Next
+            End If
             
         End If
         ' CustomClass4 edits slot allies.[3]. This block repeats the CustomClass5 block with only
@@ -281,6 +299,24 @@ Partial Public Class Form1
                     End If
                 Next
             End If
+            If PriPerk11.SelectedItem = "Holographic Sight" Then
+                f = New String() {"gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].attachment.[0]"}
+                For i = 0 To f.Length - 1
+                    If Me.srcFFA.Find(f(i), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(f(i)), f(i).Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].attachment.[0] eotech // ["
+                    End If
+                Next
+            End If
+            If PriPerk11.SelectedItem = "Rapid Fire" Then
+                f = New String() {"gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].attachment.[0]"}
+                For i = 0 To f.Length - 1
+                    If Me.srcFFA.Find(f(i), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(f(i)), f(i).Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].attachment.[0] rof // ["
+                    End If
+                Next
+            End If
 
         End If
         ' CustomClass3 edits slot allies.[2]. It uses the same display names and tokens as the
@@ -394,6 +430,24 @@ Partial Public Class Form1
                     If Me.srcFFA.Find(f(i), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(f(i)), f(i).Length)
                         srcFFA.SelectedText = "gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].attachment.[0] hamrhybrid // ["
+                    End If
+                Next
+            End If
+            If PriPerk11.SelectedItem = "Holographic Sight" Then
+                f = New String() {"gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].attachment.[0]"}
+                For i = 0 To f.Length - 1
+                    If Me.srcFFA.Find(f(i), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(f(i)), f(i).Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].attachment.[0] eotech // ["
+                    End If
+                Next
+            End If
+            If PriPerk11.SelectedItem = "Rapid Fire" Then
+                f = New String() {"gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].attachment.[0]"}
+                For i = 0 To f.Length - 1
+                    If Me.srcFFA.Find(f(i), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(f(i)), f(i).Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].attachment.[0] rof // ["
                     End If
                 Next
             End If
@@ -512,6 +566,24 @@ Partial Public Class Form1
                     End If
                 Next
             End If
+            If PriPerk11.SelectedItem = "Holographic Sight" Then
+                f = New String() {"gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].attachment.[0]"}
+                For i = 0 To f.Length - 1
+                    If Me.srcFFA.Find(f(i), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(f(i)), f(i).Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].attachment.[0] eotech // ["
+                    End If
+                Next
+            End If
+            If PriPerk11.SelectedItem = "Rapid Fire" Then
+                f = New String() {"gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].attachment.[0]"}
+                For i = 0 To f.Length - 1
+                    If Me.srcFFA.Find(f(i), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(f(i)), f(i).Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].attachment.[0] rof // ["
+                    End If
+                Next
+            End If
         End If
         ' CustomClass1 edits slot allies.[0], the first class entry under allies.
         If lblCCA1.Text = "CustomClass1" Then
@@ -623,6 +695,24 @@ Partial Public Class Form1
                     If Me.srcFFA.Find(f(i), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(f(i)), f(i).Length)
                         srcFFA.SelectedText = "gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].attachment.[0] hamrhybrid // ["
+                    End If
+                Next
+            End If
+            If PriPerk11.SelectedItem = "Holographic Sight" Then
+                f = New String() {"gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].attachment.[0]"}
+                For i = 0 To f.Length - 1
+                    If Me.srcFFA.Find(f(i), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(f(i)), f(i).Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].attachment.[0] eotech // ["
+                    End If
+                Next
+            End If
+            If PriPerk11.SelectedItem = "Rapid Fire" Then
+                f = New String() {"gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].attachment.[0]"}
+                For i = 0 To f.Length - 1
+                    If Me.srcFFA.Find(f(i), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(f(i)), f(i).Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].attachment.[0] rof // ["
                     End If
                 Next
             End If

@@ -80,7 +80,8 @@ Partial Public Class Form1
                 Next
             End If
             ' The shown name and the written code need not match. In every class block, Grenade
-            ' Launcher is stored as m320, Extended Mags as xmags and HAMR Scope as hamrhybrid.
+            ' Launcher is stored as m320, Extended Mags as xmags, HAMR Scope as hamrhybrid,
+            ' Holographic Sight as eotech and Rapid Fire as rof.
             If PriPerk21.SelectedItem = "Grenade Launcher" Then
                 Dim sSearchStrings() = {"gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].attachment.[1]"}
                 For Each sString As String In sSearchStrings
@@ -134,6 +135,24 @@ Partial Public Class Form1
                     If (srcFFA.Find(sString, RichTextBoxFinds.MatchCase) <> -1) Then
                         srcFFA.Select(srcFFA.Find(sString), sString.Length)
                         srcFFA.SelectedText = "gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].attachment.[1] hamrhybrid // ["
+                    End If
+                Next
+            End If
+            If PriPerk21.SelectedItem = "Holographic Sight" Then
+                Dim sSearchStrings() = {"gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].attachment.[1]"}
+                For Each sString As String In sSearchStrings
+                    If (srcFFA.Find(sString, RichTextBoxFinds.MatchCase) <> -1) Then
+                        srcFFA.Select(srcFFA.Find(sString), sString.Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].attachment.[1] eotech // ["
+                    End If
+                Next
+            End If
+            If PriPerk21.SelectedItem = "Rapid Fire" Then
+                Dim sSearchStrings() = {"gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].attachment.[1]"}
+                For Each sString As String In sSearchStrings
+                    If (srcFFA.Find(sString, RichTextBoxFinds.MatchCase) <> -1) Then
+                        srcFFA.Select(srcFFA.Find(sString), sString.Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].attachment.[1] rof // ["
                     End If
                 Next
             End If
@@ -243,6 +262,24 @@ Partial Public Class Form1
                     End If
                 Next
             End If
+            If PriPerk21.SelectedItem = "Holographic Sight" Then
+                Dim sSearchStrings() = {"gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].attachment.[1]"}
+                For Each sString As String In sSearchStrings
+                    If (srcFFA.Find(sString, RichTextBoxFinds.MatchCase) <> -1) Then
+                        srcFFA.Select(srcFFA.Find(sString), sString.Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].attachment.[1] eotech // ["
+                    End If
+                Next
+            End If
+            If PriPerk21.SelectedItem = "Rapid Fire" Then
+                Dim sSearchStrings() = {"gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].attachment.[1]"}
+                For Each sString As String In sSearchStrings
+                    If (srcFFA.Find(sString, RichTextBoxFinds.MatchCase) <> -1) Then
+                        srcFFA.Select(srcFFA.Find(sString), sString.Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].attachment.[1] rof // ["
+                    End If
+                Next
+            End If
         End If
         ' Same items and codes as above, with slot index [2].
         If lblCCA1.Text = "CustomClass3" Then
@@ -349,6 +386,24 @@ Partial Public Class Form1
                     If (srcFFA.Find(sString, RichTextBoxFinds.MatchCase) <> -1) Then
                         srcFFA.Select(srcFFA.Find(sString), sString.Length)
                         srcFFA.SelectedText = "gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].attachment.[1] hamrhybrid // ["
+                    End If
+                Next
+            End If
+            If PriPerk21.SelectedItem = "Holographic Sight" Then
+                Dim sSearchStrings() = {"gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].attachment.[1]"}
+                For Each sString As String In sSearchStrings
+                    If (srcFFA.Find(sString, RichTextBoxFinds.MatchCase) <> -1) Then
+                        srcFFA.Select(srcFFA.Find(sString), sString.Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].attachment.[1] eotech // ["
+                    End If
+                Next
+            End If
+            If PriPerk21.SelectedItem = "Rapid Fire" Then
+                Dim sSearchStrings() = {"gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].attachment.[1]"}
+                For Each sString As String In sSearchStrings
+                    If (srcFFA.Find(sString, RichTextBoxFinds.MatchCase) <> -1) Then
+                        srcFFA.Select(srcFFA.Find(sString), sString.Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].attachment.[1] rof // ["
                     End If
                 Next
             End If
@@ -464,6 +519,26 @@ Partial Public Class Form1
                 Next
 
             End If
+            If PriPerk21.SelectedItem = "Holographic Sight" Then
+                Dim sSearchStrings() = {"gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].attachment.[1]"}
+                For Each sString As String In sSearchStrings
+                    If (srcFFA.Find(sString, RichTextBoxFinds.MatchCase) <> -1) Then
+                        srcFFA.Select(srcFFA.Find(sString), sString.Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].attachment.[1] eotech // ["
+                    End If
+                Next
+
+            End If
+            If PriPerk21.SelectedItem = "Rapid Fire" Then
+                Dim sSearchStrings() = {"gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].attachment.[1]"}
+                For Each sString As String In sSearchStrings
+                    If (srcFFA.Find(sString, RichTextBoxFinds.MatchCase) <> -1) Then
+                        srcFFA.Select(srcFFA.Find(sString), sString.Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].attachment.[1] rof // ["
+                    End If
+                Next
+
+            End If
         End If
         ' Same items and codes as above, with slot index [0], the first custom class.
         If lblCCA1.Text = "CustomClass1" Then
@@ -570,6 +645,24 @@ Partial Public Class Form1
                     If (srcFFA.Find(sString, RichTextBoxFinds.MatchCase) <> -1) Then
                         srcFFA.Select(srcFFA.Find(sString), sString.Length)
                         srcFFA.SelectedText = "gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].attachment.[1] hamrhybrid // ["
+                    End If
+                Next
+            End If
+            If PriPerk21.SelectedItem = "Holographic Sight" Then
+                Dim sSearchStrings() = {"gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].attachment.[1]"}
+                For Each sString As String In sSearchStrings
+                    If (srcFFA.Find(sString, RichTextBoxFinds.MatchCase) <> -1) Then
+                        srcFFA.Select(srcFFA.Find(sString), sString.Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].attachment.[1] eotech // ["
+                    End If
+                Next
+            End If
+            If PriPerk21.SelectedItem = "Rapid Fire" Then
+                Dim sSearchStrings() = {"gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].attachment.[1]"}
+                For Each sString As String In sSearchStrings
+                    If (srcFFA.Find(sString, RichTextBoxFinds.MatchCase) <> -1) Then
+                        srcFFA.Select(srcFFA.Find(sString), sString.Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].attachment.[1] rof // ["
                     End If
                 Next
             End If

@@ -49,7 +49,17 @@ Partial Public Class Form1
                 For h3 As Integer = 0 To findclass.Length - 1
                     If srcFFA.Find(findclass(h3), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(findclass(h3)), findclass(h3).Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[4].class.weaponSetups.[1].attachment.[0] silencer // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[4].class.weaponSetups.[1].attachment.[0] eotech // ["
+                    End If
+                Next
+            End If
+            If SecPerk1.SelectedItem = "Tactical Knife" Then
+                Dim findclass(0) As String
+                findclass(0) = "gameOpt defaultClasses.allies.[4].class.weaponSetups.[1].attachment.[0]"
+                For h3 As Integer = 0 To findclass.Length - 1
+                    If srcFFA.Find(findclass(h3), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(findclass(h3)), findclass(h3).Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[4].class.weaponSetups.[1].attachment.[0] tactical // ["
                     End If
                 Next
             End If
@@ -106,7 +116,17 @@ Partial Public Class Form1
                 For h3 As Integer = 0 To findclass.Length - 1
                     If srcFFA.Find(findclass(h3), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(findclass(h3)), findclass(h3).Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[3].class.weaponSetups.[1].attachment.[0] silencer // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[3].class.weaponSetups.[1].attachment.[0] eotech // ["
+                    End If
+                Next
+            End If
+            If SecPerk1.SelectedItem = "Tactical Knife" Then
+                Dim findclass(0) As String
+                findclass(0) = "gameOpt defaultClasses.allies.[3].class.weaponSetups.[1].attachment.[0]"
+                For h3 As Integer = 0 To findclass.Length - 1
+                    If srcFFA.Find(findclass(h3), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(findclass(h3)), findclass(h3).Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[3].class.weaponSetups.[1].attachment.[0] tactical // ["
                     End If
                 Next
             End If
@@ -161,7 +181,17 @@ Partial Public Class Form1
                 For h3 As Integer = 0 To findclass.Length - 1
                     If srcFFA.Find(findclass(h3), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(findclass(h3)), findclass(h3).Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[2].class.weaponSetups.[1].attachment.[0] silencer // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[2].class.weaponSetups.[1].attachment.[0] eotech // ["
+                    End If
+                Next
+            End If
+            If SecPerk1.SelectedItem = "Tactical Knife" Then
+                Dim findclass(0) As String
+                findclass(0) = "gameOpt defaultClasses.allies.[2].class.weaponSetups.[1].attachment.[0]"
+                For h3 As Integer = 0 To findclass.Length - 1
+                    If srcFFA.Find(findclass(h3), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(findclass(h3)), findclass(h3).Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[2].class.weaponSetups.[1].attachment.[0] tactical // ["
                     End If
                 Next
             End If
@@ -216,7 +246,17 @@ Partial Public Class Form1
                 For h3 As Integer = 0 To findclass.Length - 1
                     If srcFFA.Find(findclass(h3), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(findclass(h3)), findclass(h3).Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[1].class.weaponSetups.[1].attachment.[0] silencer // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[1].class.weaponSetups.[1].attachment.[0] eotech // ["
+                    End If
+                Next
+            End If
+            If SecPerk1.SelectedItem = "Tactical Knife" Then
+                Dim findclass(0) As String
+                findclass(0) = "gameOpt defaultClasses.allies.[1].class.weaponSetups.[1].attachment.[0]"
+                For h3 As Integer = 0 To findclass.Length - 1
+                    If srcFFA.Find(findclass(h3), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(findclass(h3)), findclass(h3).Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[1].class.weaponSetups.[1].attachment.[0] tactical // ["
                     End If
                 Next
             End If
@@ -271,7 +311,17 @@ Partial Public Class Form1
                 For h3 As Integer = 0 To findclass.Length - 1
                     If srcFFA.Find(findclass(h3), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(findclass(h3)), findclass(h3).Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[0].class.weaponSetups.[1].attachment.[0] silencer // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[0].class.weaponSetups.[1].attachment.[0] eotech // ["
+                    End If
+                Next
+            End If
+            If SecPerk1.SelectedItem = "Tactical Knife" Then
+                Dim findclass(0) As String
+                findclass(0) = "gameOpt defaultClasses.allies.[0].class.weaponSetups.[1].attachment.[0]"
+                For h3 As Integer = 0 To findclass.Length - 1
+                    If srcFFA.Find(findclass(h3), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(findclass(h3)), findclass(h3).Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.allies.[0].class.weaponSetups.[1].attachment.[0] tactical // ["
                     End If
                 Next
             End If

@@ -18,8 +18,8 @@ Partial Public Class Form1
         If lblCCA.Text = "CustomClass5" Then
             ' Display names map to config tokens that differ from them. Red Dot Sight writes
             ' reflex, Grenade Launcher writes m320, Extended Mags writes xmags, HAMR Scope writes
-            ' hamrhybrid, and "Shoutgun" writes shotgun. The other items write their name in lower
-            ' case.
+            ' hamrhybrid, Holographic Sight writes eotech, Rapid Fire writes rof, and "Shoutgun"
+            ' writes shotgun. The other items write their name in lower case.
             If PriPerk1.SelectedItem = "Red Dot Sight" Then
                 ' For CustomClassN the key names axis entry N-1, so here it is [4] for
                 ' CustomClass5. It is always weaponSetups.[0].attachment.[0], the first attachment
@@ -161,6 +161,28 @@ Partial Public Class Form1
                     i15 += 1
                 End While
             End If
+            If PriPerk1.SelectedItem = "Holographic Sight" Then
+                Dim allArray56() As String = {"gameOpt defaultClasses.axis.[4].class.weaponSetups.[0].attachment.[0]"}
+                Dim i56 As Integer = 0
+                While i56 <= (allArray56.Length - 1)
+                    If srcFFA.Find((allArray56(i56)), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(allArray56(i56)), allArray56(i56).Length)
+                        srcFFA.SelectedText = allArray56(i56) & " eotech // ["
+                    End If
+                    i56 += 1
+                End While
+            End If
+            If PriPerk1.SelectedItem = "Rapid Fire" Then
+                Dim allArray57() As String = {"gameOpt defaultClasses.axis.[4].class.weaponSetups.[0].attachment.[0]"}
+                Dim i57 As Integer = 0
+                While i57 <= (allArray57.Length - 1)
+                    If srcFFA.Find((allArray57(i57)), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(allArray57(i57)), allArray57(i57).Length)
+                        srcFFA.SelectedText = allArray57(i57) & " rof // ["
+                    End If
+                    i57 += 1
+                End While
+            End If
         End If
         ' CustomClass4 edits axis.[3]. The branches mirror the CustomClass5 block and differ only
         ' in the index inside the key.
@@ -289,6 +311,28 @@ Partial Public Class Form1
                     i16 += 1
                 End While
             End If
+            If PriPerk1.SelectedItem = "Holographic Sight" Then
+                Dim allArray58() As String = {"gameOpt defaultClasses.axis.[3].class.weaponSetups.[0].attachment.[0]"}
+                Dim i58 As Integer = 0
+                While i58 <= (allArray58.Length - 1)
+                    If srcFFA.Find((allArray58(i58)), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(allArray58(i58)), allArray58(i58).Length)
+                        srcFFA.SelectedText = allArray58(i58) & " eotech // ["
+                    End If
+                    i58 += 1
+                End While
+            End If
+            If PriPerk1.SelectedItem = "Rapid Fire" Then
+                Dim allArray59() As String = {"gameOpt defaultClasses.axis.[3].class.weaponSetups.[0].attachment.[0]"}
+                Dim i59 As Integer = 0
+                While i59 <= (allArray59.Length - 1)
+                    If srcFFA.Find((allArray59(i59)), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(allArray59(i59)), allArray59(i59).Length)
+                        srcFFA.SelectedText = allArray59(i59) & " rof // ["
+                    End If
+                    i59 += 1
+                End While
+            End If
         End If
         ' CustomClass3 edits axis.[2], with the same item-to-token mapping as the blocks above.
         If lblCCA.Text = "CustomClass3" Then
@@ -412,6 +456,28 @@ Partial Public Class Form1
                         srcFFA.SelectedText = allArray16(i16) & " hamrhybrid // ["
                     End If
                     i16 += 1
+                End While
+            End If
+            If PriPerk1.SelectedItem = "Holographic Sight" Then
+                Dim allArray60() As String = {"gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].attachment.[0]"}
+                Dim i60 As Integer = 0
+                While i60 <= (allArray60.Length - 1)
+                    If srcFFA.Find((allArray60(i60)), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(allArray60(i60)), allArray60(i60).Length)
+                        srcFFA.SelectedText = allArray60(i60) & " eotech // ["
+                    End If
+                    i60 += 1
+                End While
+            End If
+            If PriPerk1.SelectedItem = "Rapid Fire" Then
+                Dim allArray61() As String = {"gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].attachment.[0]"}
+                Dim i61 As Integer = 0
+                While i61 <= (allArray61.Length - 1)
+                    If srcFFA.Find((allArray61(i61)), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(allArray61(i61)), allArray61(i61).Length)
+                        srcFFA.SelectedText = allArray61(i61) & " rof // ["
+                    End If
+                    i61 += 1
                 End While
             End If
         End If
@@ -539,6 +605,28 @@ Partial Public Class Form1
                     i16 += 1
                 End While
             End If
+            If PriPerk1.SelectedItem = "Holographic Sight" Then
+                Dim allArray62() As String = {"gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].attachment.[0]"}
+                Dim i62 As Integer = 0
+                While i62 <= (allArray62.Length - 1)
+                    If srcFFA.Find((allArray62(i62)), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(allArray62(i62)), allArray62(i62).Length)
+                        srcFFA.SelectedText = allArray62(i62) & " eotech // ["
+                    End If
+                    i62 += 1
+                End While
+            End If
+            If PriPerk1.SelectedItem = "Rapid Fire" Then
+                Dim allArray63() As String = {"gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].attachment.[0]"}
+                Dim i63 As Integer = 0
+                While i63 <= (allArray63.Length - 1)
+                    If srcFFA.Find((allArray63(i63)), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(allArray63(i63)), allArray63(i63).Length)
+                        srcFFA.SelectedText = allArray63(i63) & " rof // ["
+                    End If
+                    i63 += 1
+                End While
+            End If
         End If
         ' CustomClass1 edits axis.[0], with the same item-to-token mapping as the blocks above.
         If lblCCA.Text = "CustomClass1" Then
@@ -662,6 +750,28 @@ Partial Public Class Form1
                         srcFFA.SelectedText = allArray16(i16) & " hamrhybrid // ["
                     End If
                     i16 += 1
+                End While
+            End If
+            If PriPerk1.SelectedItem = "Holographic Sight" Then
+                Dim allArray64() As String = {"gameOpt defaultClasses.axis.[0].class.weaponSetups.[0].attachment.[0]"}
+                Dim i64 As Integer = 0
+                While i64 <= (allArray64.Length - 1)
+                    If srcFFA.Find((allArray64(i64)), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(allArray64(i64)), allArray64(i64).Length)
+                        srcFFA.SelectedText = allArray64(i64) & " eotech // ["
+                    End If
+                    i64 += 1
+                End While
+            End If
+            If PriPerk1.SelectedItem = "Rapid Fire" Then
+                Dim allArray65() As String = {"gameOpt defaultClasses.axis.[0].class.weaponSetups.[0].attachment.[0]"}
+                Dim i65 As Integer = 0
+                While i65 <= (allArray65.Length - 1)
+                    If srcFFA.Find((allArray65(i65)), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(allArray65(i65)), allArray65(i65).Length)
+                        srcFFA.SelectedText = allArray65(i65) & " rof // ["
+                    End If
+                    i65 += 1
                 End While
             End If
         End If

@@ -146,6 +146,26 @@ Partial Public Class Form1
                     End If
                 Next
             End If
+            If PriPerk2.SelectedItem = "Holographic Sight" Then
+                Dim TastenContent() As String
+                TastenContent = New String() {"gameOpt defaultClasses.axis.[4].class.weaponSetups.[0].attachment.[1]"}
+                For x As Integer = 0 To TastenContent.Length - 1
+                    If (srcFFA.Find(TastenContent(x), RichTextBoxFinds.MatchCase) <> -1) Then
+                        srcFFA.Select(srcFFA.Find(TastenContent(x)), TastenContent(x).Length())
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[4].class.weaponSetups.[0].attachment.[1] eotech // ["
+                    End If
+                Next
+            End If
+            If PriPerk2.SelectedItem = "Rapid Fire" Then
+                Dim TastenContent() As String
+                TastenContent = New String() {"gameOpt defaultClasses.axis.[4].class.weaponSetups.[0].attachment.[1]"}
+                For x As Integer = 0 To TastenContent.Length - 1
+                    If (srcFFA.Find(TastenContent(x), RichTextBoxFinds.MatchCase) <> -1) Then
+                        srcFFA.Select(srcFFA.Find(TastenContent(x)), TastenContent(x).Length())
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[4].class.weaponSetups.[0].attachment.[1] rof // ["
+                    End If
+                Next
+            End If
         End If
         ' This block matches the CustomClass5 block in every way except the index: it targets axis
         ' class [3]. Names and tokens must be kept the same across all five blocks.
@@ -257,6 +277,26 @@ Partial Public Class Form1
                     If (srcFFA.Find(TastenContent(x), RichTextBoxFinds.MatchCase) <> -1) Then
                         srcFFA.Select(srcFFA.Find(TastenContent(x)), TastenContent(x).Length())
                         srcFFA.SelectedText = "gameOpt defaultClasses.axis.[3].class.weaponSetups.[0].attachment.[1] hamrhybrid // ["
+                    End If
+                Next
+            End If
+            If PriPerk2.SelectedItem = "Holographic Sight" Then
+                Dim TastenContent() As String
+                TastenContent = New String() {"gameOpt defaultClasses.axis.[3].class.weaponSetups.[0].attachment.[1]"}
+                For x As Integer = 0 To TastenContent.Length - 1
+                    If (srcFFA.Find(TastenContent(x), RichTextBoxFinds.MatchCase) <> -1) Then
+                        srcFFA.Select(srcFFA.Find(TastenContent(x)), TastenContent(x).Length())
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[3].class.weaponSetups.[0].attachment.[1] eotech // ["
+                    End If
+                Next
+            End If
+            If PriPerk2.SelectedItem = "Rapid Fire" Then
+                Dim TastenContent() As String
+                TastenContent = New String() {"gameOpt defaultClasses.axis.[3].class.weaponSetups.[0].attachment.[1]"}
+                For x As Integer = 0 To TastenContent.Length - 1
+                    If (srcFFA.Find(TastenContent(x), RichTextBoxFinds.MatchCase) <> -1) Then
+                        srcFFA.Select(srcFFA.Find(TastenContent(x)), TastenContent(x).Length())
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[3].class.weaponSetups.[0].attachment.[1] rof // ["
                     End If
                 Next
             End If
@@ -375,6 +415,26 @@ Partial Public Class Form1
                     End If
                 Next
             End If
+            If PriPerk2.SelectedItem = "Holographic Sight" Then
+                Dim TastenContent() As String
+                TastenContent = New String() {"gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].attachment.[1]"}
+                For x As Integer = 0 To TastenContent.Length - 1
+                    If (srcFFA.Find(TastenContent(x), RichTextBoxFinds.MatchCase) <> -1) Then
+                        srcFFA.Select(srcFFA.Find(TastenContent(x)), TastenContent(x).Length())
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].attachment.[1] eotech // ["
+                    End If
+                Next
+            End If
+            If PriPerk2.SelectedItem = "Rapid Fire" Then
+                Dim TastenContent() As String
+                TastenContent = New String() {"gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].attachment.[1]"}
+                For x As Integer = 0 To TastenContent.Length - 1
+                    If (srcFFA.Find(TastenContent(x), RichTextBoxFinds.MatchCase) <> -1) Then
+                        srcFFA.Select(srcFFA.Find(TastenContent(x)), TastenContent(x).Length())
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].attachment.[1] rof // ["
+                    End If
+                Next
+            End If
         End If
         ' CustomClass2 targets axis class [1]. The branches and the settings tokens match the
         ' other class blocks.
@@ -487,6 +547,26 @@ Partial Public Class Form1
                     If (srcFFA.Find(TastenContent(x), RichTextBoxFinds.MatchCase) <> -1) Then
                         srcFFA.Select(srcFFA.Find(TastenContent(x)), TastenContent(x).Length())
                         srcFFA.SelectedText = "gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].attachment.[1] hamrhybrid // ["
+                    End If
+                Next
+            End If
+            If PriPerk2.SelectedItem = "Holographic Sight" Then
+                Dim TastenContent() As String
+                TastenContent = New String() {"gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].attachment.[1]"}
+                For x As Integer = 0 To TastenContent.Length - 1
+                    If (srcFFA.Find(TastenContent(x), RichTextBoxFinds.MatchCase) <> -1) Then
+                        srcFFA.Select(srcFFA.Find(TastenContent(x)), TastenContent(x).Length())
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].attachment.[1] eotech // ["
+                    End If
+                Next
+            End If
+            If PriPerk2.SelectedItem = "Rapid Fire" Then
+                Dim TastenContent() As String
+                TastenContent = New String() {"gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].attachment.[1]"}
+                For x As Integer = 0 To TastenContent.Length - 1
+                    If (srcFFA.Find(TastenContent(x), RichTextBoxFinds.MatchCase) <> -1) Then
+                        srcFFA.Select(srcFFA.Find(TastenContent(x)), TastenContent(x).Length())
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].attachment.[1] rof // ["
                     End If
                 Next
             End If
@@ -604,6 +684,26 @@ Partial Public Class Form1
                     End If
                 Next
             End If
+            If PriPerk2.SelectedItem = "Holographic Sight" Then
+                Dim TastenContent() As String
+                TastenContent = New String() {"gameOpt defaultClasses.axis.[0].class.weaponSetups.[0].attachment.[1]"}
+                For x As Integer = 0 To TastenContent.Length - 1
+                    If (srcFFA.Find(TastenContent(x), RichTextBoxFinds.MatchCase) <> -1) Then
+                        srcFFA.Select(srcFFA.Find(TastenContent(x)), TastenContent(x).Length())
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[0].class.weaponSetups.[0].attachment.[1] eotech // ["
+                    End If
+                Next
+            End If
+            If PriPerk2.SelectedItem = "Rapid Fire" Then
+                Dim TastenContent() As String
+                TastenContent = New String() {"gameOpt defaultClasses.axis.[0].class.weaponSetups.[0].attachment.[1]"}
+                For x As Integer = 0 To TastenContent.Length - 1
+                    If (srcFFA.Find(TastenContent(x), RichTextBoxFinds.MatchCase) <> -1) Then
+                        srcFFA.Select(srcFFA.Find(TastenContent(x)), TastenContent(x).Length())
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[0].class.weaponSetups.[0].attachment.[1] rof // ["
+                    End If
+                Next
+            End If
         End If
 
 
@@ -636,8 +736,6 @@ Partial Public Class Form1
         If PriPerk2.SelectedItem = "Heartbeat Sensor" Then
             Team1Class1.ImgAuf2.Image = My.Resources.Heartbeat
         End If
-        ' "Holographic Sight" has a picture here, but no class block above has a branch for it.
-        ' Choosing it changes only the preview and leaves the settings text unchanged.
         If PriPerk2.SelectedItem = "Holographic Sight" Then
             Team1Class1.ImgAuf2.Image = My.Resources.Holographic
         End If
@@ -655,8 +753,6 @@ Partial Public Class Form1
         If PriPerk2.SelectedItem = "Thermal" Then
             Team1Class1.ImgAuf2.Image = My.Resources.Thermal
         End If
-        ' "Rapid Fire" has a picture here, but no class block above has a branch for it. Choosing
-        ' it changes only the preview and leaves the settings text unchanged.
         If PriPerk2.SelectedItem = "Rapid Fire" Then
             Team1Class1.ImgAuf2.Image = My.Resources.Rapid
         End If

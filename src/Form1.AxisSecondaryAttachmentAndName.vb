@@ -46,7 +46,17 @@ Partial Public Class Form1
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(srchTxtSight1(i)), srchTxtSight1(i).Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[4].class.weaponSetups.[1].attachment.[0] silencer // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[4].class.weaponSetups.[1].attachment.[0] eotech // ["
+                    End If
+                Next
+
+            End If
+            If SecPerk.SelectedItem = "Tactical Knife" Then
+                Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[4].class.weaponSetups.[1].attachment.[0]"}
+                For i As Integer = 0 To srchTxtSight1.Length - 1
+                    If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(srchTxtSight1(i)), srchTxtSight1(i).Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[4].class.weaponSetups.[1].attachment.[0] tactical // ["
                     End If
                 Next
 
@@ -100,7 +110,17 @@ Partial Public Class Form1
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(srchTxtSight1(i)), srchTxtSight1(i).Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[3].class.weaponSetups.[1].attachment.[0] silencer // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[3].class.weaponSetups.[1].attachment.[0] eotech // ["
+                    End If
+                Next
+
+            End If
+            If SecPerk.SelectedItem = "Tactical Knife" Then
+                Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[3].class.weaponSetups.[1].attachment.[0]"}
+                For i As Integer = 0 To srchTxtSight1.Length - 1
+                    If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(srchTxtSight1(i)), srchTxtSight1(i).Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[3].class.weaponSetups.[1].attachment.[0] tactical // ["
                     End If
                 Next
 
@@ -154,7 +174,17 @@ Partial Public Class Form1
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(srchTxtSight1(i)), srchTxtSight1(i).Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[2].class.weaponSetups.[1].attachment.[0] silencer // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[2].class.weaponSetups.[1].attachment.[0] eotech // ["
+                    End If
+                Next
+
+            End If
+            If SecPerk.SelectedItem = "Tactical Knife" Then
+                Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[2].class.weaponSetups.[1].attachment.[0]"}
+                For i As Integer = 0 To srchTxtSight1.Length - 1
+                    If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(srchTxtSight1(i)), srchTxtSight1(i).Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[2].class.weaponSetups.[1].attachment.[0] tactical // ["
                     End If
                 Next
 
@@ -208,7 +238,17 @@ Partial Public Class Form1
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(srchTxtSight1(i)), srchTxtSight1(i).Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[1].class.weaponSetups.[1].attachment.[0] silencer // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[1].class.weaponSetups.[1].attachment.[0] eotech // ["
+                    End If
+                Next
+
+            End If
+            If SecPerk.SelectedItem = "Tactical Knife" Then
+                Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[1].class.weaponSetups.[1].attachment.[0]"}
+                For i As Integer = 0 To srchTxtSight1.Length - 1
+                    If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(srchTxtSight1(i)), srchTxtSight1(i).Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[1].class.weaponSetups.[1].attachment.[0] tactical // ["
                     End If
                 Next
 
@@ -262,7 +302,17 @@ Partial Public Class Form1
                 For i As Integer = 0 To srchTxtSight1.Length - 1
                     If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(srchTxtSight1(i)), srchTxtSight1(i).Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[0].class.weaponSetups.[1].attachment.[0] silencer // ["
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[0].class.weaponSetups.[1].attachment.[0] eotech // ["
+                    End If
+                Next
+
+            End If
+            If SecPerk.SelectedItem = "Tactical Knife" Then
+                Dim srchTxtSight1() As String = {"gameOpt defaultClasses.axis.[0].class.weaponSetups.[1].attachment.[0]"}
+                For i As Integer = 0 To srchTxtSight1.Length - 1
+                    If srcFFA.Find(srchTxtSight1(i), RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(srchTxtSight1(i)), srchTxtSight1(i).Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[0].class.weaponSetups.[1].attachment.[0] tactical // ["
                     End If
                 Next
 
