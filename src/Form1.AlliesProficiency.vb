@@ -123,6 +123,16 @@ Partial Public Class Form1
                     End If
                 Next
             End If
+            If (PriFertig1.SelectedItem = "Stability") Then
+                Dim rcPrimary() As String = {"gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].buff"}
+                Dim i As Integer
+                For i = 0 To rcPrimary.Length - 1
+                    If (srcFFA.Find(rcPrimary(i), RichTextBoxFinds.MatchCase) <> -1) Then
+                        srcFFA.Select(srcFFA.Find(rcPrimary(i)), rcPrimary(i).Length)
+                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].buff specialty_reducedsway // [")
+                    End If
+                Next
+            End If
         End If
         ' CustomClass4 maps to slot [3]; the branches below mirror the CustomClass5 block with
         ' that index.
@@ -210,6 +220,16 @@ Partial Public Class Form1
                 Next
             End If
             If (PriFertig1.SelectedItem = "Kick") Then
+                Dim rcPrimary() As String = {"gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].buff"}
+                Dim i As Integer
+                For i = 0 To rcPrimary.Length - 1
+                    If (srcFFA.Find(rcPrimary(i), RichTextBoxFinds.MatchCase) <> -1) Then
+                        srcFFA.Select(srcFFA.Find(rcPrimary(i)), rcPrimary(i).Length)
+                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].buff specialty_reducedsway // [")
+                    End If
+                Next
+            End If
+            If (PriFertig1.SelectedItem = "Stability") Then
                 Dim rcPrimary() As String = {"gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].buff"}
                 Dim i As Integer
                 For i = 0 To rcPrimary.Length - 1
@@ -312,6 +332,16 @@ Partial Public Class Form1
                     End If
                 Next
             End If
+            If (PriFertig1.SelectedItem = "Stability") Then
+                Dim rcPrimary() As String = {"gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].buff"}
+                Dim i As Integer
+                For i = 0 To rcPrimary.Length - 1
+                    If (srcFFA.Find(rcPrimary(i), RichTextBoxFinds.MatchCase) <> -1) Then
+                        srcFFA.Select(srcFFA.Find(rcPrimary(i)), rcPrimary(i).Length)
+                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].buff specialty_reducedsway // [")
+                    End If
+                Next
+            End If
         End If
         ' CustomClass2 maps to slot [1].
         If lblCCA1.Text = "CustomClass2" Then
@@ -396,6 +426,16 @@ Partial Public Class Form1
                 Next
             End If
             If (PriFertig1.SelectedItem = "Kick") Then
+                Dim rcPrimary() As String = {"gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].buff"}
+                Dim i As Integer
+                For i = 0 To rcPrimary.Length - 1
+                    If (srcFFA.Find(rcPrimary(i), RichTextBoxFinds.MatchCase) <> -1) Then
+                        srcFFA.Select(srcFFA.Find(rcPrimary(i)), rcPrimary(i).Length)
+                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].buff specialty_reducedsway // [")
+                    End If
+                Next
+            End If
+            If (PriFertig1.SelectedItem = "Stability") Then
                 Dim rcPrimary() As String = {"gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].buff"}
                 Dim i As Integer
                 For i = 0 To rcPrimary.Length - 1
@@ -498,6 +538,16 @@ Partial Public Class Form1
                     End If
                 Next
             End If
+            If (PriFertig1.SelectedItem = "Stability") Then
+                Dim rcPrimary() As String = {"gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].buff"}
+                Dim i As Integer
+                For i = 0 To rcPrimary.Length - 1
+                    If (srcFFA.Find(rcPrimary(i), RichTextBoxFinds.MatchCase) <> -1) Then
+                        srcFFA.Select(srcFFA.Find(rcPrimary(i)), rcPrimary(i).Length)
+                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].buff specialty_reducedsway // [")
+                    End If
+                Next
+            End If
         End If
         ' This section runs for every selection, whether or not a class label matched and whether
         ' or not a key was found. The icon can therefore change even when the config text did not.
@@ -548,8 +598,6 @@ Partial Public Class Form1
             Team1Class1.ImgFert.Image = My.Resources.speed
 
         End If
-        ' "Stability" only changes the icon and hides PriPerk21. None of the class blocks above
-        ' rewrite config text for it.
         If (PriFertig1.SelectedItem = "Stability") Then
             PriPerk21.Visible = False
             Team1Class1.ImgFert.Image = My.Resources.Stability

@@ -106,10 +106,18 @@ Partial Public Class Form1
                     End If
                 Next
             End If
+            If PriFertig.SelectedItem = "Stability" Then
+                For Each SuchIdS3_1 As String In {"gameOpt defaultClasses.axis.[4].class.weaponSetups.[0].buff"} 'Class 5 Pri. Waffe 1
+                    If srcFFA.Find(SuchIdS3_1, RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(SuchIdS3_1), SuchIdS3_1.Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[4].class.weaponSetups.[0].buff specialty_reducedsway // ["
+                    End If
+                Next
+            End If
         End If
         '-------------------------------------------------------------------
         If lblCCA.Text = "CustomClass4" Then
-            ' CustomClass4 maps to axis.[3]. The nine branches are the same as for CustomClass5,
+            ' CustomClass4 maps to axis.[3]. The ten branches are the same as for CustomClass5,
             ' and the same rules for Attachment and for repeated picks apply.
             If PriFertig.SelectedItem = "Attachment" Then
                 For Each SuchIdS3_1 As String In {"gameOpt defaultClasses.axis.[3].class.weaponSetups.[0].buff"} 'Class 4 Pri. Waffe 1
@@ -178,6 +186,14 @@ Partial Public Class Form1
                 Next
             End If
             If PriFertig.SelectedItem = "Kick" Then
+                For Each SuchIdS3_1 As String In {"gameOpt defaultClasses.axis.[3].class.weaponSetups.[0].buff"} 'Class 4 Pri. Waffe 1
+                    If srcFFA.Find(SuchIdS3_1, RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(SuchIdS3_1), SuchIdS3_1.Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[3].class.weaponSetups.[0].buff specialty_reducedsway // ["
+                    End If
+                Next
+            End If
+            If PriFertig.SelectedItem = "Stability" Then
                 For Each SuchIdS3_1 As String In {"gameOpt defaultClasses.axis.[3].class.weaponSetups.[0].buff"} 'Class 4 Pri. Waffe 1
                     If srcFFA.Find(SuchIdS3_1, RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(SuchIdS3_1), SuchIdS3_1.Length)
@@ -261,6 +277,14 @@ Partial Public Class Form1
                     End If
                 Next
             End If
+            If PriFertig.SelectedItem = "Stability" Then
+                For Each SuchIdS3_1 As String In {"gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].buff"} 'Class 3 Pri. Waffe 1
+                    If srcFFA.Find(SuchIdS3_1, RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(SuchIdS3_1), SuchIdS3_1.Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].buff specialty_reducedsway // ["
+                    End If
+                Next
+            End If
         End If
         '-------------------------------------------------------------------
         If lblCCA.Text = "CustomClass2" Then
@@ -330,6 +354,14 @@ Partial Public Class Form1
                 Next
             End If
             If PriFertig.SelectedItem = "Kick" Then
+                For Each SuchIdS3_1 As String In {"gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].buff"} 'Class 2 Pri. Waffe 1
+                    If srcFFA.Find(SuchIdS3_1, RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(SuchIdS3_1), SuchIdS3_1.Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].buff specialty_reducedsway // ["
+                    End If
+                Next
+            End If
+            If PriFertig.SelectedItem = "Stability" Then
                 For Each SuchIdS3_1 As String In {"gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].buff"} 'Class 2 Pri. Waffe 1
                     If srcFFA.Find(SuchIdS3_1, RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(SuchIdS3_1), SuchIdS3_1.Length)
@@ -413,6 +445,14 @@ Partial Public Class Form1
                     End If
                 Next
             End If
+            If PriFertig.SelectedItem = "Stability" Then
+                For Each SuchIdS3_1 As String In {"gameOpt defaultClasses.axis.[0].class.weaponSetups.[0].buff"} 'Class 1 Pri. Waffe 1
+                    If srcFFA.Find(SuchIdS3_1, RichTextBoxFinds.MatchCase) <> -1 Then
+                        srcFFA.Select(srcFFA.Find(SuchIdS3_1), SuchIdS3_1.Length)
+                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[0].class.weaponSetups.[0].buff specialty_reducedsway // ["
+                    End If
+                Next
+            End If
         End If
         '-------------------------------------------------------------------
         If PriFertig.SelectedItem = "Attachment" Then PriPerk2.Visible = True
@@ -446,8 +486,7 @@ Partial Public Class Form1
         If PriFertig.SelectedItem = "Speed" Then PriPerk2.Visible = False
         If PriFertig.SelectedItem = "Speed" Then Team1Class1.ImgFert.Image = My.Resources.speed
 
-        ' Stability has no branch in the class blocks above. Picking it only changes the preview
-        ' and hides PriPerk2, and srcFFA stays as it is.
+        ' Stability, like the others, hides PriPerk2 and changes the preview.
         If PriFertig.SelectedItem = "Stability" Then PriPerk2.Visible = False
         If PriFertig.SelectedItem = "Stability" Then Team1Class1.ImgFert.Image = My.Resources.Stability
     End Sub
