@@ -47,9 +47,9 @@ Public Class RecipeTests
             f.ListRespawn.SelectedItem = "30 Sec."
             Assert.Equal("gameOpt commonOption.respawnDelay 30.0000", Ui.Line(f, "gameOpt commonOption.respawnDelay"))
             Assert.Single(f.srcFFA.Lines.Where(Function(l) l.StartsWith("gameOpt commonOption.respawnDelay")))
-            Dim onOff() As ComboBox = {f.ListFF, f.ListForceSpawn, f.ListKillCam}
-            Dim keys() As String = {"gameOpt commonOption.friendlyFire", "gameOpt commonOption.forceRespawn", "gameOpt commonOption.showKillcam"}
-            For i As Integer = 0 To 2
+            Dim onOff() As ComboBox = {f.ListFF, f.ListForceSpawn, f.ListKillCam, f.ListRadar}
+            Dim keys() As String = {"gameOpt commonOption.friendlyFire", "gameOpt commonOption.forceRespawn", "gameOpt commonOption.showKillcam", "gameOpt commonOption.radarAlwaysOn"}
+            For i As Integer = 0 To 3
                 onOff(i).SelectedItem = "On"
                 Assert.Equal(keys(i) & " 1", Ui.Line(f, keys(i)))
                 onOff(i).SelectedItem = "Off"
@@ -68,10 +68,20 @@ Public Class RecipeTests
             Assert.StartsWith("gameOpt commonOption.weaponRestricted.iw5_m4 1 //[", Ui.Line(f, "gameOpt commonOption.weaponRestricted.iw5_m4"))
             f.ResM4A1.Checked = False
             Assert.StartsWith("gameOpt commonOption.weaponRestricted.iw5_m4 0 //[", Ui.Line(f, "gameOpt commonOption.weaponRestricted.iw5_m4"))
+            Dim boxes() As CheckBox = {f.ResHoLo, f.ResRedDot, f.ResRapidFire, f.ResPM9}
+            Dim keys() As String = {"attachmentRestricted.eotech", "attachmentRestricted.reflex", "attachmentRestricted.rof", "weaponRestricted.iw5_m9"}
+            For i As Integer = 0 To 3
+                boxes(i).Checked = True
+                Assert.StartsWith("gameOpt commonOption." & keys(i) & " 1 //[", Ui.Line(f, "gameOpt commonOption." & keys(i)))
+            Next
+            Assert.Equal("gameOpt commonOption.attachmentRestricted.grip 0", Ui.Line(f, "gameOpt commonOption.attachmentRestricted.grip"))
+            Assert.Equal("gameOpt commonOption.attachmentRestricted.hybrid 0", Ui.Line(f, "gameOpt commonOption.attachmentRestricted.hybrid"))
         Finally
             f.Dispose()
         End Try
     End Sub
+
+    Private Const Axis2 As String = "gameOpt defaultClasses.axis.[2].class."
 
     <Fact>
     Public Sub ClassEditWritesTheChosenClassOnly()
@@ -84,6 +94,7 @@ Public Class RecipeTests
             Assert.StartsWith("gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].weapon iw5_scar // [", Ui.Line(f, "gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].weapon"))
             Assert.Equal("gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].weapon iw5_m4", Ui.Line(f, "gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].weapon"))
             Assert.Equal("Stability", f.PriFertig.SelectedItem)
+            Assert.StartsWith("gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].buff specialty_reducedsway // [", Ui.Line(f, "gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].buff"))
             f.PriFertig.SelectedItem = "Attachment"
             Assert.StartsWith("gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].buff specialty_bling // [", Ui.Line(f, "gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].buff"))
             Assert.StartsWith("gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].weapon iw5_scar // [", Ui.Line(f, "gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].weapon"))
@@ -92,9 +103,27 @@ Public Class RecipeTests
             f.PriPerk1.SelectedItem = "Silencer"
             Assert.Contains("ACOG Scope", f.PriPerk2.Items.Cast(Of String)())
             Assert.DoesNotContain("Silencer", f.PriPerk2.Items.Cast(Of String)())
+            f.PriPerk1.SelectedItem = "Holographic Sight"
+            Assert.StartsWith(Axis2 & "weaponSetups.[0].attachment.[0] eotech // [", Ui.Line(f, Axis2 & "weaponSetups.[0].attachment.[0]"))
+            Dim weapons() As ComboBox = {f.Assault, f.lightMa, f.SuBMA}
+            Dim picks() As String = {"G36C", "L86LSW", "PM-9"}
+            Dim ids() As String = {"iw5_g36c", "iw5_sa80", "iw5_m9"}
+            For i As Integer = 0 To 2
+                weapons(i).SelectedItem = picks(i)
+                Assert.StartsWith(Axis2 & "weaponSetups.[0].weapon " & ids(i) & " // [", Ui.Line(f, Axis2 & "weaponSetups.[0].weapon"))
+            Next
+            f.PriPerk1.SelectedItem = "Rapid Fire"
+            Assert.StartsWith(Axis2 & "weaponSetups.[0].attachment.[0] rof // [", Ui.Line(f, Axis2 & "weaponSetups.[0].attachment.[0]"))
+            f.PriPerk2.SelectedItem = "Holographic Sight"
+            Assert.StartsWith(Axis2 & "weaponSetups.[0].attachment.[1] eotech // [", Ui.Line(f, Axis2 & "weaponSetups.[0].attachment.[1]"))
             f.HandGun.SelectedItem = "P99"
             f.SecPerk.SelectedItem = "Akimbo"
             Assert.StartsWith("gameOpt defaultClasses.axis.[2].class.weaponSetups.[1].attachment.[0] akimbo // [", Ui.Line(f, "gameOpt defaultClasses.axis.[2].class.weaponSetups.[1].attachment.[0]"))
+            f.SecPerk.SelectedItem = "Tactical Knife"
+            Assert.StartsWith(Axis2 & "weaponSetups.[1].attachment.[0] tactical // [", Ui.Line(f, Axis2 & "weaponSetups.[1].attachment.[0]"))
+            f.MachinePistols.SelectedItem = "FMG9"
+            f.SecPerk.SelectedItem = "Holographic Sight"
+            Assert.StartsWith(Axis2 & "weaponSetups.[1].attachment.[0] eotech // [", Ui.Line(f, Axis2 & "weaponSetups.[1].attachment.[0]"))
         Finally
             f.Dispose()
         End Try
@@ -126,6 +155,8 @@ Public Class RecipeTests
             Assert.Equal("HQ Lifetime :", f.lblBombTimer.Text)
             f.ListHauptLive.SelectedItem = "1 Min."
             Assert.StartsWith("gameOpt hqData.HQLifetime 1.0000// [", Ui.Line(f, "gameOpt hqData.HQLifetime"))
+            f.ListHauptLive.SelectedItem = "30 Sec."
+            Assert.StartsWith("gameOpt hqData.HQLifetime 0.5000 // [", Ui.Line(f, "gameOpt hqData.HQLifetime"))
             f.ListGameType.SelectedItem = "JuggerNaut"
             Assert.False(f.ListHauptLive.Visible)
             Assert.True(f.ListNewJug.Visible)

@@ -49,6 +49,8 @@ Public Class TeamPageTests
             Assert.False(f.Assault2.Visible)
             f.lightMa2.SelectedItem = "MG36"
             Assert.StartsWith(Allies1 & "weaponSetups.[0].weapon iw5_mg36 // [", Ui.Line(f, Allies1 & "weaponSetups.[0].weapon"))
+            f.lightMa2.SelectedItem = "L86LSW"
+            Assert.StartsWith(Allies1 & "weaponSetups.[0].weapon iw5_sa80 // [", Ui.Line(f, Allies1 & "weaponSetups.[0].weapon"))
             f.ListPerk2.SelectedItem = "Hardline"
             f.ListPerk21.SelectedItem = "Assassin"
             Assert.StartsWith(Allies1 & "perks.[2] specialty_coldblooded //", Ui.Line(f, Allies1 & "perks.[2]"))
@@ -57,6 +59,17 @@ Public Class TeamPageTests
             f.PriPerk21.SelectedItem = "Red Dot Sight"
             Assert.StartsWith(Allies1 & "weaponSetups.[0].attachment.[1] reflex // [", Ui.Line(f, Allies1 & "weaponSetups.[0].attachment.[1]"))
             Assert.Equal(Allies1 & "weaponSetups.[0].attachment.[0] none", Ui.Line(f, Allies1 & "weaponSetups.[0].attachment.[0]"))
+            Assert.StartsWith(Allies1 & "weaponSetups.[0].buff specialty_reducedsway // [", Ui.Line(f, Allies1 & "weaponSetups.[0].buff"))
+            f.PriPerk11.SelectedItem = "Holographic Sight"
+            Assert.StartsWith(Allies1 & "weaponSetups.[0].attachment.[0] eotech // [", Ui.Line(f, Allies1 & "weaponSetups.[0].attachment.[0]"))
+            f.Assault2.SelectedItem = "G36C"
+            Assert.StartsWith(Allies1 & "weaponSetups.[0].weapon iw5_g36c // [", Ui.Line(f, Allies1 & "weaponSetups.[0].weapon"))
+            f.SuBMA2.SelectedItem = "PM-9"
+            Assert.StartsWith(Allies1 & "weaponSetups.[0].weapon iw5_m9 // [", Ui.Line(f, Allies1 & "weaponSetups.[0].weapon"))
+            f.PriPerk11.SelectedItem = "Rapid Fire"
+            Assert.StartsWith(Allies1 & "weaponSetups.[0].attachment.[0] rof // [", Ui.Line(f, Allies1 & "weaponSetups.[0].attachment.[0]"))
+            f.PriPerk21.SelectedItem = "Holographic Sight"
+            Assert.StartsWith(Allies1 & "weaponSetups.[0].attachment.[1] eotech // [", Ui.Line(f, Allies1 & "weaponSetups.[0].attachment.[1]"))
         Finally
             f.Dispose()
         End Try
@@ -107,6 +120,11 @@ Public Class TeamPageTests
             Assert.StartsWith(Allies1 & "weaponSetups.[1].weapon iw5_p99 // [", Ui.Line(f, Allies1 & "weaponSetups.[1].weapon"))
             f.SecPerk1.SelectedItem = "Silencer"
             Assert.StartsWith(Allies1 & "weaponSetups.[1].attachment.[0] silencer // [", Ui.Line(f, Allies1 & "weaponSetups.[1].attachment.[0]"))
+            f.SecPerk1.SelectedItem = "Tactical Knife"
+            Assert.StartsWith(Allies1 & "weaponSetups.[1].attachment.[0] tactical // [", Ui.Line(f, Allies1 & "weaponSetups.[1].attachment.[0]"))
+            f.MachinePistols1.SelectedItem = "FMG9"
+            f.SecPerk1.SelectedItem = "Holographic Sight"
+            Assert.StartsWith(Allies1 & "weaponSetups.[1].attachment.[0] eotech // [", Ui.Line(f, Allies1 & "weaponSetups.[1].attachment.[0]"))
             f.ListSecin1.SelectedItem = "Launchers"
             Assert.True(f.Launchers1.Visible)
             Assert.False(f.SecPerk1.Visible)
