@@ -112,23 +112,13 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If (PriFertig1.SelectedItem = "Kick") Then
+            If (PriFertig1.SelectedItem = "Kick" Or PriFertig1.SelectedItem = "Stability") Then
                 Dim rcPrimary() As String = {"gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].buff"}
                 Dim i As Integer
                 For i = 0 To rcPrimary.Length - 1
                     If (srcFFA.Find(rcPrimary(i), RichTextBoxFinds.MatchCase) <> -1) Then
                         srcFFA.Select(srcFFA.Find(rcPrimary(i)), rcPrimary(i).Length)
-                        ' The "Kick" entry writes specialty_reducedsway into the buff value.
-                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].buff specialty_reducedsway // [")
-                    End If
-                Next
-            End If
-            If (PriFertig1.SelectedItem = "Stability") Then
-                Dim rcPrimary() As String = {"gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].buff"}
-                Dim i As Integer
-                For i = 0 To rcPrimary.Length - 1
-                    If (srcFFA.Find(rcPrimary(i), RichTextBoxFinds.MatchCase) <> -1) Then
-                        srcFFA.Select(srcFFA.Find(rcPrimary(i)), rcPrimary(i).Length)
+                        ' The "Kick" and "Stability" entries write specialty_reducedsway into the buff value.
                         srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[4].class.weaponSetups.[0].buff specialty_reducedsway // [")
                     End If
                 Next
@@ -219,17 +209,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If (PriFertig1.SelectedItem = "Kick") Then
-                Dim rcPrimary() As String = {"gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].buff"}
-                Dim i As Integer
-                For i = 0 To rcPrimary.Length - 1
-                    If (srcFFA.Find(rcPrimary(i), RichTextBoxFinds.MatchCase) <> -1) Then
-                        srcFFA.Select(srcFFA.Find(rcPrimary(i)), rcPrimary(i).Length)
-                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].buff specialty_reducedsway // [")
-                    End If
-                Next
-            End If
-            If (PriFertig1.SelectedItem = "Stability") Then
+            If (PriFertig1.SelectedItem = "Kick" Or PriFertig1.SelectedItem = "Stability") Then
                 Dim rcPrimary() As String = {"gameOpt defaultClasses.allies.[3].class.weaponSetups.[0].buff"}
                 Dim i As Integer
                 For i = 0 To rcPrimary.Length - 1
@@ -322,17 +302,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If (PriFertig1.SelectedItem = "Kick") Then
-                Dim rcPrimary() As String = {"gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].buff"}
-                Dim i As Integer
-                For i = 0 To rcPrimary.Length - 1
-                    If (srcFFA.Find(rcPrimary(i), RichTextBoxFinds.MatchCase) <> -1) Then
-                        srcFFA.Select(srcFFA.Find(rcPrimary(i)), rcPrimary(i).Length)
-                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].buff specialty_reducedsway // [")
-                    End If
-                Next
-            End If
-            If (PriFertig1.SelectedItem = "Stability") Then
+            If (PriFertig1.SelectedItem = "Kick" Or PriFertig1.SelectedItem = "Stability") Then
                 Dim rcPrimary() As String = {"gameOpt defaultClasses.allies.[2].class.weaponSetups.[0].buff"}
                 Dim i As Integer
                 For i = 0 To rcPrimary.Length - 1
@@ -425,17 +395,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If (PriFertig1.SelectedItem = "Kick") Then
-                Dim rcPrimary() As String = {"gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].buff"}
-                Dim i As Integer
-                For i = 0 To rcPrimary.Length - 1
-                    If (srcFFA.Find(rcPrimary(i), RichTextBoxFinds.MatchCase) <> -1) Then
-                        srcFFA.Select(srcFFA.Find(rcPrimary(i)), rcPrimary(i).Length)
-                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].buff specialty_reducedsway // [")
-                    End If
-                Next
-            End If
-            If (PriFertig1.SelectedItem = "Stability") Then
+            If (PriFertig1.SelectedItem = "Kick" Or PriFertig1.SelectedItem = "Stability") Then
                 Dim rcPrimary() As String = {"gameOpt defaultClasses.allies.[1].class.weaponSetups.[0].buff"}
                 Dim i As Integer
                 For i = 0 To rcPrimary.Length - 1
@@ -528,17 +488,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If (PriFertig1.SelectedItem = "Kick") Then
-                Dim rcPrimary() As String = {"gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].buff"}
-                Dim i As Integer
-                For i = 0 To rcPrimary.Length - 1
-                    If (srcFFA.Find(rcPrimary(i), RichTextBoxFinds.MatchCase) <> -1) Then
-                        srcFFA.Select(srcFFA.Find(rcPrimary(i)), rcPrimary(i).Length)
-                        srcFFA.SelectedText = ("gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].buff specialty_reducedsway // [")
-                    End If
-                Next
-            End If
-            If (PriFertig1.SelectedItem = "Stability") Then
+            If (PriFertig1.SelectedItem = "Kick" Or PriFertig1.SelectedItem = "Stability") Then
                 Dim rcPrimary() As String = {"gameOpt defaultClasses.allies.[0].class.weaponSetups.[0].buff"}
                 Dim i As Integer
                 For i = 0 To rcPrimary.Length - 1

@@ -35,7 +35,7 @@ Partial Public Class Form1
             ' Every choice is tested with its own If rather than ElseIf, but the item names
             ' differ, so at most one branch writes. The labels do not spell the written values.
             ' Impact writes specialty_bulletpenetration, Speed writes specialty_lightweight and
-            ' Kick writes specialty_reducedsway.
+            ' Kick and Stability write specialty_reducedsway.
             If PriFertig.SelectedItem = "Impact" Then
                 For Each SuchIdS3_1 As String In {"gameOpt defaultClasses.axis.[4].class.weaponSetups.[0].buff"} 'Class 5 Pri. Waffe 1
                     If srcFFA.Find(SuchIdS3_1, RichTextBoxFinds.MatchCase) <> -1 Then
@@ -98,15 +98,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If PriFertig.SelectedItem = "Kick" Then
-                For Each SuchIdS3_1 As String In {"gameOpt defaultClasses.axis.[4].class.weaponSetups.[0].buff"} 'Class 5 Pri. Waffe 1
-                    If srcFFA.Find(SuchIdS3_1, RichTextBoxFinds.MatchCase) <> -1 Then
-                        srcFFA.Select(srcFFA.Find(SuchIdS3_1), SuchIdS3_1.Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[4].class.weaponSetups.[0].buff specialty_reducedsway // ["
-                    End If
-                Next
-            End If
-            If PriFertig.SelectedItem = "Stability" Then
+            If PriFertig.SelectedItem = "Kick" Or PriFertig.SelectedItem = "Stability" Then
                 For Each SuchIdS3_1 As String In {"gameOpt defaultClasses.axis.[4].class.weaponSetups.[0].buff"} 'Class 5 Pri. Waffe 1
                     If srcFFA.Find(SuchIdS3_1, RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(SuchIdS3_1), SuchIdS3_1.Length)
@@ -117,7 +109,7 @@ Partial Public Class Form1
         End If
         '-------------------------------------------------------------------
         If lblCCA.Text = "CustomClass4" Then
-            ' CustomClass4 maps to axis.[3]. The ten branches are the same as for CustomClass5,
+            ' CustomClass4 maps to axis.[3]. The nine branches are the same as for CustomClass5,
             ' and the same rules for Attachment and for repeated picks apply.
             If PriFertig.SelectedItem = "Attachment" Then
                 For Each SuchIdS3_1 As String In {"gameOpt defaultClasses.axis.[3].class.weaponSetups.[0].buff"} 'Class 4 Pri. Waffe 1
@@ -185,15 +177,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If PriFertig.SelectedItem = "Kick" Then
-                For Each SuchIdS3_1 As String In {"gameOpt defaultClasses.axis.[3].class.weaponSetups.[0].buff"} 'Class 4 Pri. Waffe 1
-                    If srcFFA.Find(SuchIdS3_1, RichTextBoxFinds.MatchCase) <> -1 Then
-                        srcFFA.Select(srcFFA.Find(SuchIdS3_1), SuchIdS3_1.Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[3].class.weaponSetups.[0].buff specialty_reducedsway // ["
-                    End If
-                Next
-            End If
-            If PriFertig.SelectedItem = "Stability" Then
+            If PriFertig.SelectedItem = "Kick" Or PriFertig.SelectedItem = "Stability" Then
                 For Each SuchIdS3_1 As String In {"gameOpt defaultClasses.axis.[3].class.weaponSetups.[0].buff"} 'Class 4 Pri. Waffe 1
                     If srcFFA.Find(SuchIdS3_1, RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(SuchIdS3_1), SuchIdS3_1.Length)
@@ -269,15 +253,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If PriFertig.SelectedItem = "Kick" Then
-                For Each SuchIdS3_1 As String In {"gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].buff"} 'Class 3 Pri. Waffe 1
-                    If srcFFA.Find(SuchIdS3_1, RichTextBoxFinds.MatchCase) <> -1 Then
-                        srcFFA.Select(srcFFA.Find(SuchIdS3_1), SuchIdS3_1.Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].buff specialty_reducedsway // ["
-                    End If
-                Next
-            End If
-            If PriFertig.SelectedItem = "Stability" Then
+            If PriFertig.SelectedItem = "Kick" Or PriFertig.SelectedItem = "Stability" Then
                 For Each SuchIdS3_1 As String In {"gameOpt defaultClasses.axis.[2].class.weaponSetups.[0].buff"} 'Class 3 Pri. Waffe 1
                     If srcFFA.Find(SuchIdS3_1, RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(SuchIdS3_1), SuchIdS3_1.Length)
@@ -353,15 +329,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If PriFertig.SelectedItem = "Kick" Then
-                For Each SuchIdS3_1 As String In {"gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].buff"} 'Class 2 Pri. Waffe 1
-                    If srcFFA.Find(SuchIdS3_1, RichTextBoxFinds.MatchCase) <> -1 Then
-                        srcFFA.Select(srcFFA.Find(SuchIdS3_1), SuchIdS3_1.Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].buff specialty_reducedsway // ["
-                    End If
-                Next
-            End If
-            If PriFertig.SelectedItem = "Stability" Then
+            If PriFertig.SelectedItem = "Kick" Or PriFertig.SelectedItem = "Stability" Then
                 For Each SuchIdS3_1 As String In {"gameOpt defaultClasses.axis.[1].class.weaponSetups.[0].buff"} 'Class 2 Pri. Waffe 1
                     If srcFFA.Find(SuchIdS3_1, RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(SuchIdS3_1), SuchIdS3_1.Length)
@@ -437,15 +405,7 @@ Partial Public Class Form1
                     End If
                 Next
             End If
-            If PriFertig.SelectedItem = "Kick" Then
-                For Each SuchIdS3_1 As String In {"gameOpt defaultClasses.axis.[0].class.weaponSetups.[0].buff"} 'Class 1 Pri. Waffe 1
-                    If srcFFA.Find(SuchIdS3_1, RichTextBoxFinds.MatchCase) <> -1 Then
-                        srcFFA.Select(srcFFA.Find(SuchIdS3_1), SuchIdS3_1.Length)
-                        srcFFA.SelectedText = "gameOpt defaultClasses.axis.[0].class.weaponSetups.[0].buff specialty_reducedsway // ["
-                    End If
-                Next
-            End If
-            If PriFertig.SelectedItem = "Stability" Then
+            If PriFertig.SelectedItem = "Kick" Or PriFertig.SelectedItem = "Stability" Then
                 For Each SuchIdS3_1 As String In {"gameOpt defaultClasses.axis.[0].class.weaponSetups.[0].buff"} 'Class 1 Pri. Waffe 1
                     If srcFFA.Find(SuchIdS3_1, RichTextBoxFinds.MatchCase) <> -1 Then
                         srcFFA.Select(srcFFA.Find(SuchIdS3_1), SuchIdS3_1.Length)
